@@ -1,0 +1,6 @@
+''' <summary>
+''' All fields and layout are built in InitializeComponent; no behaviour here.
+''' </summary>
+Public Class Frm2_Report
+
+End Class

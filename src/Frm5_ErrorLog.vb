@@ -1,0 +1,9 @@
+Public Class Frm5_ErrorLog
+        ''' <summary>
+        ''' Prefixes the message with the current date, time and dash spacer.
+        ''' </summary>
+        Public Sub AddLog(ByVal str As String)
+
+            ListBox1.Items.Add(SharedSub.FormatDate(Date.Now) & ProgramMod.SpaceKeyboard & SharedSub.FormatTime(Date.Now, False) & ModifiedText.Spacer_Dash & str)
+        End Sub
+End Class

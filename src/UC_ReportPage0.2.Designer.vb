@@ -1,0 +1,57 @@
+Partial Class UC_ReportPage0
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents GroupBoxClientInformation As GroupBox
+    Friend WithEvents ComboBoxClientProfile As ComboBox
+    Friend WithEvents ButtonManageProfile As Button
+    Friend WithEvents LabelProfile As Label
+    Friend WithEvents GroupBoxProject As GroupBox
+    Friend WithEvents ButtonSetDiveNo As Button
+    Friend WithEvents ButtonCancelDiveNo As Button
+    Friend WithEvents TextBoxLocation As TextBox
+    Friend WithEvents TextBoxVessel As TextBox
+    Friend WithEvents TextBoxDiveNo As TextBox
+    Friend WithEvents LabelPreDiveLocation As Label
+    Friend WithEvents LabelPreDiveVessel As Label
+    Friend WithEvents LabelPreDiveDiveNo As Label
+    Friend WithEvents LabelDiveNo1 As Label
+    Friend WithEvents LabelPreDiveDate As Label
+    Friend WithEvents LabelPreDiveDate0 As Label
+    Friend WithEvents GroupBoxTeam As GroupBox
+    Friend WithEvents ButtonManageMember As Button
+    Friend WithEvents PanelPreDive1 As Panel
+    Friend WithEvents GroupBoxPDP1Work As GroupBox
+    Friend WithEvents LabelPDP1hwork As Label
+    Friend WithEvents LabelPDP1lwork As Label
+    Friend WithEvents LabelPDP1mwork As Label
+    Friend WithEvents CheckBoxPDP1lwork As CheckBox
+    Friend WithEvents CheckBoxPDP1mwork As CheckBox
+    Friend WithEvents CheckBoxPDP1hwork As CheckBox
+    Friend WithEvents GroupBoxPDP1Clearance As GroupBox
+    Friend WithEvents LabelPDP1DPChecks As Label
+    Friend WithEvents TextBoxPDP1AllowanceDP As TextBox
+    Friend WithEvents LabelPDP1Clearance As Label
+    Friend WithEvents LabelPDP1DDM As Label
+    Friend WithEvents TextBoxPDP1DDM As TextBox
+    Friend WithEvents LabelPDP1AllowanceDP As Label
+    Friend WithEvents TextBoxPDP1DPChecks0 As TextBox
+    Friend WithEvents TextBoxPDP1Clearance0 As TextBox
+    Friend WithEvents GroupBoxPDP1DiverDetails As GroupBox
+    Friend WithEvents CheckBoxPDP1Mixed As CheckBox
+    Friend WithEvents CheckBoxPDP1Coveralls As CheckBox
+    Friend WithEvents CheckBoxPDP1Ladder As CheckBox
+    Friend WithEvents CheckBoxPDP1SRP As CheckBox
+    Friend WithEvents CheckBoxPDP1Survey As CheckBox
+    Friend WithEvents CheckBoxPDP1WetSuit As CheckBox
+    Friend WithEvents CheckBoxPDP1WetBell As CheckBox
+    Friend WithEvents CheckBoxPDP1MixedGas As CheckBox
+    Friend WithEvents CheckBoxPDP1Construction As CheckBox
+    Friend WithEvents CheckBoxPDP1Superlite As CheckBox
+    Friend WithEvents CheckBoxPDP1TwinLARS As CheckBox
+    Friend WithEvents CheckBoxPDP1Nitrox As CheckBox
+    Friend WithEvents CheckBoxPDP1Inspection As CheckBox
+    Friend WithEvents CheckBoxPDP1KMB As CheckBox
+    Friend WithEvents CheckBoxPDP1SingleLARS As CheckBox
+    Friend WithEvents CheckBoxPDP1AirDive As CheckBox
+    Friend WithEvents TextBoxPDP1BOPress2 As TextBox
+End Class
