@@ -60,7 +60,7 @@ Public Class Frm0_ProjectSelection
             Dim FileConfig As String = FolderSystemData & PathBackslash & FileProjectsParm
             ' Used only when no settings file exists yet. Its first line points the folder box at
             ' the Documents folder.
-            Dim InitialConfig As String = txtGetTextFromProjectDB & FolderAllProjects & Environment.NewLine & txtSystemType & Environment.NewLine & txtCamQty & Environment.NewLine
+            Dim InitialConfig As String = txtGetTextFromProjectDB & ";" & FolderAllProjects & Environment.NewLine & txtSystemType & ";" & SystemType & Environment.NewLine & txtCamQty & ";" & CamQty & Environment.NewLine
             Dim ConfigToProjects As String
 
             If System.IO.File.Exists(FileConfig) = True Then
@@ -375,12 +375,12 @@ Public Class Frm0_ProjectSelection
     Public Sub SaveProjectsParm()
         Try
             Dim ParmToFile = Nothing
-            ParmToFile = txtFolderProjects & FolderAllProjects
-            ParmToFile += Environment.NewLine & txtGetTextFromProjectDB & TextBoxProjectFolder.Text
-            ParmToFile += Environment.NewLine & txtProjectName & strProjectName
-            ParmToFile += Environment.NewLine & txtSystemType & SystemType.ToString
-            ParmToFile += Environment.NewLine & txtCamQty & CamQty.ToString
-            ParmToFile += Environment.NewLine & txtVirtualKeyboard & ShowVirtualKeyboard.ToString
+            ParmToFile = txtFolderProjects & ";" & FolderAllProjects
+            ParmToFile += Environment.NewLine & txtGetTextFromProjectDB & ";" & TextBoxProjectFolder.Text
+            ParmToFile += Environment.NewLine & txtProjectName & ";" & strProjectName
+            ParmToFile += Environment.NewLine & txtSystemType & ";" & SystemType.ToString
+            ParmToFile += Environment.NewLine & txtCamQty & ";" & CamQty.ToString
+            ParmToFile += Environment.NewLine & txtVirtualKeyboard & ";" & ShowVirtualKeyboard.ToString
             If System.IO.Directory.Exists(FolderSystemData) = False Then
                 My.Computer.FileSystem.CreateDirectory(FolderSystemData)
             End If

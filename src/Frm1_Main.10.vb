@@ -136,9 +136,9 @@ Partial Public Class Frm1_Main
         TmpStrLn = UC_OptionsLicense.LanguageCombo.Text
 
         LanguagePageNames()
-        LanguageFormMain()
-        LanguageMenustrip()
-        LanguageStatusStrip()
+        LanguageUC() 'LanguageFormMain
+        LanguageMessages() 'LanguageMenustrip
+        LanguageDevice() 'LanguageStatusStrip
         UC_Report0.Language(TmpStrLn)
         UC_Report1.Language(TmpStrLn)
         UC_Report2.Language(TmpStrLn)

@@ -61,11 +61,11 @@ Partial Public Class Frm1_Main
                 ' The first argument picks the top-level tab. 0 goes with the report names, 1 with
                 ' video, 2 with dive and 4 with options, matching the sub-page calls below. 3 gets
                 ' no sub-pages here.
-                SetHeaderSub(0, pagesnametcgeneral(0), ajd.alo.OV())
-                SetHeaderSub(1, pagesnametcgeneral(1), ajd.alo.iY())
-                SetHeaderSub(2, pagesnametcgeneral(2), ajd.alo.Ov())
-                SetHeaderSub(3, pagesnametcgeneral(3), ajd.alo.eb())
-                SetHeaderSub(4, pagesnametcgeneral(4), ajd.alo.OW())
+                SetHeader(0, pagesnametcgeneral(0), ajd.alo.OV())
+                SetHeader(1, pagesnametcgeneral(1), ajd.alo.iY())
+                SetHeader(2, pagesnametcgeneral(2), ajd.alo.Ov())
+                SetHeader(3, pagesnametcgeneral(3), ajd.alo.eb())
+                SetHeader(4, pagesnametcgeneral(4), ajd.alo.OW())
                 ' With deviceqty = 0 this loop does nothing, and the fixed video page after it
                 ' lands at index 0.
                 For i = 0 To Module_Video.deviceqty - 1
@@ -125,11 +125,11 @@ Partial Public Class Frm1_Main
                 Me.pagesnametcgeneral(2) = ajd.alo.oB()
                 Me.pagesnametcgeneral(3) = ajd.alo.ob()
                 Me.pagesnametcgeneral(4) = ajd.alo.oC()
-                SetHeaderSub(0, pagesnametcgeneral(0), ajd.alo.OV())
-                SetHeaderSub(1, pagesnametcgeneral(1), ajd.alo.iY())
-                SetHeaderSub(2, pagesnametcgeneral(2), ajd.alo.Ov())
-                SetHeaderSub(3, pagesnametcgeneral(3), ajd.alo.eb())
-                SetHeaderSub(4, pagesnametcgeneral(4), ajd.alo.OW())
+                SetHeader(0, pagesnametcgeneral(0), ajd.alo.OV())
+                SetHeader(1, pagesnametcgeneral(1), ajd.alo.iY())
+                SetHeader(2, pagesnametcgeneral(2), ajd.alo.Ov())
+                SetHeader(3, pagesnametcgeneral(3), ajd.alo.eb())
+                SetHeader(4, pagesnametcgeneral(4), ajd.alo.OW())
                 For i = 0 To Module_Video.deviceqty - 1
                     Try
                         If UC_Video(i).DevicesNumber.SelectedItem.ToString = ajd.alo.ap() Then
@@ -177,11 +177,11 @@ Partial Public Class Frm1_Main
                 Me.pagesnametcgeneral(2) = ajd.alo.oH()
                 Me.pagesnametcgeneral(3) = ajd.alo.oh()
                 Me.pagesnametcgeneral(4) = ajd.alo.oI()
-                SetHeaderSub(0, pagesnametcgeneral(0), ajd.alo.OV())
-                SetHeaderSub(1, pagesnametcgeneral(1), ajd.alo.iY())
-                SetHeaderSub(2, pagesnametcgeneral(2), ajd.alo.Ov())
-                SetHeaderSub(3, pagesnametcgeneral(3), ajd.alo.eb())
-                SetHeaderSub(4, pagesnametcgeneral(4), ajd.alo.OW())
+                SetHeader(0, pagesnametcgeneral(0), ajd.alo.OV())
+                SetHeader(1, pagesnametcgeneral(1), ajd.alo.iY())
+                SetHeader(2, pagesnametcgeneral(2), ajd.alo.Ov())
+                SetHeader(3, pagesnametcgeneral(3), ajd.alo.eb())
+                SetHeader(4, pagesnametcgeneral(4), ajd.alo.OW())
                 For i = 0 To Module_Video.deviceqty - 1
                     Try
                         If UC_Video(i).DevicesNumber.SelectedItem.ToString = ajd.alo.ap() Then
@@ -231,11 +231,11 @@ Partial Public Class Frm1_Main
                 Me.pagesnametcgeneral(2) = ajd.alo.lZ()
                 Me.pagesnametcgeneral(3) = ajd.alo.lz()
                 Me.pagesnametcgeneral(4) = ajd.alo.MA()
-                SetHeaderSub(0, pagesnametcgeneral(0), ajd.alo.OV())
-                SetHeaderSub(1, pagesnametcgeneral(1), ajd.alo.iY())
-                SetHeaderSub(2, pagesnametcgeneral(2), ajd.alo.Ov())
-                SetHeaderSub(3, pagesnametcgeneral(3), ajd.alo.eb())
-                SetHeaderSub(4, pagesnametcgeneral(4), ajd.alo.OW())
+                SetHeader(0, pagesnametcgeneral(0), ajd.alo.OV())
+                SetHeader(1, pagesnametcgeneral(1), ajd.alo.iY())
+                SetHeader(2, pagesnametcgeneral(2), ajd.alo.Ov())
+                SetHeader(3, pagesnametcgeneral(3), ajd.alo.eb())
+                SetHeader(4, pagesnametcgeneral(4), ajd.alo.OW())
                 For i = 0 To Module_Video.deviceqty - 1
                     Try
                         If UC_Video(i).DevicesNumber.SelectedItem.ToString = ajd.alo.ap() Then

@@ -34,6 +34,15 @@ Partial Class Frm1_Main
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' The project-selection window is the application's main form and is only hidden while this
+    ''' window runs: FinalizeClosing logs the closing and disposes it, which ends the program.
+    ''' </summary>
+    Private Sub QuitApplication()
+        FinalizeClosing()
+        Application.ExitThread()
+    End Sub
 #End Region
 
 End Class

@@ -267,11 +267,11 @@ Partial Public Class Frm1_Main
             Dim ehH = New WindowsFormsHost()
             ehH.Child = UC_Gas
             UC_Gas.UpdateLicense(True)
-            wpf_tc_submenu(4).tctcs.Items(3).Header = ehH
+            wpf_tc_submenu(4).tctcs.Items(3).Content = ehH
             wpf_tc_submenu(4).tctcs.Items(3).IsEnabled = True
         Else
             wpf_tc_submenu(4).tctcs.Items(3).IsEnabled = False
-            wpf_tc_submenu(4).tctcs.Items(3).Header = Nothing
+            wpf_tc_submenu(4).tctcs.Items(3).Content = Nothing
         End If
     End Sub
 
@@ -287,14 +287,14 @@ Partial Public Class Frm1_Main
                 UC_Video(index).FileInfoButton.Visible = True
             Next
 
-            wpf_tc_submenu(4).tctcs.Items(4).Header = ehG
+            wpf_tc_submenu(4).tctcs.Items(4).Content = ehG
             wpf_tc_submenu(4).tctcs.Items(4).IsEnabled = True
         Else
             For index = 0 To UC_Video.Length - 1
                 UC_Video(index).HideGPS()
             Next
             wpf_tc_submenu(4).tctcs.Items(4).IsEnabled = False
-            wpf_tc_submenu(4).tctcs.Items(4).Header = Nothing
+            wpf_tc_submenu(4).tctcs.Items(4).Content = Nothing
         End If
     End Sub
 
@@ -314,7 +314,7 @@ Partial Public Class Frm1_Main
     End Sub
 
     'Add basic tabs in the User interface
-    Private Sub PreLoadTabs(sender As Object, e As EventArgs) Handles Me.FormClosing, MyBase.Load
+    Private Sub PreLoadTabs(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         Dim eh = New ElementHost()
@@ -511,8 +511,8 @@ Partial Public Class Frm1_Main
 
 
         ' Add the Submenus to Summary page
-        wpf_tc_main.tctcm.Items(0).Header = wpf_tc_submenu(0) 'report
-        wpf_tc_main.tctcm.Items(4).Header = wpf_tc_submenu(4) 'options
+        wpf_tc_main.tctcm.Items(0).Content = wpf_tc_submenu(0) 'report
+        wpf_tc_main.tctcm.Items(4).Content = wpf_tc_submenu(4) 'options
 
 
         'Add the TabControl to the Panel

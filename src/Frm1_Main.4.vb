@@ -39,8 +39,9 @@ Partial Public Class Frm1_Main
         ' Split removes the separator, so it is added back before comparing with each drive's
         ' Name.
         splitroot(0) += DriveSeparator
+        ' Where drives have no letter (Linux: one root "/"), the drive is the root of the folder's path.
         For Each item In My.Computer.FileSystem.Drives
-            If item.Name = splitroot(0) Then
+            If item.Name = splitroot(0) Or item.Name = System.IO.Path.GetPathRoot(data_projectpath.FolderAllProjects) Then
                 Exit For
             End If
             counter += 1
@@ -157,11 +158,11 @@ Partial Public Class Frm1_Main
         ' on tab 0 moves. With more, the multi page at tab index deviceqty moves.
         If Not popupVideoPoped Then
             If deviceqty = 1 Then
-                wpf_tc_submenu(1).tc_tab.Items(0).popped = Nothing
+                wpf_tc_submenu(1).tc_tab.Items(0).content = Nothing
                 UC_Video(0).Dock = DockStyle.Fill
                 FormVideo.Controls.Add(UC_Video(0))
             Else
-                wpf_tc_submenu(1).tc_tab.Items(deviceqty).popped = Nothing
+                wpf_tc_submenu(1).tc_tab.Items(deviceqty).content = Nothing
                 UC_VideoMulti.Dock = DockStyle.Fill
                 FormVideo.Controls.Add(UC_VideoMulti)
                 wpf_tc_submenu(1).tc_tab.SelectedIndex = deviceqty
@@ -203,7 +204,7 @@ Partial Public Class Frm1_Main
         End If
     End Sub
 
-    Private Sub wpf_tc_submenu1_Links_Preview_w_0(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub wpf_tc_submenu1_Links_Preview_w_0(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonHideShow.Click
         Dim currentselectedindex As Integer = wpf_tc_main.TC_Tab.SelectedIndex
         UC_SecPl.display = True
         UC_SecPl.Visible = True
@@ -215,7 +216,7 @@ Partial Public Class Frm1_Main
         wpf_tc_main.TC_Tab.SelectedIndex = currentselectedindex
     End Sub
 
-    Private Sub wpf_tc_main_a_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub wpf_tc_main_a_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles TimerRefresh.Tick
         Dim pagechange As Boolean
         'Update dive timers
         For r As Integer = 0 To UC_Dive.Length - 1
@@ -257,7 +258,7 @@ Partial Public Class Frm1_Main
         End If
     End Sub
 
-    Private Sub t_header_Tick(sender As Object, e As EventArgs)
+    Private Sub t_header_Tick(sender As Object, e As EventArgs) Handles TimerSecond.Tick
         'Toggle header display every second
         Try
             ' Toggling once per tick makes the header and REC overlays blink.
@@ -291,7 +292,14 @@ Partial Public Class Frm1_Main
         UC_Report0.TC_DateOfReport.Text = FormatDate(Date.Now)
     End Sub
 
-    Private Sub t_UpdateSpaceAndTime_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    ''' <summary>
+    ''' Called every second before the dive pages update their schedules and warnings. Nothing in
+    ''' the program says what relative depths it should compute or where they go, so it does nothing.
+    ''' </summary>
+    Private Sub CalcRelDepths()
+    End Sub
+
+    Private Sub t_UpdateSpaceAndTime_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles TimerMinute.Tick
         UpdateRecordingLeft()
     End Sub
 

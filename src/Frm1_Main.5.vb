@@ -21,6 +21,8 @@ Partial Public Class Frm1_Main
     '*******************************************************************************************
     Public Sub GenericReport(ByVal divernbr As Byte, ByVal alldivers As Boolean)
         Dim MyReport As PdfWriter = New PdfWriter
+        ReportsFolder = FrmStartingConfig.FolderAllProjects & ajd.alo.kV() & FrmStartingConfig.strProjectName
+        bsk = 1
 
         ' The upper bound is UC_Dive.Length, so there is one slot per diver plus one spare; a
         ' single-diver report uses slot 0.
@@ -54,10 +56,11 @@ Partial Public Class Frm1_Main
         Dim graphPageNbr As Integer = SetupReportGraph(MyReport, divernbr)
         If alldivers = True Then
             BuildGraphAxis(MyReport, graphPageNbr)
+            bsk = Zaselez
 
             For whichdiver As Integer = 0 To UC_Dive.Length - 1
                 ' Each diver adds one graph and table page.
-                pageNbr = pageNbr + 1
+                pageNbr = bsk + 1 : bsk = pageNbr
                 ' The chart image is written to a file because the PDF is built from image files;
                 ' the path is kept so it can be deleted after WritePDF.
                 ImageFP(whichdiver) = UC_Dive(whichdiver).SaveChartImage
@@ -69,7 +72,7 @@ Partial Public Class Frm1_Main
         Else
             'the pdf object reads the current graph back from a saved image file
             BuildGraphAxis(MyReport, divernbr, graphPageNbr)
-            pageNbr = pageNbr + 1
+            pageNbr = bsk + 1 : bsk = pageNbr
             ImageFP(0) = UC_Dive(divernbr).SaveChartImage
             LoadReportGraph(MyReport, divernbr, ImageFP(0))
 
@@ -91,16 +94,16 @@ Partial Public Class Frm1_Main
                 ' The dive number only advances after WritePDF succeeds, and the report already
                 ' shows the number from before the increment. An empty box becomes 1 and then 2,
                 ' "7" becomes 8, and non-numeric text resets to 1 without changing ReportDiveNbr.
-                If UC_Report0.TextBoxDiveNbr.Text = "" Then
-                    UC_Report0.TextBoxDiveNbr.Text = 1
+                If UC_Report0.TextBox3.Text = "" Then
+                    UC_Report0.TextBox3.Text = 1
                 End If
                 Try
-                    Dim TempNb As Integer = Integer.Parse(UC_Report0.TextBoxDiveNbr.Text)
+                    Dim TempNb As Integer = Integer.Parse(UC_Report0.TextBox3.Text)
                     TempNb = TempNb + 1
-                    UC_Report0.TextBoxDiveNbr.Text = TempNb
+                    UC_Report0.TextBox3.Text = TempNb
                     ReportDiveNbr = TempNb
                 Catch ex As Exception
-                    UC_Report0.TextBoxDiveNbr.Text = 1
+                    UC_Report0.TextBox3.Text = 1
                 End Try
 
                 ' Saving happens after the increment, so the stored dive number is the one for the
@@ -143,23 +146,23 @@ Partial Public Class Frm1_Main
         With MyReport
             Dim Des As Integer = 50
 
-            If UC_Report1.LabelFilepath.Text <> ProgramData.cBlank Then
+            If UC_Report1.CompanyLogo.Text <> ProgramData.cBlank Then
                 ' The logo is scaled to the height Des while keeping its aspect ratio. A 400x200
                 ' image gives 50*400/200 = 100. This needs PictureBoxLogo to already hold an image
                 ' whenever a path is set.
-                Dim fwidth As Integer = CInt(CDbl(Des * UC_Report1.PictureBoxLogo.Image.Width) / CDbl(UC_Report1.PictureBoxLogo.Image.Height))
+                Dim fwidth As Integer = CInt(CDbl(Des * UC_Report1.PictureBoxCompany.Image.Width) / CDbl(UC_Report1.PictureBoxCompany.Image.Height))
 
                 ' DrawImg refers to the image by the key registered here, not by its path.
-                .colImages.Add(ProgramData.cFileCoBrand, UC_Report1.LabelFilepath.Text)
+                .colImages.Add(ProgramData.cFileCoBrand, UC_Report1.CompanyLogo.Text)
                 .DrawImg(1, ProgramData.cFileCoBrand, 50, 730, fwidth, 30, False)
 
                 ' Only the picture box refresh is inside this Try; the logo has already been
                 ' placed in the PDF above.
                 Try
-                    Dim fs As New FileStream(UC_Report1.LabelFilepath.Text, FileMode.Open, FileAccess.Read)
+                    Dim fs As New FileStream(UC_Report1.CompanyLogo.Text, FileMode.Open, FileAccess.Read)
 
-                    UC_Report1.PictureBoxLogo.Image = System.Drawing.Image.FromStream(fs)
-                    fwidth = CInt(CDbl(Des * UC_Report1.PictureBoxLogo.Image.Width) / CDbl(UC_Report1.PictureBoxLogo.Image.Height))
+                    UC_Report1.PictureBoxCompany.Image = System.Drawing.Image.FromStream(fs)
+                    fwidth = CInt(CDbl(Des * UC_Report1.PictureBoxCompany.Image.Width) / CDbl(UC_Report1.PictureBoxCompany.Image.Height))
                     ' A 600x100 logo gives 300 and is capped to 150, so the picture box image is
                     ' squeezed to 150x50.
                     If fwidth > 150 Then
@@ -169,11 +172,11 @@ Partial Public Class Frm1_Main
                     Dim resized As System.Drawing.Size = New System.Drawing.Size(fwidth, Des)
                     ' Copying into a new Bitmap detaches the picture from the stream, so closing
                     ' fs below leaves the picture box with a usable image.
-                    Dim cropped As Image = New Bitmap(UC_Report1.PictureBoxLogo.Image, resized)
+                    Dim cropped As Image = New Bitmap(UC_Report1.PictureBoxCompany.Image, resized)
 
-                    UC_Report1.PictureBoxLogo.Image = cropped
+                    UC_Report1.PictureBoxCompany.Image = cropped
                     fs.Close()
-                    If UC_Report1.LabelFilepath.Text <> ProgramData.cBlank Then
+                    If UC_Report1.CompanyLogo.Text <> ProgramData.cBlank Then
                         UC_Report1.ButtonDeleteLogo.Visible = True
                     End If
                 Catch ex As Exception
@@ -229,24 +232,24 @@ Partial Public Class Frm1_Main
     '*******************************************************************************************
     Private Sub LoadEventReport(ByVal MyReport As PdfWriter, ByVal divernbr As Byte)
         With MyReport
-            .ShowingText(1, 50, 645, UC_Report0.LabelDiveTitle.Text, PdfWriter.pdfStandardFonts.Helvetica_Bold, 12, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 50, 645, UC_Report0.GroupBox7.Text, PdfWriter.pdfStandardFonts.Helvetica_Bold, 12, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
             'labels
-            .ShowingText(1, 50, 630, UC_Report0.LabelDiveDate.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 50, 615, UC_Report0.LabelDiveSite.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 50, 630, UC_Report0.Label1.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 50, 615, UC_Report0.Label8.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
             ' The dive number row has text only in the left column, so the right column has just
             ' two underlines.
-            .ShowingText(1, 50, 600, UC_Report0.LabelDiveNbr.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 290, 630, UC_Report0.LabelDiveStart.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 290, 615, UC_Report0.LabelDiveEnd.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 50, 600, UC_Report0.Label54.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 290, 630, UC_Report0.Label55.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 290, 615, UC_Report0.Label65.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
             'values
-            .ShowingText(1, 135, 630, UC_Report0.TextBoxDiveDate.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 135, 615, UC_Report0.TextBoxDiveSite.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 135, 630, UC_Report0.Label82.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 135, 615, UC_Report0.TextBox2.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
             ' The value printed here is the one before GenericReport increments it.
-            .ShowingText(1, 135, 600, UC_Report0.TextBoxDiveNbr.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 360, 630, UC_Report0.TextBoxDiveStart.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 360, 615, UC_Report0.TextBoxDiveEnd.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 135, 600, UC_Report0.TextBox3.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 360, 630, UC_Report0.TextBox1.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 360, 615, UC_Report0.Label66.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
             'box it all up
             .LineHorizontal(1, 275, 627, 150, Color.Black, 1)
@@ -262,7 +265,7 @@ Partial Public Class Frm1_Main
     '*******************************************************************************************
     Private Sub LoadLocationReport(ByVal MyReport As PdfWriter, ByVal divernbr As Byte)
         With MyReport
-            .ShowingText(1, 50, 580, UC_Report0.LabelClientTitle.Text, PdfWriter.pdfStandardFonts.Helvetica_Bold, 12, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 50, 580, UC_Report0.GroupBox6.Text, PdfWriter.pdfStandardFonts.Helvetica_Bold, 12, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
             'labels
             .ShowingText(1, 50, 565, UC_Report1.LabelCompany.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)

@@ -7,12 +7,12 @@ Partial Public Class Frm1_Main
     ''' page) and returns the y coordinate where the dive table should start. Each diver block sits
     ''' 30 points below the previous one.
     ''' </summary>
-    Private Function DivePDFReport(ByVal PB As PdfWriter, ByVal ii As Byte) As Integer
+    Private Function SetupReportGraph(ByVal PB As PdfWriter, ByVal ii As Byte) As Integer
 
         ' Used as the result when UC_Dive is empty or every row fails.
         Dim yy As Integer = 425
         With PB
-            .ShowingText(1, 50, 500, UC_Report0.DiveCenterName.Text, PdfWriter.pdfStandardFonts.Helvetica_Bold, 12, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 50, 500, UC_Report1.TextBoxCompany.Text, PdfWriter.pdfStandardFonts.Helvetica_Bold, 12, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
             .ShowingText(1, 50, 485, UC_Report0.StrSupervisor, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
             .ShowingText(1, 50, 470, UC_Report0.StrAssistant, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
@@ -26,21 +26,21 @@ Partial Public Class Frm1_Main
                 ' drawn before the failure stays on the page, and yy keeps the last good value.
                 Try
                     ' The tender name goes 15 points below the diver line at 455 - jj * 30.
-                    .ShowingText(1, 110, 440 - jj * 30, UC_Report0.CurrentTeam.Divers(jj).TenderName.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-                    .ShowingText(1, 110, 455 - jj * 30, UC_Report0.CurrentTeam.Divers(jj).DiverName.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+                    .ShowingText(1, 110, 440 - jj * 30, UC_Report0.CurrentTeam.Divers(jj).Cb_Tender.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+                    .ShowingText(1, 110, 455 - jj * 30, UC_Report0.CurrentTeam.Divers(jj).Cb_Diver.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
                     ' Start, cylinder and end pressures each get the team's pressure unit
                     ' appended. They are placed in the columns 285..340, 385..440 and 490..550.
-                    Dim txt As String = UC_Report0.CurrentTeam.Divers(jj).StartPressure.Text & LngMsg.PressureSeparator & UC_Report0.CurrentTeam.PressureUnit
-                    Dim x As Integer = Ts_AutoShiftString(txt, 285, 340, 7, False)
+                    Dim txt As String = UC_Report0.CurrentTeam.Divers(jj).TB_Bank1.Text & LngMsg.PressureSeparator & UC_Report0.CurrentTeam.PressureUnit
+                    Dim x As Integer = GetFontHCenter(txt, 285, 340, 7, False)
                     .ShowingText(1, x, 455 - jj * 30, txt, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
-                    txt = UC_Report0.CurrentTeam.Divers(jj).CylinderPressure.Text & LngMsg.PressureSeparator & UC_Report0.CurrentTeam.PressureUnit
-                    x = Ts_AutoShiftString(txt, 385, 440, 7, False)
+                    txt = UC_Report0.CurrentTeam.Divers(jj).TB_Bank2.Text & LngMsg.PressureSeparator & UC_Report0.CurrentTeam.PressureUnit
+                    x = GetFontHCenter(txt, 385, 440, 7, False)
                     .ShowingText(1, x, 455 - jj * 30, txt, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
-                    txt = UC_Report0.CurrentTeam.Divers(jj).EndPressure.Text & LngMsg.PressureSeparator & UC_Report0.CurrentTeam.PressureUnit
-                    x = Ts_AutoShiftString(txt, 490, 550, 7, False)
+                    txt = UC_Report0.CurrentTeam.Divers(jj).TB_Bailout.Text & LngMsg.PressureSeparator & UC_Report0.CurrentTeam.PressureUnit
+                    x = GetFontHCenter(txt, 490, 550, 7, False)
                     .ShowingText(1, x, 455 - jj * 30, txt, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
                     .ShowingText(1, 50, 455 - jj * 30, UC_Report0.StrDiver & (jj + 1).ToString, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
@@ -78,7 +78,7 @@ Partial Public Class Frm1_Main
     ''' CurrentTeam.Divers, because nothing here checks it. Labels go at x = 50 and values in the
     ''' column near 190, with rows 15 points apart from jy - 15 down to jy - 270.
     ''' </summary>
-    Private Sub DiveTableInPDFReport(ByVal PB As PdfWriter, ByVal ii As Byte, ByVal yy As Integer)
+    Private Sub BuildGraphAxis(ByVal PB As PdfWriter, ByVal ii As Byte, ByVal yy As Integer)
         Dim jy As Integer = yy
 
         With PB
@@ -109,25 +109,25 @@ Partial Public Class Frm1_Main
             ' slot it prints, so no value carries over between blocks. Slot 3 is only printed by
             ' the repetitive block.
             Dim str() As String = {LngMsg.Blank, LngMsg.Blank, LngMsg.Blank, LngMsg.Blank}
-            .ShowingText(jul, 190, jy - 15, UC_Report0.CurrentTeam.Divers(ii).DiveTitle.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(jul, 190, jy - 15, UC_Report0.CurrentTeam.Divers(ii).Lb_Diver.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
             ' Every value in this table is positioned by Ts_AutoShiftString within the 180..240
             ' column. The header uses its own column bounds instead.
-            Dim x As Integer = Ts_AutoShiftString(UC_Dive(ii).Ts_StrDiveStarted, 190 - 10, 190 + 50, 7, False)
+            Dim x As Integer = GetFontHCenter(UC_Dive(ii).Ts_StrDiveStarted, 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 30, UC_Dive(ii).Ts_StrDiveStarted, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            x = Ts_AutoShiftString(UC_Dive(ii).Ts_StrArrivedBottom, 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(UC_Dive(ii).Ts_StrArrivedBottom, 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 45, UC_Dive(ii).Ts_StrArrivedBottom, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            x = Ts_AutoShiftString(UC_Dive(ii).DiveDepth.Text & LngMsg.UnitSeparator & StrZSL, 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(UC_Dive(ii).DiveDepth.Text & LngMsg.UnitSeparator & StrZSL, 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 60, UC_Dive(ii).DiveDepth.Text & LngMsg.UnitSeparator & StrZSL, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            x = Ts_AutoShiftString(UC_Dive(ii).Ts_StrAscentStarted, 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(UC_Dive(ii).Ts_StrAscentStarted, 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 75, UC_Dive(ii).Ts_StrAscentStarted, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            x = Ts_AutoShiftString(UC_Dive(ii).Ts_StrArrivedSurface, 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(UC_Dive(ii).Ts_StrArrivedSurface, 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 90, UC_Dive(ii).Ts_StrArrivedSurface, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
             ' Lblviolation.Text
-            x = Ts_AutoShiftString(UC_Dive(ii).Lblviolation.Text, 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(UC_Dive(ii).Lblviolation.Text, 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 105, UC_Dive(ii).Lblviolation.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
             ' The dive time is formatted with the localized TimeFormat, so its width depends on
             ' the language strings.
-            x = Ts_AutoShiftString(UC_Dive(ii).Data_DiveTime.ToString(LngMsg.TimeFormat), 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(UC_Dive(ii).Data_DiveTime.ToString(LngMsg.TimeFormat), 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 120, UC_Dive(ii).Data_DiveTime.ToString(LngMsg.TimeFormat), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
             ' Non-nitrox dives show NoText and EmptyValue placeholders, which keeps every row
@@ -141,11 +141,11 @@ Partial Public Class Frm1_Main
                 str(1) = LngMsg.EmptyValue
                 str(2) = LngMsg.EmptyValue
             End If
-            x = Ts_AutoShiftString(str(0), 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(str(0), 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 135, str(0), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            x = Ts_AutoShiftString(str(1), 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(str(1), 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 150, str(1), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            x = Ts_AutoShiftString(str(2), 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(str(2), 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 165, str(2), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
             If UC_Dive(ii).DiveOptions.RepetitiveDive Then
@@ -162,21 +162,21 @@ Partial Public Class Frm1_Main
                 str(3) = LngMsg.EmptyValue
             End If
 
-            x = Ts_AutoShiftString(str(0), 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(str(0), 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 180, str(0), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            x = Ts_AutoShiftString(str(1), 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(str(1), 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 195, str(1), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            x = Ts_AutoShiftString(str(2), 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(str(2), 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 210, str(2), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            x = Ts_AutoShiftString(str(3), 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(str(3), 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 225, str(3), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
-            x = Ts_AutoShiftString(UC_Dive(ii).DecoTime.Text, 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(UC_Dive(ii).DecoTime.Text, 190 - 10, 190 + 50, 7, False)
             ' The deco time is drawn at size 8, while every other value is drawn at size 10.
             .ShowingText(jul, x, jy - 240, UC_Dive(ii).DecoTime.Text, PdfWriter.pdfStandardFonts.Times_Roman, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            x = Ts_AutoShiftString(UC_Dive(ii).OxygenTime.Text, 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(UC_Dive(ii).OxygenTime.Text, 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 255, UC_Dive(ii).OxygenTime.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            x = Ts_AutoShiftString(UC_Dive(ii).DeepestDepth.Text, 190 - 10, 190 + 50, 7, False)
+            x = GetFontHCenter(UC_Dive(ii).DeepestDepth.Text, 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 270, UC_Dive(ii).DeepestDepth.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
             ' Draws 17 rules, one under each value row from jy - 30 to jy - 270, each 3 points

@@ -7,7 +7,7 @@ Partial Public Class Frm1_Main
     Private LDSF, LDS6, LDSI, LDSJ, LDS7, LDS8, LDSH As String
     Private ExtStr0 As String
 
-    Private Sub PDF_Main(ByVal p As PdfWriter, ByVal v As Integer)
+    Private Sub BuildGraphAxis(ByVal p As PdfWriter, ByVal v As Integer)
         Dim i, AddLinesY, Art, AST As Integer, s(3) As String
         Dim i0, i1 As Integer
 
@@ -62,82 +62,82 @@ Partial Public Class Frm1_Main
                 For AST = 0 To 3 : s(AST) = StrEmpty : Next
 
                 'Specific
-                p.ShowingText(Zaselez, AddLinesY, vBuf - 15, UC_Report0.CurrentTeam.Divers(i).DiverName.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                p.ShowingText(Zaselez, AddLinesY, vBuf - 15, UC_Report0.CurrentTeam.Divers(i).Cb_Diver.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
                 ' Each cell's x comes from ART0 within the column span AddLinesY - 10 to AddLinesY
                 ' + 50. Each field's y steps 15 lower, matching the label rows.
-                Art = ART0(UC_Dive(i).Ts_StrDiveStarted, AddLinesY - 10, AddLinesY + 50, 7, False)
+                Art = GetFontHCenter(UC_Dive(i).Ts_StrDiveStarted, AddLinesY - 10, AddLinesY + 50, 7, False)
                 p.ShowingText(Zaselez, Art, vBuf - 30, UC_Dive(i).Ts_StrDiveStarted, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(UC_Dive(i).Ts_StrArrivedBottom, AddLinesY - 10, AddLinesY + 50, 7, False)
+                Art = GetFontHCenter(UC_Dive(i).Ts_StrArrivedBottom, AddLinesY - 10, AddLinesY + 50, 7, False)
                 p.ShowingText(Zaselez, Art, vBuf - 45, UC_Dive(i).Ts_StrArrivedBottom, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(UC_Dive(i).ExSpeedB.Text & StrUnitClim & StrUnitSpeed, AddLinesY - 10, AddLinesY + 50, 7, False)
-                p.ShowingText(Zaselez, Art, vBuf - 60, UC_Dive(i).ExSpeedB.Text & StrUnitClim & StrUnitSpeed, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                Art = GetFontHCenter(UC_Dive(i).DiveDepth.Text & StrUnitClim & StrUnitSpeed, AddLinesY - 10, AddLinesY + 50, 7, False)
+                p.ShowingText(Zaselez, Art, vBuf - 60, UC_Dive(i).DiveDepth.Text & StrUnitClim & StrUnitSpeed, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(UC_Dive(i).Ts_StrAscentStarted, AddLinesY - 10, AddLinesY + 50, 7, False)
+                Art = GetFontHCenter(UC_Dive(i).Ts_StrAscentStarted, AddLinesY - 10, AddLinesY + 50, 7, False)
                 p.ShowingText(Zaselez, Art, vBuf - 75, UC_Dive(i).Ts_StrAscentStarted, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(UC_Dive(i).Ts_StrArrivedSurface, AddLinesY - 10, AddLinesY + 50, 7, False)
+                Art = GetFontHCenter(UC_Dive(i).Ts_StrArrivedSurface, AddLinesY - 10, AddLinesY + 50, 7, False)
                 p.ShowingText(Zaselez, Art, vBuf - 90, UC_Dive(i).Ts_StrArrivedSurface, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(UC_Dive(i).WB.Text, AddLinesY - 10, AddLinesY + 50, 7, False)
-                p.ShowingText(Zaselez, Art, vBuf - 105, UC_Dive(i).WB.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                Art = GetFontHCenter(UC_Dive(i).Lblviolation.Text, AddLinesY - 10, AddLinesY + 50, 7, False)
+                p.ShowingText(Zaselez, Art, vBuf - 105, UC_Dive(i).Lblviolation.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(UC_Dive(i).Data_DiveTime.ToString(DiveTimeFormat), AddLinesY - 10, AddLinesY + 50, 7, False)
+                Art = GetFontHCenter(UC_Dive(i).Data_DiveTime.ToString(DiveTimeFormat), AddLinesY - 10, AddLinesY + 50, 7, False)
                 p.ShowingText(Zaselez, Art, vBuf - 120, UC_Dive(i).Data_DiveTime.ToString(DiveTimeFormat), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                If UC_Dive(i).Data_DiveTec.NitroxDive Then
+                If UC_Dive(i).DiveOptions.NitroxDive Then
                     s(0) = StrYes
-                    s(1) = UC_Dive(i).Data_DiveTec.NitroxPct.Text & StrUnitPct
-                    s(2) = UC_Dive(i).NitroxOptPO2.Text & StrUnitClim & StrUnitSpeed
+                    s(1) = UC_Dive(i).DiveOptions.OxygenPercent.Text & StrUnitPct
+                    s(2) = UC_Dive(i).NitroxDepth.Text & StrUnitClim & StrUnitSpeed
                 Else
                     s(0) = StrNo
                     s(1) = StrEmpty
                     s(2) = StrEmpty
                 End If
-                Art = ART0(s(0), AddLinesY - 10, AddLinesY + 50, 7, False)
+                Art = GetFontHCenter(s(0), AddLinesY - 10, AddLinesY + 50, 7, False)
                 p.ShowingText(Zaselez, Art, vBuf - 135, s(0), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(s(1), AddLinesY - 10, AddLinesY + 50, 7, False)
+                Art = GetFontHCenter(s(1), AddLinesY - 10, AddLinesY + 50, 7, False)
                 p.ShowingText(Zaselez, Art, vBuf - 150, s(1), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(s(2), AddLinesY - 10, AddLinesY + 50, 7, False)
+                Art = GetFontHCenter(s(2), AddLinesY - 10, AddLinesY + 50, 7, False)
                 p.ShowingText(Zaselez, Art, vBuf - 165, s(2), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                If UC_Dive(i).Data_DiveTec.RepetitiveDive Then
+                If UC_Dive(i).DiveOptions.RepetitiveDive Then
                     s(0) = StrYes
-                    s(1) = UC_Dive(i).Data_DiveTec.RepetitiveNumber.Value.ToString
+                    s(1) = UC_Dive(i).DiveOptions.SurfaceInterval.Value.ToString
                     ' A repetitive dive needs a selected surface item. If none is selected,
                     ' ToString throws and the rest of this diver's cells are skipped.
-                    s(2) = UC_Dive(i).Data_DiveTec.RepetitiveOnSurface.SelectedItem.ToString
-                    s(3) = UC_Dive(i).SurfacePause.Text
+                    s(2) = UC_Dive(i).DiveOptions.RepetitiveGroup.SelectedItem.ToString
+                    s(3) = UC_Dive(i).ResidualTime.Text
                 Else
                     s(0) = StrNo
                     s(1) = StrEmpty
                     s(2) = StrEmpty
                     s(3) = StrEmpty
                 End If
-                Art = ART0(s(0), AddLinesY - 10, AddLinesY + 50, 7, False)
+                Art = GetFontHCenter(s(0), AddLinesY - 10, AddLinesY + 50, 7, False)
                 p.ShowingText(Zaselez, Art, vBuf - 180, s(0), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(s(1), AddLinesY - 10, AddLinesY + 50, 7, False)
+                Art = GetFontHCenter(s(1), AddLinesY - 10, AddLinesY + 50, 7, False)
                 p.ShowingText(Zaselez, Art, vBuf - 195, s(1), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(s(2), AddLinesY - 10, AddLinesY + 50, 7, False)
+                Art = GetFontHCenter(s(2), AddLinesY - 10, AddLinesY + 50, 7, False)
                 p.ShowingText(Zaselez, Art, vBuf - 210, s(2), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(s(3), AddLinesY - 10, AddLinesY + 50, 7, False)
+                Art = GetFontHCenter(s(3), AddLinesY - 10, AddLinesY + 50, 7, False)
                 p.ShowingText(Zaselez, Art, vBuf - 225, s(3), PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(UC_Dive(i).ExToBreathingMix.Text, AddLinesY - 10, AddLinesY + 50, 7, False)
+                Art = GetFontHCenter(UC_Dive(i).DecoTime.Text, AddLinesY - 10, AddLinesY + 50, 7, False)
                 ' This value prints at size 8, the only cell smaller than 10.
-                p.ShowingText(Zaselez, Art, vBuf - 240, UC_Dive(i).ExToBreathingMix.Text, PdfWriter.pdfStandardFonts.Times_Roman, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                p.ShowingText(Zaselez, Art, vBuf - 240, UC_Dive(i).DecoTime.Text, PdfWriter.pdfStandardFonts.Times_Roman, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(UC_Dive(i).ExO3PO.Text, AddLinesY - 10, AddLinesY + 50, 7, False)
-                p.ShowingText(Zaselez, Art, vBuf - 255, UC_Dive(i).ExO3PO.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                Art = GetFontHCenter(UC_Dive(i).OxygenTime.Text, AddLinesY - 10, AddLinesY + 50, 7, False)
+                p.ShowingText(Zaselez, Art, vBuf - 255, UC_Dive(i).OxygenTime.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
-                Art = ART0(UC_Dive(i).ExDiveTasks.Text, AddLinesY - 10, AddLinesY + 50, 7, False)
-                p.ShowingText(Zaselez, Art, vBuf - 270, UC_Dive(i).ExDiveTasks.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                Art = GetFontHCenter(UC_Dive(i).DeepestDepth.Text, AddLinesY - 10, AddLinesY + 50, 7, False)
+                p.ShowingText(Zaselez, Art, vBuf - 270, UC_Dive(i).DeepestDepth.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
 
                 ' A new block gets its own label column at x 50.
@@ -191,7 +191,7 @@ Partial Public Class Frm1_Main
     ''' Signature footer, always on page 1. The supervisor goes at x 50 and TheFirstStr0 at x 400,
     ''' each with a 150-wide line at y 45, above the text at y 35.
     ''' </summary>
-    Private Sub PDF_Head(ByVal p As PdfWriter, ByVal v As Byte)
+    Private Sub LoadDisclaimers(ByVal p As PdfWriter, ByVal v As Byte)
         With p
             'Specific
             .ShowingText(1, 50, 35, UC_Report0.StrSupervisor, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
@@ -202,7 +202,7 @@ Partial Public Class Frm1_Main
         End With
     End Sub
 
-    Private Sub PDF_Image(ByVal p As PdfWriter, ByVal v As Byte, ByVal ImageURI As String)
+    Private Sub LoadReportGraph(ByVal p As PdfWriter, ByVal v As Byte, ByVal ImageURI As String)
         ' Any failure drops both the image and its title without notice.
         Try
             With p
@@ -211,8 +211,8 @@ Partial Public Class Frm1_Main
                 p.colImages.Add(LDSHc & (v * 2 + 2).ToString, ImageURI)
                 ' Zaselez is set by PDF_Main, so that must run first to choose the page. The image
                 ' starts at y 525 with height 200, and 525 + 200 = 725 is the y of the title.
-                .DrawImg(Zaselez, LDSHc & (v * 2 + 2).ToString, 50, 525, 500, 200, False)
-                .ShowingText(Zaselez, 50, 725, StrTitle1, PdfWriter.pdfStandardFonts.Helvetica_Bold, 12, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                .DrawImg(pageNbr, LDSHc & (v * 2 + 2).ToString, 50, 525, 500, 200, False)
+                .ShowingText(pageNbr, 50, 725, StrTitle1, PdfWriter.pdfStandardFonts.Helvetica_Bold, 12, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
             End With
         Catch ex As Exception
 

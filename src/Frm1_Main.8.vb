@@ -26,7 +26,7 @@ Partial Public Class Frm1_Main
     ''' </summary>
     Private bss, bsv, bsw As String
 
-  Private Sub DrawDiveTable(ByVal writer As PdfWriter, ByVal nome As Byte)
+  Private Sub LoadReportTable(ByVal writer As PdfWriter, ByVal nome As Byte)
 
     Dim colWidth As Integer = 0
     Dim txt As String
@@ -59,23 +59,23 @@ Partial Public Class Frm1_Main
 
       Try
         txt = UC_Dive(nome).t.Columns(0).HeaderText
-        textX = A(txt, 70, colWidth + 70, 7, True)
+        textX = GetFontHCenter(txt, 70, colWidth + 70, 7, True)
         .ShowingText(bsk, textX, 485, txt, PdfWriter.pdfStandardFonts.Times_Bold, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
         .LineHorizontal(bsk, colWidth + 70, 482, colWidth, Color.Black)
         txt = UC_Dive(nome).t.Columns(1).HeaderText
-        textX = A(txt, colWidth + 100, colWidth + 160, 7, True)
+        textX = GetFontHCenter(txt, colWidth + 100, colWidth + 160, 7, True)
         .ShowingText(bsk, textX, 485, txt, PdfWriter.pdfStandardFonts.Times_Bold, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
         .LineHorizontal(bsk, colWidth + 160, 482, 60, Color.Black)
         txt = UC_Dive(nome).t.Columns(2).HeaderText
-        textX = A(txt, colWidth + 180, colWidth + 240, 7, True)
+        textX = GetFontHCenter(txt, colWidth + 180, colWidth + 240, 7, True)
         .ShowingText(bsk, textX, 485, txt, PdfWriter.pdfStandardFonts.Times_Bold, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
         .LineHorizontal(bsk, colWidth + 240, 482, 60, Color.Black)
         txt = UC_Dive(nome).t.Columns(3).HeaderText
-        textX = A(txt, colWidth + 260, colWidth + 320, 7, True)
+        textX = GetFontHCenter(txt, colWidth + 260, colWidth + 320, 7, True)
         .ShowingText(bsk, textX, 485, txt, PdfWriter.pdfStandardFonts.Times_Bold, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
         .LineHorizontal(bsk, colWidth + 320, 482, 60, Color.Black)
         txt = UC_Dive(nome).t.Columns(4).HeaderText
-        textX = A(txt, colWidth + 340, colWidth + 400, 7, True)
+        textX = GetFontHCenter(txt, colWidth + 340, colWidth + 400, 7, True)
         .ShowingText(bsk, textX, 485, txt, PdfWriter.pdfStandardFonts.Times_Bold, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
         .LineHorizontal(bsk, colWidth + 400, 482, 60, Color.Black)
 
@@ -86,7 +86,7 @@ Partial Public Class Frm1_Main
             txt = Stringhe(46)
           End Try
 
-          textX = A(txt, 70, 70 + colWidth, 7, False)
+          textX = GetFontHCenter(txt, 70, 70 + colWidth, 7, False)
           .ShowingText(bsk, textX, rowY, txt, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
           .LineHorizontal(bsk, colWidth + 70, rowY - 3, colWidth, Color.Black)
 
@@ -271,7 +271,7 @@ Partial Public Class Frm1_Main
 
   End Sub
 
-  Private Sub DrawDataCharts(ByVal writer As PdfWriter)
+  Private Sub LoadReportSummary(ByVal writer As PdfWriter)
 
     Try
       With writer
@@ -349,7 +349,7 @@ Partial Public Class Frm1_Main
 
   End Sub
 
-  Private Sub DrawPageHeaders(ByVal writer As PdfWriter)
+  Private Sub DrawFooters(ByVal writer As PdfWriter)
 
     With writer
       For i = 1 To bsk

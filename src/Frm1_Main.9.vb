@@ -14,6 +14,7 @@ Partial Public Class Frm1_Main
         ' REP is passed to SaveVerticalProfilActigraphMermaid, which adds the profile before the
         ' footer is drawn.
         Dim REP As New PdfWriter
+        ReportsFolder = FrmStartingConfig.FolderAllProjects & ajd.alo.kV() & FrmStartingConfig.strProjectName
         With REP
             .CommentFile = True
             .pdfCreator = AppText.Str.PdfCreator()
@@ -32,13 +33,13 @@ Partial Public Class Frm1_Main
                 ' The key given here is the one the DrawImg calls pass to place this image.
                 .colImages.Add(AppText.Str.UserLogoKey(), folderimage & AppText.Str.UserLogoFile()) ' user logo
             Else
-                .colImages.Add(AppText.Str.UserLogoKey(), UC_Report1.TxtUserLogoPath.Text) ' user logo
+                .colImages.Add(AppText.Str.UserLogoKey(), UC_Report1.TextBox2.Text) ' user logo
             End If
             If UC_Report1.seascapecustomlogo(1) = False Then
                 My.Resources.MermaidLogo.Save(folderimage & AppText.Str.MermaidLogoFile())
                 .colImages.Add(AppText.Str.MermaidLogoKey(), folderimage & AppText.Str.MermaidLogoFile())  ' mermaid logo
             Else
-                .colImages.Add(AppText.Str.MermaidLogoKey(), UC_Report1.TxtMermaidLogoPath.Text)  ' mermaid logo
+                .colImages.Add(AppText.Str.MermaidLogoKey(), UC_Report1.TextBox1.Text)  ' mermaid logo
             End If
             My.Resources.SeascapeMermaidBanner.Save(folderimage & AppText.Str.BannerFile())
             .colImages.Add(AppText.Str.BannerKey(), folderimage & AppText.Str.BannerFile()) ' mermaid and seascape logo
@@ -83,18 +84,18 @@ Partial Public Class Frm1_Main
             ' Width 2 and length 500 give the full-width separator from 50 to 550, just under the
             ' last row at 602.
             .LineHorizontal(1, 550, 597, 500, Color.Black, 2)
-            .ShowingText(1, 100, 650, UC_Report0.TxtInfoA1.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 100, 635, UC_Report0.TxtDiveNbr.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 100, 620, UC_Report0.TxtInfoA3.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 100, 605, UC_Report0.TxtInfoA4.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 265, 650, UC_Report0.TxtInfoB1.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 265, 635, UC_Report0.TxtInfoB2.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 265, 620, UC_Report0.TxtInfoB3.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 265, 605, UC_Report0.TxtInfoB4.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 450, 650, UC_Report0.TxtInfoC1.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 450, 635, UC_Report0.TxtInfoC2.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 450, 620, UC_Report0.TxtInfoC3.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 510, 605, UC_Report0.TxtInfoC4.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 100, 650, UC_Report0.TextBox179.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 100, 635, UC_Report0.TextBox180.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 100, 620, UC_Report0.TextBox181.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 100, 605, UC_Report0.TextBox182.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 265, 650, UC_Report0.TextBox183.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 265, 635, UC_Report0.TextBox184.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 265, 620, UC_Report0.Label179.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 265, 605, UC_Report0.TextBox185.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 450, 650, UC_Report0.TextBox205.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 450, 635, UC_Report0.TextBox206.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 450, 620, UC_Report0.TextBox207.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 510, 605, UC_Report0.TextBox208.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
             ' One checkbox image is saved once and reused for every box on the page. It is deleted
             ' with the other temporary images.
             My.Resources.CheckBoxImage.Save(folderimage & AppText.Str.CheckBoxFile())
@@ -179,45 +180,45 @@ Partial Public Class Frm1_Main
             .LineHorizontal(1, 550, 437, 50, Color.Black, 1)
             ' Separator under the settings row, 50 to 550.
             .LineHorizontal(1, 550, 432, 500, Color.Black, 2)
-            .ShowingText(1, 100, 565, UC_Report0.TxtAlarm1A.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 100, 550, UC_Report0.TxtAlarm2A.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 100, 535, UC_Report0.TxtAlarm3A.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 230, 565, UC_Report0.TxtAlarm1B.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 230, 550, UC_Report0.TxtAlarm2B.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 230, 535, UC_Report0.TxtAlarm3B.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 320, 565, UC_Report0.TxtAlarm1C.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 320, 550, UC_Report0.TxtAlarm2C.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 320, 535, UC_Report0.TxtAlarm3C.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 402, 565, UC_Report0.TxtAlarm1D.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 402, 550, UC_Report0.TxtAlarm2D.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 402, 535, UC_Report0.TxtAlarm3D.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 510, 565, UC_Report0.TxtAlarm1E.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 510, 550, UC_Report0.TxtAlarm2E.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 510, 535, UC_Report0.TxtAlarm3E.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 100, 565, UC_Report0.TextBox186.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 100, 550, UC_Report0.TextBox195.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 100, 535, UC_Report0.TextBox200.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 230, 565, UC_Report0.TextBox187.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 230, 550, UC_Report0.TextBox196.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 230, 535, UC_Report0.TextBox201.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 320, 565, UC_Report0.TextBox192.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 320, 550, UC_Report0.TextBox197.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 320, 535, UC_Report0.TextBox202.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 402, 565, UC_Report0.TextBox193.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 402, 550, UC_Report0.TextBox198.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 402, 535, UC_Report0.TextBox203.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 510, 565, UC_Report0.TextBox194.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 510, 550, UC_Report0.TextBox199.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 510, 535, UC_Report0.TextBox204.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
             ' A mark is drawn only for a checked option, at 3 right and 3 above the box corner.
             ' Box 145,507 takes the mark at 148,510. Moving a box means moving its mark by the
             ' same amount.
-            If UC_Report0.ChkOptionA1.Checked Then .ShowingText(1, 148, 510, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionA2.Checked Then .ShowingText(1, 148, 495, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionA3.Checked Then .ShowingText(1, 148, 480, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionA4.Checked Then .ShowingText(1, 148, 465, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionB1.Checked Then .ShowingText(1, 283, 510, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionB2.Checked Then .ShowingText(1, 283, 495, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionB3.Checked Then .ShowingText(1, 283, 480, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionB4.Checked Then .ShowingText(1, 283, 465, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionC1.Checked Then .ShowingText(1, 408, 510, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionC2.Checked Then .ShowingText(1, 408, 495, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionC3.Checked Then .ShowingText(1, 408, 480, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionC4.Checked Then .ShowingText(1, 408, 465, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionD1.Checked Then .ShowingText(1, 543, 510, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionD2.Checked Then .ShowingText(1, 543, 495, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionD3.Checked Then .ShowingText(1, 543, 480, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            If UC_Report0.ChkOptionD4.Checked Then .ShowingText(1, 543, 465, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox285.Checked Then .ShowingText(1, 148, 510, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox286.Checked Then .ShowingText(1, 148, 495, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox287.Checked Then .ShowingText(1, 148, 480, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox288.Checked Then .ShowingText(1, 148, 465, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox289.Checked Then .ShowingText(1, 283, 510, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox290.Checked Then .ShowingText(1, 283, 495, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox291.Checked Then .ShowingText(1, 283, 480, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox292.Checked Then .ShowingText(1, 283, 465, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox293.Checked Then .ShowingText(1, 408, 510, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox294.Checked Then .ShowingText(1, 408, 495, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox295.Checked Then .ShowingText(1, 408, 480, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox296.Checked Then .ShowingText(1, 408, 465, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox297.Checked Then .ShowingText(1, 543, 510, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox298.Checked Then .ShowingText(1, 543, 495, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox299.Checked Then .ShowingText(1, 543, 480, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            If UC_Report0.CheckBox300.Checked Then .ShowingText(1, 543, 465, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
             ' Values for the settings row, placed between each label and its rule.
-            .ShowingText(1, 110, 440, UC_Report0.TxtSetting1.Text, PdfWriter.pdfStandardFonts.Helvetica, 6, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 235, 440, UC_Report0.TxtSetting2.Text, PdfWriter.pdfStandardFonts.Helvetica, 6, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 380, 440, UC_Report0.TxtSetting3.Text, PdfWriter.pdfStandardFonts.Helvetica, 6, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            .ShowingText(1, 505, 440, UC_Report0.TxtSetting4.Text, PdfWriter.pdfStandardFonts.Helvetica, 6, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 110, 440, UC_Report0.TextBox188.Text, PdfWriter.pdfStandardFonts.Helvetica, 6, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 235, 440, UC_Report0.TextBox189.Text, PdfWriter.pdfStandardFonts.Helvetica, 6, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 380, 440, UC_Report0.TextBox190.Text, PdfWriter.pdfStandardFonts.Helvetica, 6, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 505, 440, UC_Report0.TextBox191.Text, PdfWriter.pdfStandardFonts.Helvetica, 6, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
             '---
             .ShowingText(1, 50, 415, AppText.Str.LblDecoParameters(), PdfWriter.pdfStandardFonts.Helvetica_Bold, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0) ' DECO PARAMETERS
             .ShowingText(1, 50, 400, AppText.Str.LblDeco1(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
@@ -285,15 +286,15 @@ Partial Public Class Frm1_Main
 
             .DrawImg(1, AppText.Str.CheckBoxKey(), 505, 313, 10, 10, False) ' CHECK BOX
 
-            If UC_Report0.ChkMode1.Checked Then .ShowingText(1, 243, 316, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)  ' check
+            If UC_Report0.CheckBox282.Checked Then .ShowingText(1, 243, 316, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)  ' check
 
-            If UC_Report0.ChkMode2.Checked Then .ShowingText(1, 383, 316, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)  ' check
-            If UC_Report0.ChkMode3.Checked Then .ShowingText(1, 508, 316, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)  ' check
+            If UC_Report0.CheckBox283.Checked Then .ShowingText(1, 383, 316, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)  ' check
+            If UC_Report0.CheckBox284.Checked Then .ShowingText(1, 508, 316, AppText.Str.CheckMark(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)  ' check
             ' txtg is the path of the chart image file. It is deleted after the PDF is written.
             txtg = UC_Dive(divernbr).SaveChartImage()
             ' ProfileImageFile1 to 3 are deleted below but not written in this method. They must
             ' exist by then, because DeleteFile throws on a missing file.
-            SaveVerticalProfilActigraphMermaid(REP, divernbr, txtg)
+            PrintDiveReport(REP, divernbr, txtg)
             .ShowingText(1, 50, 80, AppText.Str.LblFooter1(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
             .ShowingText(1, 50, 65, AppText.Str.LblFooter2(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
@@ -301,7 +302,7 @@ Partial Public Class Frm1_Main
             .ShowingText(1, 300, 65, AppText.Str.LblFooter4(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
             ' The footer repeats the same field shown at 210,605 in the info block.
-            .ShowingText(1, 130, 80, UC_Report0.TxtInfoB4.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
+            .ShowingText(1, 130, 80, UC_Report0.TextBox185.Text, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
 
             ' Two rules at 77 and 50 frame an empty area between 120 and 290 to write in. The pair
             ' at 550 frames 355 to 550.
@@ -317,21 +318,21 @@ Partial Public Class Frm1_Main
             ' error message. By then the PDF may already be written and the dive number already
             ' raised.
             Try
-                .WritePDF(ReportFolder & AppText.Str.ReportFilePrefix() & ReportDate)
+                .WritePDF(ReportsFolder & ProgramData.cFilePathSeparator & AppText.Str.ReportFilePrefix() & ReportDate)
                 ' A blank field becomes 1 and is then raised below, so the next report shows 2.
-                If UC_Report0.TxtDiveNbr.Text = AppText.Str.BlankValue() Then UC_Report0.TxtDiveNbr.Text = 1
+                If UC_Report0.TextBox180.Text = AppText.Str.BlankValue() Then UC_Report0.TextBox180.Text = 1
                 Try
                     ' A non-numeric value throws here and resets the field to 1, leaving
                     ' ReportDiveNbr unchanged. Integer.MaxValue also lands there, because tmp += 1
                     ' overflows. "41" becomes 42.
-                    Dim tmp As Integer = Integer.Parse(UC_Report0.TxtDiveNbr.Text)
+                    Dim tmp As Integer = Integer.Parse(UC_Report0.TextBox180.Text)
                     tmp += 1
-                    UC_Report0.TxtDiveNbr.Text = tmp
+                    UC_Report0.TextBox180.Text = tmp
                     ' ReportDiveNbr is updated only when parsing succeeds.
                     ReportDiveNbr = tmp
                 Catch ex As Exception
                     ' The fallback on a parse failure or an overflow.
-                    UC_Report0.TxtDiveNbr.Text = 1
+                    UC_Report0.TextBox180.Text = 1
                 End Try
                 SaveProjectInfo()
                 SaveUserInfo()
@@ -358,7 +359,7 @@ Partial Public Class Frm1_Main
                 Try
                     Dim oProcess As New Process()
                     ' Must be the same path passed to WritePDF, or a different file is opened.
-                    Dim oStartInfo As New ProcessStartInfo(ReportFolder & AppText.Str.ReportFilePrefix() & ReportDate)
+                    Dim oStartInfo As New ProcessStartInfo(ReportsFolder & ProgramData.cFilePathSeparator & AppText.Str.ReportFilePrefix() & ReportDate)
                     oProcess.StartInfo = oStartInfo
                     oProcess.Start()
                 Catch ex As Exception

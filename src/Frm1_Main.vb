@@ -109,6 +109,13 @@ Partial Public Class Frm1_Main
     Private Const DEVICE_MESSAGE As Integer = &H8002
     Private attensionlength As Byte
 
+    ''' <summary>
+    ''' The dive pages write their line of the system-config file with these: the line's tag and
+    ''' the field separator that InitSystemConfig reads it back by.
+    ''' </summary>
+    Public ReadOnly CharSepar As String = ajd.alo.g()
+    Public ReadOnly ChrSepar As String = ajd.alo.Eu()
+
     Dim splitformat As String = ajd.alo.lx()
     Dim separatorLine As String = ajd.alo.ec()
 #End Region
@@ -171,7 +178,13 @@ Partial Public Class Frm1_Main
 
     Friend WithEvents OpenFileDialogLogoFile As System.Windows.Forms.OpenFileDialog
 
-    Friend WithEvents GroupBoxHardware As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBoxHardware As New System.Windows.Forms.GroupBox
+    ' The options page shows this box where the secondary panel is hidden.
+    Friend ReadOnly Property GroupBoxVideoConfig As System.Windows.Forms.GroupBox
+        Get
+            Return GroupBoxHardware
+        End Get
+    End Property
 
     Friend WithEvents ButtonHideShowOption1 As System.Windows.Forms.Button
 
@@ -179,12 +192,50 @@ Partial Public Class Frm1_Main
     Friend WithEvents ButtonMinusDivers As System.Windows.Forms.Button
     Friend WithEvents ButtonPlusDivers As System.Windows.Forms.Button
     Friend WithEvents Label27 As System.Windows.Forms.Label
-    Friend WithEvents TimerQuarterSecond As System.Windows.Forms.Timer
+    Friend WithEvents TimerRefresh As System.Windows.Forms.Timer
 
     Friend WithEvents TimerSecond As System.Windows.Forms.Timer
     Friend WithEvents TimerMinute As System.Windows.Forms.Timer
-    Friend WithEvents MainPanel As System.Windows.Forms.Panel
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents PanelMain As System.Windows.Forms.Panel
+    Friend WithEvents ButtonHideShow As System.Windows.Forms.Button
+
+    ' The other names the code uses for the panel that holds the tabs, the quarter-second timer and
+    ' the button that shows the secondary panel again.
+    Friend ReadOnly Property MainPanel As System.Windows.Forms.Panel
+        Get
+            Return PanelMain
+        End Get
+    End Property
+    Friend ReadOnly Property Panel1 As System.Windows.Forms.Panel
+        Get
+            Return PanelMain
+        End Get
+    End Property
+    Friend ReadOnly Property TabController As System.Windows.Forms.Panel
+        Get
+            Return PanelMain
+        End Get
+    End Property
+    Friend ReadOnly Property TimerQuarterSecond As System.Windows.Forms.Timer
+        Get
+            Return TimerRefresh
+        End Get
+    End Property
+    Friend ReadOnly Property Button1 As System.Windows.Forms.Button
+        Get
+            Return ButtonHideShow
+        End Get
+    End Property
+    Friend ReadOnly Property pnl_VideoPreview As System.Windows.Forms.Button
+        Get
+            Return ButtonHideShow
+        End Get
+    End Property
+    Friend ReadOnly Property pa_PlayerControlDive As System.Windows.Forms.Button
+        Get
+            Return ButtonHideShow
+        End Get
+    End Property
 
 #End Region
 
@@ -210,10 +261,10 @@ Partial Public Class Frm1_Main
             FrmLoading.Refresh()
             ' The order below matters. Devices are opened and listed before the settings files are
             ' read, because the per-device defaults and the serial loop depend on deviceqty.
-            OpenDevices(MainPanel)
+            Module_Video.OpenDevices(MainPanel)
             GetDevices()
             FileManagement.ReadFiles()
-            InitGlobalParams()
+            INIT() 'InitGlobalParams
 
             'initializing language at this point
             InitSystemConfig()
@@ -253,7 +304,7 @@ Partial Public Class Frm1_Main
             FrmLoading.Close()
             FrmStartingConfig.Hide()
             UpdateRecordingLeft()
-            setLocalization()
+            Language() 'setLocalization
             FM_Log.AddLog(ajd.alo.MV())
             LogStringComment(ajd.alo.Mv(), ajd.alo.MV())
 

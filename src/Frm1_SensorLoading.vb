@@ -12,6 +12,14 @@ Public Class Frm1_SensorLoading
     ''' Read by B_Finish2, which copies entry i onto gas sensor i on the main form.
     ''' </summary>
     Public SDA_DataDisplay As New List(Of UC_GasPageDataDisplay)
+    ''' <summary>
+    ''' The gas page puts each entry of SDA_DataDisplay in this scrolling panel of the gas step.
+    ''' </summary>
+    Friend ReadOnly Property R_UserData As Panel
+        Get
+            Return Panel4
+        End Get
+    End Property
 
 #Region "Language Variables"
     ''' <summary>

@@ -19,7 +19,7 @@ Public Class Frm2_ClientProfile
         Try
             ' ButtonSave_Click writes this list back to the report. Adds and deletes in this
             ' dialog go through _ClientList.
-            _ClientList = BCD_Backend.GetBCD.UC_Report0.DiveClients
+            _ClientList = FrmMain.UC_Report0.DiveClients
             ListBoxProfilClient.Items.Clear()
             If (_ClientList.Count > 0) Then
                 For c = 0 To _ClientList.Count - 1
@@ -46,27 +46,27 @@ Public Class Frm2_ClientProfile
 
     Private Sub ButtonSave_Click(sender As Object, e As EventArgs) Handles ButtonSave.Click
         Try
-            BCD_Backend.GetBCD.UC_Report0.DiveClients = _ClientList
-            If BCD_Backend.GetBCD.UC_Report0.DiveClients.Count > 0 Then
+            FrmMain.UC_Report0.DiveClients = _ClientList
+            If FrmMain.UC_Report0.DiveClients.Count > 0 Then
                 ' The report's list box is cleared and refilled only when at least one client
                 ' exists.
-                BCD_Backend.GetBCD.UC_Report0.ClientListBox.Items.Clear()
-                For l = 0 To BCD_Backend.GetBCD.UC_Report0.DiveClients.Count - 1
-                    BCD_Backend.GetBCD.UC_Report0.ClientListBox.Items.Add(BCD_Backend.GetBCD.UC_Report0.DiveClients(l).clientprofile)
+                FrmMain.UC_Report0.cmbAnalyerList.Items.Clear()
+                For l = 0 To FrmMain.UC_Report0.DiveClients.Count - 1
+                    FrmMain.UC_Report0.cmbAnalyerList.Items.Add(FrmMain.UC_Report0.DiveClients(l).clientprofile)
                 Next
             End If
             If Not _currentclient Is Nothing Then
-                BCD_Backend.GetBCD.UC_Report0.CurrentClient = _currentclient
+                FrmMain.UC_Report0.CurrentClient = _currentclient
                 Try
                     ' The report's list box is matched by profile string. A failure here is
                     ' ignored so that SaveUserInfo still runs.
-                    BCD_Backend.GetBCD.UC_Report0.ClientListBox.SelectedItem = BCD_Backend.GetBCD.UC_Report0.CurrentClient.clientprofile
+                    FrmMain.UC_Report0.cmbAnalyerList.SelectedItem = FrmMain.UC_Report0.CurrentClient.clientprofile
                 Catch ex As Exception
                 End Try
             End If
             ' User settings are saved only if nothing above threw. The dialog closes in every
             ' case.
-            BCD_Backend.GetBCD.SaveUserInfo()
+            FrmMain.SaveUserInfo()
         Catch ex As Exception
         End Try
         Me.Close()
@@ -317,7 +317,7 @@ Public Class Frm2_ClientProfile
         TextBoxClientPhoneNumber.Click, TextBoxClientCountry.Click, TextBoxclientCity.Click, TextBoxClientAddress.Click, _
         TextBoxClientContactName.Click, TextBoxClientCompanyName.Click, TextBoxClientProfile.Click
         Try
-            If BCD_Backend.GetSettings.ShowVirtualKeyboard Then
+            If My.Settings.ShowVirtualKeyboard Then
                 VirtualKeyboard.ShowVirtualKeyboard()
             End If
         Catch ex As Exception

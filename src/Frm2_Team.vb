@@ -107,7 +107,7 @@ Public Class Frm2_Team
 
             For i = 0 To Divers.Count - 1
                 SavedSelected(((2 * i) + 2)) = Divers.Item(i).CB_Diver.SelectedItem
-                SavedSelected(((2 * i) + 3)) = Divers.Item(i).CB_Attender.SelectedItem
+                SavedSelected(((2 * i) + 3)) = Divers.Item(i).Cb_Tender.SelectedItem
             Next
 
         Catch ex As Exception
@@ -119,7 +119,7 @@ Public Class Frm2_Team
 
         For i = 0 To Divers.Count - 1
             Divers.Item(i).CB_Diver.Items.Clear()
-            Divers.Item(i).CB_Attender.Items.Clear()
+            Divers.Item(i).Cb_Tender.Items.Clear()
         Next
 
         For i = 0 To Members.Count - 1
@@ -127,7 +127,7 @@ Public Class Frm2_Team
             Cb_SupAssist.Items.Add(Members.Item(i))
             For j = 0 To Divers.Count - 1
                 Divers.Item(j).CB_Diver.Items.Add(Members.Item(i))
-                Divers.Item(j).CB_Attender.Items.Add(Members.Item(i))
+                Divers.Item(j).Cb_Tender.Items.Add(Members.Item(i))
             Next
         Next
 
@@ -152,8 +152,8 @@ Public Class Frm2_Team
                     End If
                 End If
                 If SavedSelected(((2 * i) + 3)) IsNot Nothing Then
-                    If Divers.Item(i).CB_Attender.Items.Contains(SavedSelected(((2 * i) + 3))) Then
-                        Divers.Item(i).CB_Attender.SelectedItem = SavedSelected(((2 * i) + 3))
+                    If Divers.Item(i).Cb_Tender.Items.Contains(SavedSelected(((2 * i) + 3))) Then
+                        Divers.Item(i).Cb_Tender.SelectedItem = SavedSelected(((2 * i) + 3))
                     End If
                 End If
             Next
@@ -166,29 +166,29 @@ Public Class Frm2_Team
 
     Private Sub SaveTeam(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Save.Click
         Try
-            UC_General.UC_Report0.Members = Me.Members
+            FrmMain.UC_Report0.Members = Me.Members
             If CB_Supervisor.SelectedItem IsNot Nothing Then
                 ' The strChoose placeholder is never stored; the team keeps its previous value for
                 ' that field.
                 If CB_Supervisor.SelectedItem <> My.Resources.WCF.strChoose Then
-                    UC_General.UC_Report0.CurrentTeam.Supervisor = CB_Supervisor.SelectedItem
+                    FrmMain.UC_Report0.CurrentTeam.Supervisor = CB_Supervisor.SelectedItem
                 End If
             End If
             If Cb_SupAssist.SelectedItem IsNot Nothing Then
                 If Cb_SupAssist.SelectedItem <> My.Resources.WCF.strChoose Then
-                    UC_General.UC_Report0.CurrentTeam.Assistant = Cb_SupAssist.SelectedItem
+                    FrmMain.UC_Report0.CurrentTeam.Assistant = Cb_SupAssist.SelectedItem
                 End If
             End If
 
             If Cb_PressureUnits.SelectedItem IsNot Nothing Then
                 If Cb_PressureUnits.SelectedItem <> My.Resources.WCF.strChoose Then
-                    UC_General.UC_Report0.CurrentTeam.PressureUnit = Cb_PressureUnits.SelectedItem
+                    FrmMain.UC_Report0.CurrentTeam.PressureUnit = Cb_PressureUnits.SelectedItem
                 End If
             End If
 
-            UC_General.UC_Report0.CurrentTeam.Divers = Me.Divers
+            FrmMain.UC_Report0.CurrentTeam.Divers = Me.Divers
 
-            UC_General.SaveUserInfo()
+            FrmMain.SaveUserInfo()
 
         Catch ex As Exception
 

@@ -40,4 +40,18 @@ Public Class Frm3_Comments
 
 
     End Sub
+
+    ''' <summary>
+    ''' The comment box, under the names the dive reports read it by.
+    ''' </summary>
+    Friend ReadOnly Property CommentsBox As TextBox
+        Get
+            Return TextBoxComment0
+        End Get
+    End Property
+    Friend ReadOnly Property a As TextBox
+        Get
+            Return TextBoxComment0
+        End Get
+    End Property
 End Class

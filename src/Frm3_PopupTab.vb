@@ -8,6 +8,13 @@ Public Class Frm3_PopupTab
 
     Dim VideoPopup As Boolean
 
+    ' The data page reaches the popup's chart under this name.
+    Friend ReadOnly Property Chart_Main As System.Windows.Forms.DataVisualization.Charting.Chart
+        Get
+            Return DataChart
+        End Get
+    End Property
+
     Public Sub New(_VideoPopup As Boolean)
         Me.DoubleBuffered = True
         ' Cet appel est requis par le concepteur.

@@ -542,4 +542,35 @@ Public Class Frm3_Timer
         e.Cancel = True
         Me.Hide()
     End Sub
+
+#Region "Names used for the main form, the settings and the stopwatch timer"
+    Private ReadOnly Property WindowMain As Frm1_Main
+        Get
+            Return My.Forms.Frm1_Main
+        End Get
+    End Property
+
+    Private ReadOnly Property MainSettings As My.MySettings
+        Get
+            Return My.Settings
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The video page starts the stopwatch timer under this name.
+    ''' </summary>
+    Friend ReadOnly Property Timer1 As Windows.Forms.Timer
+        Get
+            Return TimerSW
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Captioned by the video page; they have no place in this window's layout.
+    ''' </summary>
+    Friend GroupBoxFilter, GroupBoxCommun As New Windows.Forms.GroupBox
+    Friend MaskedTextBoxFilterInst As New Windows.Forms.MaskedTextBox
+    Friend ButtonCommComment As New Windows.Forms.Button
+#End Region
+
 End Class

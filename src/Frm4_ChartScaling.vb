@@ -235,4 +235,27 @@ Public Class Frm4_ChartScaling
 
 #End Region
 
+#Region "Names the dive page uses for the axis boxes"
+    Friend ReadOnly Property NumericUpDownymax As NumericUpDown
+        Get
+            Return NumericUpDownMaxDepth
+        End Get
+    End Property
+    Friend ReadOnly Property NumericUpDownymin As NumericUpDown
+        Get
+            Return NumericUpDownMinDepth
+        End Get
+    End Property
+    Friend ReadOnly Property NumericUpDownxmax As NumericUpDown
+        Get
+            Return NumericUpDownMaxTime
+        End Get
+    End Property
+    Friend ReadOnly Property NumericUpDownxmin As NumericUpDown
+        Get
+            Return NumericUpDownMinTime
+        End Get
+    End Property
+#End Region
+
 End Class

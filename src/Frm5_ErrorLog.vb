@@ -6,4 +6,13 @@ Public Class Frm5_ErrorLog
 
             ListBox1.Items.Add(SharedSub.FormatDate(Date.Now) & ProgramMod.SpaceKeyboard & SharedSub.FormatTime(Date.Now, False) & ModifiedText.Spacer_Dash & str)
         End Sub
+
+        ''' <summary>
+        ''' The list as the licence feature list reaches it.
+        ''' </summary>
+        Friend ReadOnly Property lb_features As ListBox
+            Get
+                Return ListBox1
+            End Get
+        End Property
 End Class

@@ -77,7 +77,7 @@ Public Module Module_Video
         ReDim OSDmsg(deviceqty - 1, 4)
         ReDim OSDstr(deviceqty - 1, 2)
 
-        For a = 0 To deviceqty - 1
+        For a As Integer = 0 To deviceqty - 1
             ' Default order is the identity, camera a in slot a.
             VD_cameraorder(a) = a
         Next
@@ -88,7 +88,7 @@ Public Module Module_Video
         If videodevice(0).isHD = False Then
             Try
                 If deviceqty > 1 Then
-                    For a = 0 To deviceqty - 1
+                    For a As Integer = 0 To deviceqty - 1
                         For b = 0 To deviceqty - 1
                             ' SD addresses are the original index as text, so VD_cameraorder(a)
                             ' names the device shown in slot a. For example, order {1,0} gives
@@ -102,7 +102,7 @@ Public Module Module_Video
                     videodevice.Sort(Function(x As Interface_Camera, y As Interface_Camera) x.DeviceID.CompareTo(y.DeviceID))
                 End If
             Catch ex As Exception
-                For a = 0 To deviceqty - 1
+                For a As Integer = 0 To deviceqty - 1
                     videodevice(a).DeviceID = a
                 Next
             End Try
@@ -398,6 +398,7 @@ Public Module Module_Video
         ' Only one scan runs at a time.
         If HDisScanning = False Then
             HDisScanning = True
+            RemoveHandler HDcamScanned, AddressOf ScanForHDEventHandler
             AddHandler HDcamScanned, AddressOf ScanForHDEventHandler
             If thScanHD IsNot Nothing Then thScanHD.Abort() : thScanHD = Nothing
             thScanHD = New Thread(Sub() ScanHDCameras(CamIP))

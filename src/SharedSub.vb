@@ -1,6 +1,9 @@
 Imports System.Globalization
 
 Public Class SharedSub
+    ' The font family the option pages' designers give their controls.
+    Public Shared ReadOnly font As String = My.Resources.PrimaryFont
+
     Public Shared Function FormatDate(ByVal xdate As Date) As String
         'FOR REPORTS
         Select Case My.Settings.DateFormat

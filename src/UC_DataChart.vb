@@ -729,4 +729,83 @@ Public Class UC_DataChart
                 B_MuteYellow.Text = ajd.alo.afK()
         End Select
     End Sub
+
+#Region "Names the data page and the report use for the chart controls"
+    Friend ReadOnly Property Chart_Main As Chart
+        Get
+            Return Chart
+        End Get
+    End Property
+    Friend ReadOnly Property f As Chart
+        Get
+            Return Chart
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_PageTitle As TextBox
+        Get
+            Return Tb_Title
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_HighActionValue As TextBox
+        Get
+            Return Tb_Alarm_HR
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_HighNoActionValue As TextBox
+        Get
+            Return Tb_Alarm_HY
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_LowNoActionValue As TextBox
+        Get
+            Return Tb_Alarm_LY
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_LowActionValue As TextBox
+        Get
+            Return Tb_Alarm_LR
+        End Get
+    End Property
+    Friend ReadOnly Property B_AlarmEnable As Button
+        Get
+            Return B_EnableAlarms
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_AutoScale As Button
+        Get
+            Return B_Check
+        End Get
+    End Property
+    Friend ReadOnly Property TB_YMaxRange As TextBox
+        Get
+            Return Tb_AxisMaxY
+        End Get
+    End Property
+    Friend ReadOnly Property TB_YMinRange As TextBox
+        Get
+            Return Tb_AxisMinY
+        End Get
+    End Property
+    Friend ReadOnly Property TB_SecondsToView As TextBox
+        Get
+            Return Tb_AxisMaxX
+        End Get
+    End Property
+    Friend ReadOnly Property TB_SecondsToStart As TextBox
+        Get
+            Return Tb_AxisMinX
+        End Get
+    End Property
+    Friend ReadOnly Property B_Measure As Panel
+        Get
+            Return Panel2
+        End Get
+    End Property
+    Friend ReadOnly Property B_DisplayMeasureBreathing As TableLayoutPanel
+        Get
+            Return TLP1
+        End Get
+    End Property
+#End Region
+
 End Class

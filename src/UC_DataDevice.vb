@@ -89,4 +89,38 @@ Public Class UC_DataDevice
         Catch ex As Exception
         End Try
     End Sub
+
+#Region "Names the data page, the depth options and the report use for the row controls"
+    Friend ReadOnly Property Lb_NameTitle0 As TextBox
+        Get
+            Return Tb_Name
+        End Get
+    End Property
+    Friend ReadOnly Property Label_Name_Device As TextBox
+        Get
+            Return Tb_Name
+        End Get
+    End Property
+    Friend ReadOnly Property c As TextBox
+        Get
+            Return Tb_Name
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_AddressTitle0 As Label
+        Get
+            Return Lb_Address
+        End Get
+    End Property
+    Friend ReadOnly Property TB_Data As Label
+        Get
+            Return Lb_Address
+        End Get
+    End Property
+    Friend ReadOnly Property CB_Active As Button
+        Get
+            Return B_Check
+        End Get
+    End Property
+#End Region
+
 End Class

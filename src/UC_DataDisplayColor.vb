@@ -99,4 +99,53 @@ Public Class UC_DataDisplayColor
         End Try
     End Sub
 #End Region
+
+#Region "Names the data page, the depth options and the report use for the panel controls"
+    Friend ReadOnly Property c As ComboBox
+        Get
+            Return Cb_Color
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_lastchange As Label
+        Get
+            Return Lb_Value
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_AdressTitle As Label
+        Get
+            Return Lb_Serial
+        End Get
+    End Property
+    Friend ReadOnly Property L_text As Label
+        Get
+            Return Lb_Serial
+        End Get
+    End Property
+    Friend ReadOnly Property BG_title As Label
+        Get
+            Return Lb_Name
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_TItle As Label
+        Get
+            Return Lb_NameTitle
+        End Get
+    End Property
+    Friend ReadOnly Property T_NewData As Label
+        Get
+            Return Lb_SerialTitle
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_lastchangetitle As Label
+        Get
+            Return Lb_ValueTitle
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_chart As Label
+        Get
+            Return Lb_ColorTitle
+        End Get
+    End Property
+#End Region
+
 End Class

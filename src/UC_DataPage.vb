@@ -156,7 +156,7 @@ Public Class UC_DataPage
 
             DataDevices.Item(j).DeviceColor = New UC_DataDisplayColor(DataDevices.Item(j))
             Try
-                DataDevices.Item(j).DeviceColor.Lb_NameTitle.Text = MainForm.UC_OptionsDepth.Devices(j).T_DeviceName.Text
+                DataDevices.Item(j).DeviceColor.Lb_Name.Text = MainForm.UC_OptionsDepth.Devices(j).T_DeviceName.Text
                 DataDevices.Item(j).DeviceColor.Lb_AdressTitle.Text = MainForm.UC_OptionsDepth.Devices(j).LB_ModelSerialNo.Text
             Catch ex As Exception
 
@@ -189,8 +189,8 @@ Public Class UC_DataPage
 
         ' These handlers write into entries 0 to 15, so they are attached only after those entries
         ' exist.
-        AddHandler MainForm.NewDiveDateEvent, AddressOf NewDiveDataEventSub
-        AddHandler MainForm.DiveErrorEvent, AddressOf DiveErrorEventSub
+        AddHandler A.D.NewDiveDate, AddressOf NewDiveDataEventSub
+        AddHandler A.D.DiveError, AddressOf DiveErrorEventSub
     End Sub
 
     ''' <summary>
@@ -323,7 +323,7 @@ Public Class UC_DataPage
             temp.DeviceColor = New UC_DataDisplayColor(temp, suf)
 
             Try
-                temp.DeviceColor.Lb_NameTitle.Text = sensor.GasDisplay.LevelAnalyser.Text
+                temp.DeviceColor.Lb_Name.Text = sensor.GasDisplay.LevelAnalyser.Text
                 temp.DeviceColor.Lb_AdressTitle.Text = sensor.GasDisplay.labeladdress.Text & LANG.GetStrEt & suf
             Catch ex As Exception
 
@@ -433,7 +433,9 @@ Public Class UC_DataPage
             ' devices are created in the same order.
             For j As Integer = 0 To DataDevices.Count - 1
                 Try
-                    text.Append(LANG.GetStrEv) 'Identificador de dispositivo
+                    ' GetStrEv and the page tag GetStrEV are one member of the string table (VB ignores
+                    ' case), so the device tag is written twice over to keep the two records apart.
+                    text.Append(LANG.GetStrEv & LANG.GetStrEv) 'Identificador de dispositivo
                     text.Append(LANG.GetStrdf) 'Separador de identificador y información
                     text.Append(j.ToString) 'Número del dispositivo
                     text.Append(LANG.GetStrdf) 'Separador de elementos de misma información
@@ -585,7 +587,7 @@ Public Class UC_DataPage
 
                     End Try
 
-                ElseIf values(0) = LANG.GetStrEv Then
+                ElseIf values(0) = LANG.GetStrEv & LANG.GetStrEv Then
                     Try
                         Dim id As Integer = Integer.Parse(values(1))
 
@@ -678,8 +680,8 @@ Public Class UC_DataPage
             ' Depth is plotted, checked against alarms and logged as a negative number. Deeper
             ' readings therefore sit lower on the chart, and depth alarm values compare against
             ' negative depths.
-            NewSDADataAdd(device, -arg.DepthMeanOnFivePoints, MainForm.DepthUnit, False)
-            NewSDADataAdd(temp, arg.Temperature, MainForm.TemperatureUnit, False)
+            NewSDADataAdd(device, -arg.DepthMeanOnFivePoints, A.D.DepthUnitsText, False)
+            NewSDADataAdd(temp, arg.Temperature, A.D.TemperatureUnitsText, False)
 
             MainForm.LogDataComment(DataDevices.Item(device).LogDataPath, False.ToString, -arg.DepthMeanOnFivePoints.ToString,
                                     arg.Temperature.ToString)
@@ -702,8 +704,8 @@ Public Class UC_DataPage
                 DataDevices.Item(temp).Active = True
                 RaiseEvent ValueChanged(Me, New EventArgs)
             End If
-            NewSDADataAdd(device, 0, MainForm.DepthUnit, True)
-            NewSDADataAdd(temp, 0, MainForm.TemperatureUnit, True)
+            NewSDADataAdd(device, 0, A.D.DepthUnitsText, True)
+            NewSDADataAdd(temp, 0, A.D.TemperatureUnitsText, True)
 
             MainForm.LogDataComment(DataDevices.Item(device).LogDataPath, True.ToString, CStr(0),
                                     CStr(0))

@@ -1,4 +1,5 @@
 Imports A
+Imports DiverEvents = A.D
 Imports System.Threading
 Imports System.Runtime.InteropServices
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement.DateTimePicker
@@ -181,6 +182,101 @@ Partial Public Class UC_DivePage
 
     End Sub
 
+#End Region
+
+#Region "Init"
+    ''' <summary>
+    ''' Message and caption texts of the page, from the DiveText table.
+    ''' </summary>
+    Private Sub SetTranslation()
+        str_ActionResumed = DiveText.ActionResumed
+        str_ActionArrivedBottom = DiveText.ActionArrivedBottom
+        str_ActionDecoAscent = DiveText.ActionDecoAscent
+        str_ActionStartAscent = DiveText.ActionStartAscent
+        str_StatusBottom = DiveText.StatusBottom
+        str_StatusAscent = DiveText.StatusAscent
+        str_MsgExceeded = DiveText.MsgExceeded
+        str_MsgNitroxDive = DiveText.MsgNitroxDive
+        str_MsgAirDive = DiveText.MsgAirDive
+        str_MsgRepetitiveDive = DiveText.MsgRepetitiveDive
+        str_MsgSingleDive = DiveText.MsgSingleDive
+        str_MsgDecoTable = DiveText.MsgDecoTable
+        str_MsgCurrentDepth = DiveText.MsgCurrentDepth
+        str_MsgPlannedDepth = DiveText.MsgPlannedDepth
+        str_MsgCurrentEAD = DiveText.MsgCurrentEAD
+        str_MsgPlannedEAD = DiveText.MsgPlannedEAD
+        str_MsgCurrentBT = DiveText.MsgCurrentBT
+        str_MsgPlannedBT = DiveText.MsgPlannedBT
+        str_MsgCurrentEBT = DiveText.MsgCurrentEBT
+        str_MsgPlannedEBT = DiveText.MsgPlannedEBT
+        str_MsgCurrentSchedule = DiveText.MsgCurrentSchedule
+        str_MsgPlannedSchedule = DiveText.MsgPlannedSchedule
+        str_MsgCheckDecoTable = DiveText.MsgCheckDecoTable
+        str_MsgExceededCaption = DiveText.MsgExceededCaption
+        str_MsgNoDecoOffset = DiveText.MsgNoDecoOffset
+        str_BailoutCaption = DiveText.BailoutCaption
+        str_MsgMaxBTOffset = DiveText.MsgMaxBTOffset
+        str_CancelAscent_Msg = DiveText.CancelAscent_Msg
+        str_CancelAscent_Caption = DiveText.CancelAscent_Caption
+        str_areyousurequit = DiveText.areyousurequit
+        str_areyousurestart = DiveText.areyousurestart
+        str_newdive = DiveText.newdive
+        str_errorId = DiveText.errorId
+        str_newphase = DiveText.newphase
+        str_Row_O2_Error = DiveText.Row_O2_Error
+        str_BOTEmerged = DiveText.BOTEmerged
+        str_errorDepth = DiveText.errorDepth
+        str_errorBT = DiveText.errorBT
+    End Sub
+
+    ''' <summary>
+    ''' Attaches the handlers of the page's buttons, sensor combos and chart check boxes.
+    ''' </summary>
+    Private Sub RegisterEvents()
+        AddHandler B_Dive.Click, AddressOf B_DiveButton_Click
+        AddHandler B_ResetDeco.Click, AddressOf Btn_DeleteDive_Click
+        AddHandler B_FinishPlanning.Click, AddressOf TS_DiveForm_Load
+        AddHandler B_ApplySelectedValues.Click, AddressOf TS_DiveForm_Load
+        AddHandler Cb_DiverSensor.SelectedIndexChanged, AddressOf cbo_U1_listTHeadDepth_SelectedIndexChanged
+        AddHandler Cb_ChamberSensor.SelectedIndexChanged, AddressOf cbo_U1_listTHeadChest_SelectedIndexChanged
+        AddHandler Cb_DiverSensor.MouseWheel, AddressOf UC_ClotureUSERCTRL_MouseWheel
+        AddHandler Cb_ChamberSensor.MouseWheel, AddressOf UC_ClotureUSERCTRL_MouseWheel
+        AddHandler B_DecoMD_Custom.Click, Sub() ManualDepth = True
+        AddHandler B_DecoMD_Default.Click, Sub() ManualDepth = False
+        AddHandler B_DecoMEAD_Custom.Click, Sub() ManualEAD = True
+        AddHandler B_DecoMEAD_Default.Click, Sub() ManualEAD = False
+        AddHandler B_DecoBT_Custom.Click, Sub() ManualBT = True
+        AddHandler B_DecoBT_Default.Click, Sub() ManualBT = False
+        AddHandler B_DecoEBT_Custom.Click, Sub() ManualEBT = True
+        AddHandler B_DecoEBT_Default.Click, Sub() ManualEBT = False
+        AddHandler B_DiveAxis.Click, AddressOf ChartSetizePopUp
+        AddHandler B_SaveChart.Click, AddressOf ChartDivesSave
+        AddHandler B_ZoomRealDive.Click, AddressOf RealDepth
+        AddHandler B_ZoomPlannedDive.Click, AddressOf PlannedDepth
+        AddHandler Check_RealDiveSerie.CheckedChanged, AddressOf Checkbox12_CheckedChanged
+        AddHandler Check_PlannedDiveSerie.CheckedChanged, AddressOf Checkbox13_CheckedChanged
+        AddHandler Check_AnnotationSerie.CheckedChanged, AddressOf MonitorRealChartCheck
+    End Sub
+
+    ''' <summary>
+    ''' Chart area and series of the depth chart (0 real, 1 planned, 2 time points, 3 current
+    ''' point), the real-profile store and the phase lists. The decimation window is 2 x 60
+    ''' samples plus a raw tail of 60.
+    ''' </summary>
+    Private Sub InitCharts()
+        Try
+            DepthChart.ChartAreas.Add(New ChartArea)
+            ResetChartAxis()
+        Catch ex As Exception
+        End Try
+        ReDim mvChartRealValue(0)
+        Phases = New List(Of Phase)
+        Planned = New List(Of PlannedStep)
+        ReDim ButtonAltFound(1)
+        MaxRealtimeChart = 2
+        RealtimeChartTail = 60
+        ChartLinecolor = Color.Blue
+    End Sub
 #End Region
 
   End Class

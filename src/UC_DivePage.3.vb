@@ -8,7 +8,11 @@ Partial Public Class UC_DivePage
     ''' DiveIndex indexes Divers and pagesnametcdive directly, while the summary panel rows and the
     ''' exceeded-table message use DiveIndex + 1.
     ''' </summary>
-    Dim DiveIndex As Byte
+    Private ReadOnly Property DiveIndex As Byte
+        Get
+            Return DiverNbr
+        End Get
+    End Property
     ''' <summary>
     ''' Both sensor indices become 100 when their combo box has no selection, because CByte(-1)
     ''' overflows in the SelectedIndexChanged handlers.
@@ -781,7 +785,7 @@ Partial Public Class UC_DivePage
 
     Private Sub Form3_NoDecoTable_FormClosing(sender As Object, e As System.EventArgs)
         Dim lhs As Frm3_StartDeco = DirectCast(sender, Frm3_StartDeco)
-        If lhs.Selection <> SelectedDeco.None Then
+        If lhs.Selection <> SelectedDeco.Cancel Then
             Dim str_Decotable() As String = {Config.NotFilled, Config.NotFilled}
             Select Case lhs.Selection
                 Case SelectedDeco.Current
@@ -861,6 +865,179 @@ Partial Public Class UC_DivePage
         End If
     End Sub
 
+#End Region
+
+#Region "Schedule, end of dive, dive events"
+    ''' <summary>
+    ''' The plan is applied only with a depth sensor and a chest sensor picked.
+    ''' </summary>
+    Private Function SettingsValid() As Boolean
+        Return cbo_U1_listTHeadDepth.SelectedIndex > -1 And cbo_U1_listTHeadChest.SelectedIndex > -1
+    End Function
+
+    ''' <summary>
+    ''' Loads the schedules of the chosen table (DecoTable names its data resource) and looks up
+    ''' the planned schedule: planned EAD for nitrox, planned EBT for repetitive dives, each
+    ''' rounded up like the current schedule.
+    ''' </summary>
+    Private Sub UpdateScheduleDisplay()
+        IdReg = DecoTable
+        AutoStart = TableSelected
+        Backup = TableSelected
+        Nitrox = DiveWithNitrox
+        If TableSelected Then
+            ReadXML()
+            DecoTableData = StartDeco
+        End If
+        Dim iDepth As Integer
+        If DiveWithNitrox Then
+            iDepth = CInt(Math.Ceiling(UC_Page1.PlannedEAD))
+        Else
+            iDepth = CInt(Math.Ceiling(UC_Page1.PlannedDepth))
+        End If
+        Dim iBT As Integer
+        If RepetitiveDive Then
+            iBT = CInt(Math.Ceiling(UC_Page1.PlannedEBT))
+        Else
+            iBT = CInt(Math.Ceiling(UC_Page1.PlannedBottomTime))
+        End If
+        PlannedTDTable = DiveStr_RawData(iDepth, iBT, HasDecompression And TableSelected)
+        Lb_DecoPlannedMD.Text = UC_Page1.PlannedDepth.ToString(Config.C1)
+        Lb_DecoPlannedEAD.Text = UC_Page1.PlannedEAD.ToString(Config.C1)
+        Lb_DecoPlannedBT.Text = UC_Page1.PlannedBottomTime.ToString(Config.C1)
+        Lb_DecoPlannedEBT.Text = UC_Page1.PlannedEBT.ToString(Config.C1)
+        Lb_DecoPlannedSched.Text = PlannedTDTable(0) & DepthBTSeparSTRING & PlannedTDTable(1)
+    End Sub
+
+    Private Sub ShowDecoControls()
+        TabPageDeco.Enabled = True
+    End Sub
+    Private Sub HideDecoControls()
+        TabPageDeco.Enabled = False
+    End Sub
+    Private Sub ShowNitroxControls()
+        TLP_CurrentEAD.Visible = True
+        TLP_CurrentPPO2.Visible = True
+        TLP_DataMEAD.Visible = True
+        Panel_DeboMEADsetting.Visible = True
+    End Sub
+    Private Sub HideNitroxControls()
+        TLP_CurrentEAD.Visible = False
+        TLP_CurrentPPO2.Visible = False
+        TLP_DataMEAD.Visible = False
+        Panel_DeboMEADsetting.Visible = False
+    End Sub
+    Private Sub ShowEBTControls()
+        TLP_Data_EBT.Visible = True
+        Panel_DeboEBTsetting.Visible = True
+    End Sub
+    Private Sub HideEBTControls()
+        TLP_Data_EBT.Visible = False
+        Panel_DeboEBTsetting.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Table depth and bottom time of the schedule for a depth and a bottom time, both rounded up
+    ''' to the next table row.
+    ''' </summary>
+    Private Function DiveStr_RawData(ByVal Depth As Integer, ByVal BT As Integer, ByVal ShowError As Boolean) As String()
+        Return GetDPDTreeStatic(Depth, BT, ShowError)
+    End Function
+
+    ''' <summary>
+    ''' No-decompression limit of the table at a depth: -1 for a no-deco row, 0 for none.
+    ''' </summary>
+    Private Function DiveStr_NoDeco(ByVal TableDepth As String) As Double
+        Return GetDeco(TableDepth)
+    End Function
+
+    ''' <summary>
+    ''' Index 0 is the deepest table depth, index 1 the longest table bottom time. Without a table
+    ''' nothing is exceeded.
+    ''' </summary>
+    Private Function DiveStr_MaxBotTime() As Double()
+        Dim MaxBotT() As Double = {Double.MaxValue, Double.MaxValue}
+        If TableSelected AndAlso Not DecoTableData Is Nothing AndAlso DecoTableData.Rows.Count > 0 Then
+            MaxBotT(0) = 0
+            MaxBotT(1) = 0
+            For Each Row As DataRow In DecoTableData.Rows
+                MaxBotT(0) = Math.Max(MaxBotT(0), ConvertTextToDouble(CStr(Row(s_DRDepth))))
+                If Not CStr(Row(s_DRBT)) = s_NDL Then
+                    MaxBotT(1) = Math.Max(MaxBotT(1), ConvertTextToDouble(CStr(Row(s_DRBT))))
+                End If
+            Next
+        End If
+        Return MaxBotT
+    End Function
+
+    ''' <summary>
+    ''' Starts the decompression timing at the first phase of the grid, its last data row as in
+    ''' StartDive, for the schedule picked at the start of the ascent.
+    ''' </summary>
+    Private Sub DiveStr_SetDecoStartValues(ByVal Depth As Double, ByVal BT As Double)
+        DecoStartTime = Now
+        LastScheduledIndex = DataGridView1.RowCount - 2
+        Lb_DecoStep.Text = Depth.ToString(Config.C1) & DepthBTSeparSTRING & BT.ToString(Config.C1)
+        DiveState = DiveStates.DecoAscent
+    End Sub
+
+    ''' <summary>
+    ''' In DecoAscent the chest sensor is followed, so the values of the depth sensor are cleared.
+    ''' </summary>
+    Private Sub DiveStr_Depth_warning()
+        txt_U3_Depth.Text = Config.NotFilled
+        txt_U3_Temperature.Text = Config.NotFilled
+        txt_U3_Speed.Text = Config.NotFilled
+    End Sub
+
+    ''' <summary>
+    ''' At the start of the ascent, warns when the bottom time passed the table's no-deco limit
+    ''' at the current depth.
+    ''' </summary>
+    Private Sub DiveStr_NoDecoAlertAsc(ByVal CurrentDepth As Double)
+        Dim NoD As Double = DiveStr_NoDeco(CStr(Math.Ceiling(CurrentDepth)))
+        If NoD > 0 AndAlso ScheduleEBT > NoD Then
+            MessageBox.Show(str_MsgExceeded & (DiveIndex + 1).ToString, str_MsgExceededCaption, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End If
+    End Sub
+
+    Private Sub DiveStr_EndOfDive()
+        Ts_StrArrivedSurface = SharedSub.FormatTime(DateTime.Now, False)
+        DiveStarted = False
+        AscentStarted = False
+        DiveState = DiveStates.Predive
+        U3_Group_DecoTable.Visible = False
+        lbl_TypeSchedule.Visible = True
+        Main.UC_SecPl.data(DiveIndex + 1).UC_DiveType.Text = str_StatusAscent
+    End Sub
+
+    ''' <summary>
+    ''' An interrupted or resumed dive goes on at the bottom.
+    ''' </summary>
+    Private Sub DiveStr_ContinueDive()
+        lbl_TypeSchedule.Visible = True
+        lbl_TypeSchedule.Text = str_ActionStartAscent
+        Main.UC_SecPl.data(DiveIndex + 1).UC_DiveType.Text = str_ActionStartAscent
+        DiveState = DiveStates.Bottom
+    End Sub
+
+    ''' <summary>
+    ''' Each depth sample after the start is drawn on the real profile.
+    ''' </summary>
+    Private Sub InitMaxDepthAndTimes(ByVal Depth As Double)
+        Try
+            DrawReal(Depth)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub DiverEvents_NewDiveDate(ByVal e As NewDiveDataEventArgs)
+        NewDiveDataReceived(e)
+    End Sub
+
+    Private Sub DiverEvents_DiveError(ByVal e As DiveErrorEventArgs)
+        DiverError(e)
+    End Sub
 #End Region
 
 End Class

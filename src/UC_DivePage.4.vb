@@ -4,7 +4,11 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class UC_DivePage
     Inherits UserControl
 
-    Private NumDive As Byte
+    Private ReadOnly Property NumDive As Byte
+        Get
+            Return DiverNbr
+        End Get
+    End Property
     Private Stage As enm_PageStage
     Private Backup As Boolean
     Private AutoStart As Boolean
@@ -353,7 +357,7 @@ Partial Public Class UC_DivePage
 
             ' The resource is named by IdReg. Table 0 becomes StartDeco and table 1 becomes
             ' OpenDeco. Any failure is ignored and leaves the previous tables and Depths in place.
-            Dim strxml As String = CStr(My.Resources.GetObject(Me.IdReg))
+            Dim strxml As String = CStr(My.Resources.ResourceManager.GetObject(Me.IdReg))
 
             Dim reader As New StringReader(strxml)
 

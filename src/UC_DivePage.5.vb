@@ -6,7 +6,11 @@ Imports System.Math
 Partial Public Class UC_DivePage
     Inherits UserControl
 
-    Dim NumberP As Byte
+    Private ReadOnly Property NumberP As Byte
+        Get
+            Return DiverNbr
+        End Get
+    End Property
     Dim Planned As List(Of PlannedStep)
     Dim Real() As String
     Dim ChartCursorMain As Boolean
@@ -398,7 +402,7 @@ Partial Public Class UC_DivePage
             ' The tail is copied raw in whole blocks of 10 after the decimated groups. With a tail
             ' of 60 that is 6 blocks, samples 120 to 179. When all groups are logged this gives 12
             ' + 60 = 72 points.
-            For m = l To l + Fix(Me.RealtimeChartTail / 10) - 1
+            For m As Integer = l To l + Fix(Me.RealtimeChartTail / 10) - 1
                 For i = 0 To 9
                     Datasort(0, l + Count + i + (10 * DecimateR)) = Me.mvChartRealValue(Cyl).Data(0, (m * 10) + i)
                     Datasort(1, l + Count + i + (10 * DecimateR)) = Me.mvChartRealValue(Cyl).Data(1, (m * 10) + i)
@@ -462,5 +466,33 @@ Partial Public Class UC_DivePage
             End If
         Catch ex As Exception
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The image folder is the main form's.
+    ''' </summary>
+    Private ReadOnly Property mytPaths As Frm1_Main
+        Get
+            Return Main
+        End Get
+    End Property
+
+    Private Sub ChartAddReal(Depth As Double)
+        AddRealDepth(Depth)
+    End Sub
+
+    Private Sub ZoomMainChart()
+        MonitorZoomRealDepth()
+    End Sub
+
+    ''' <summary>
+    ''' After the plan is drawn, the chart keeps the zoom chosen with the zoom buttons.
+    ''' </summary>
+    Private Sub AdjustChart2()
+        If Me.ChartZoomOnMain Then
+            MonitorZoomRealDepth()
+        Else
+            MonitorZoomPlanned()
+        End If
     End Sub
 End Class

@@ -28,7 +28,7 @@ Partial Public Class UC_DivePage
 
     Private Sub AddRealDepth(ByVal depth As Double)
         Try
-            Dim Font As New Font(AppSettings.Current.FontName, 12, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
+            Dim Font As New Font(Translations.ModifiedText.FontName, 12, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
             Dim Style As New AnnotationSmartLabelStyle
             Style.AllowOutsidePlotArea = LabelOutsidePlotAreaStyle.Yes
             Style.IsMarkerOverlappingAllowed = True

@@ -5,7 +5,11 @@ Partial Public Class UC_DivePage
     ''' Slot of this page on the secondary plot page. It is offset by one when indexing
     ''' UC_SecPl.data below.
     ''' </summary>
-    Private DGS_Idx As Byte
+    Private ReadOnly Property DGS_Idx As Byte
+        Get
+            Return DiverNbr
+        End Get
+    End Property
     ''' <summary>
     ''' Starts at 0 (Mode0) as a field default. It selects which of the stored _C texts the model
     ''' labels show after a language change.

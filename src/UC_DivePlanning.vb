@@ -632,9 +632,10 @@ Public Class UC_DivePlanning
                     EBT = BT + Me.TimePenality
 
                 End If
+                Return EBT
             End If
 
-            ' Every table other than the German one returns BT as given.
+            ' Every table other than the German and NOAA ones returns BT as given.
             Return BT
         End If
 
@@ -855,6 +856,7 @@ Public Class UC_DivePlanning
         Catch ex As Exception
             Me.Tb_TimePenality.Text = 0
         End Try
+        Me.TimePenality = SharedSub.ConvertTextToDouble(Me.Tb_TimePenality.Text)
 
     End Sub
 
@@ -1072,5 +1074,54 @@ Public Class UC_DivePlanning
         CType(e, HandledMouseEventArgs).Handled = True
 
     End Sub
+
+#Region "Names the dive page uses for the planning controls"
+    Friend ReadOnly Property nud_1 As NumericUpDown
+        Get
+            Return NUD_PlannedDepth
+        End Get
+    End Property
+    Friend ReadOnly Property nud_2 As NumericUpDown
+        Get
+            Return NUD_PlannedBT
+        End Get
+    End Property
+    Friend ReadOnly Property txb_1 As TextBox
+        Get
+            Return Tb_HeadChest
+        End Get
+    End Property
+    Friend ReadOnly Property txb_2 As TextBox
+        Get
+            Return TB_Oxygen
+        End Get
+    End Property
+    Friend ReadOnly Property TextMaxO2Percentage As TextBox
+        Get
+            Return TB_Oxygen
+        End Get
+    End Property
+    Friend ReadOnly Property OxygenPercent As TextBox
+        Get
+            Return TB_Oxygen
+        End Get
+    End Property
+    Friend ReadOnly Property SurfaceInterval As NumericUpDown
+        Get
+            Return NUD_DecoSI
+        End Get
+    End Property
+    Friend ReadOnly Property RepetitiveGroup As ComboBox
+        Get
+            Return CB_DecoGroup
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Closed-circuit settings of another page variant; they have no place in this layout.
+    ''' </summary>
+    Friend ComboBoxDiluent As New ComboBox
+    Friend TextCCRDiluent, NumericBTLimit As New NumericUpDown
+#End Region
 
 End Class

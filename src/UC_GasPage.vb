@@ -21,7 +21,7 @@ Public Class UC_GasPage
         AddHandler GasReadTimer.Tick, Sub()
                                           TickTock()
                                       End Sub
-
+        LoadAnalyserparams()
 
     End Sub
 
@@ -110,7 +110,7 @@ Public Class UC_GasPage
     ''' header SaveGasAnalyserParameters writes. A missing file leaves the sensor list unchanged.
     ''' </summary>
     Private Sub LoadAnalyserparams()
-        Dim fileloc As String = My.Forms.Form_MainDev.FolderSystemData & "\" & My.Forms.Form1.filesystemconfig ' System Config file
+        Dim fileloc As String = My.Forms.Form_MainDev.FolderSystemData & ajd.alo.kV() & My.Forms.Form1.filesystemconfig ' System Config file
         Try
             If System.IO.File.Exists(fileloc) Then
                 Dim sysparams() = Split(My.Computer.FileSystem.ReadAllText(fileloc, System.Text.Encoding.Default), Environment.NewLine)
@@ -367,7 +367,7 @@ Public Class UC_GasPage
                 End Try
                 parts = Split(lines(x), VBsplitkey)
                 sdate = Date.ParseExact(parts(0), SDADateFormat, Globalization.DateTimeFormatInfo.InvariantInfo)
-                stime = Date.ParseExact(parts(1), "", Globalization.DateTimeFormatInfo.InvariantInfo)
+                stime = Date.ParseExact(parts(1), "HH:mm:ss", Globalization.DateTimeFormatInfo.InvariantInfo)
                 Dim timestamp As New Date(sdate.Year, sdate.Month, sdate.Day, stime.Hour, stime.Minute, stime.Second)
                 If parts(2).ToLower = "" Or parts(2).ToLower = "" Then
                     Status = parts(2)
@@ -445,7 +445,7 @@ Public Class UC_GasPage
                 Throw New Exception
             End If
             Try
-                Dim values1() As String = Split(parts(2), "")
+                Dim values1() As String = Split(parts(2), " ")
                 Unit1 = values1(1)
                 DataStr1 = values1(0)
                 Data1 = ConvertTextToDouble(values1(0))
@@ -453,7 +453,7 @@ Public Class UC_GasPage
                 Throw New Exception
             End Try
             Try
-                Dim values2() As String = Split(parts(3), "")
+                Dim values2() As String = Split(parts(3), " ")
                 Unit2 = values2(1)
                 DataStr2 = values2(0)
                 Data2 = ConvertTextToDouble(values2(0))

@@ -6,6 +6,96 @@ Public Class UC_GasPageDataDisplay
     Public Event Deleted As GasAnalyserHandler
 
 
+#Region "Other names of the controls"
+    ' The names the gas page, the data page and the setup dialog use for this row's name and
+    ' serial boxes and its status, mode and value labels.
+    Friend ReadOnly Property nametext As TextBox
+        Get
+            Return Tb_Name
+        End Get
+    End Property
+    Friend ReadOnly Property NameBox As TextBox
+        Get
+            Return Tb_Name
+        End Get
+    End Property
+    Friend ReadOnly Property LevelAnalyser As TextBox
+        Get
+            Return Tb_Name
+        End Get
+    End Property
+    Friend ReadOnly Property SN As TextBox
+        Get
+            Return Tb_Name
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_Name As TextBox
+        Get
+            Return Tb_Name
+        End Get
+    End Property
+    Friend ReadOnly Property Label2 As TextBox
+        Get
+            Return Tb_Name
+        End Get
+    End Property
+    Friend ReadOnly Property serialtext As TextBox
+        Get
+            Return Tb_Serial
+        End Get
+    End Property
+    Friend ReadOnly Property SerienNummerBox As TextBox
+        Get
+            Return Tb_Serial
+        End Get
+    End Property
+    Friend ReadOnly Property labeladdress As TextBox
+        Get
+            Return Tb_Serial
+        End Get
+    End Property
+    Friend ReadOnly Property Address As TextBox
+        Get
+            Return Tb_Serial
+        End Get
+    End Property
+    Friend ReadOnly Property Lb_Serial As TextBox
+        Get
+            Return Tb_Serial
+        End Get
+    End Property
+    Friend ReadOnly Property SDA_prefix As Label
+        Get
+            Return Lb_Status
+        End Get
+    End Property
+    Friend ReadOnly Property sda_unit1 As Label
+        Get
+            Return Lb_Unit1
+        End Get
+    End Property
+    Friend ReadOnly Property LabelUnits As Label
+        Get
+            Return Lb_Unit1
+        End Get
+    End Property
+    Friend ReadOnly Property sda1string As Label
+        Get
+            Return Lb_Value1
+        End Get
+    End Property
+    Friend ReadOnly Property sda_unit2 As Label
+        Get
+            Return Lb_Unit2
+        End Get
+    End Property
+    Friend ReadOnly Property sda2string As Label
+        Get
+            Return Lb_Value2
+        End Get
+    End Property
+#End Region
+
     Public Sub New(ByVal _device As GasSensor, ByVal SatSystems As Boolean)
 
         ' Dieser Aufruf ist für den Designer erforderlich.

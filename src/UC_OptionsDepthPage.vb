@@ -25,6 +25,7 @@ Public Class UC_OptionsDepthPage
     ''' </summary>
     Public Sub Init()
         'INITIALIZE ALL THE SENSORS:
+        Global.A.D.DepthMeterDefault()
 
         For I = 0 To 3
             ' Devices 0 to 3 are the main sensors in PanelDevices. Devices 4 to 7 go to the
@@ -572,9 +573,9 @@ Public Class UC_OptionsDepthPage
 
             ' Duplicates are only checked among devices whose start button is flat, meaning
             ' active. The addresses are compared as text, so "5" and "05" count as different.
-            For a = 0 To Devices.Length - 2
+            For a As Integer = 0 To Devices.Length - 2
                 If Devices(a).ButtonDiveStart.FlatStyle = FlatStyle.Flat = True Then
-                    For b = a + 1 To Devices.Length - 1
+                    For b As Integer = a + 1 To Devices.Length - 1
                         If Devices(b).ButtonDiveStart.FlatStyle = FlatStyle.Flat = True Then
                             If Devices(b).TextBoxDeviceAddress.Text = Devices(a).TextBoxDeviceAddress.Text Then
                                 OK = False

@@ -30,6 +30,79 @@ Public Class UC_OptionsDepth_Devices
     End Sub
 
 
+#Region "Other names of the controls"
+    ' The names the depth page, the data page, the dive pages and the setup dialog use for this
+    ' control's address box, activate button, name box and reading labels.
+    Friend ReadOnly Property TextBoxDeviceAddress As TextBox
+        Get
+            Return TB_SensorAddress
+        End Get
+    End Property
+    Friend ReadOnly Property DeviceIdBox As TextBox
+        Get
+            Return TB_SensorAddress
+        End Get
+    End Property
+    Friend ReadOnly Property LB_ModelSerialNo As TextBox
+        Get
+            Return TB_SensorAddress
+        End Get
+    End Property
+    Friend ReadOnly Property ButtonDiveStart As Button
+        Get
+            Return B_ActivateSensor
+        End Get
+    End Property
+    Friend ReadOnly Property DeviceButton As Button
+        Get
+            Return B_ActivateSensor
+        End Get
+    End Property
+    Friend ReadOnly Property CB_Devices As Button
+        Get
+            Return B_ActivateSensor
+        End Get
+    End Property
+    Friend ReadOnly Property LabelSensorName As TextBox
+        Get
+            Return Tb_SensorName
+        End Get
+    End Property
+    Friend ReadOnly Property T_DeviceName As TextBox
+        Get
+            Return Tb_SensorName
+        End Get
+    End Property
+    Friend ReadOnly Property txt_name As TextBox
+        Get
+            Return Tb_SensorName
+        End Get
+    End Property
+    Friend ReadOnly Property TB_Nickname As TextBox
+        Get
+            Return Tb_SensorName
+        End Get
+    End Property
+    Friend ReadOnly Property LabelTemperature As Label
+        Get
+            Return Lb_ActualTemp
+        End Get
+    End Property
+    Friend ReadOnly Property LabelPressure As Label
+        Get
+            Return Lb_ActualPressure
+        End Get
+    End Property
+    Friend ReadOnly Property AllottedContainer As GroupBox
+        Get
+            Return groupbox0
+        End Get
+    End Property
+    Friend Function c() As Label
+        Return Lb_InitialPressure
+    End Function
+#End Region
+
     Private Sub B_ActivateSensor_Click(sender As Object, e As EventArgs) Handles B_ActivateSensor.Click
         Try
             ' The button's FlatStyle is its on/off state: Standard means inactive.

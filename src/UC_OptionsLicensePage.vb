@@ -73,7 +73,7 @@ Public Class UC_OptionsLicensePage
     Public Sub InitLicenseParameters(Params As String)
         Dim tmpstrb() As String
         tmpstrb = Split(Params, ajd.alo.Eu)
-        If tmpstrb.Count < 5 Then
+        If tmpstrb.Count < 4 Then
             DefaultLicenseParams()
             Exit Sub
         End If
@@ -483,9 +483,93 @@ Public Class UC_OptionsLicensePage
     End Sub
     Private Sub SelectDateFormat(sender As Object, e As EventArgs) Handles CB_DateFormat.SelectedIndexChanged
         Dim tempstr As String = CB_DateFormat.SelectedItem.ToString
+        My.Settings.DateFormat = tempstr
         tempstr = ReplaceLCase(tempstr, ajd.alo.ZW(), ajd.alo.Zw())
         tempstr = ReplaceLCase(tempstr, ajd.alo.fW(), ajd.alo.ZX())
         GasAnalyzerDateFormat = tempstr
 
     End Sub
+
+    'Other names the program uses for the controls of this page
+    Public ReadOnly Property ComboBoxLicense As ComboBox
+        Get
+            Return ComboBoxLicenceKey
+        End Get
+    End Property
+    Public ReadOnly Property LicenseKeyComboBox As ComboBox
+        Get
+            Return ComboBoxLicenceKey
+        End Get
+    End Property
+    Public ReadOnly Property CB_options As ComboBox
+        Get
+            Return ComboBoxLicenceKey
+        End Get
+    End Property
+    Public ReadOnly Property LanguageChoice As ComboBox
+        Get
+            Return ComboBoxLanguage
+        End Get
+    End Property
+    Public ReadOnly Property LanguageCombo As ComboBox
+        Get
+            Return ComboBoxLanguage
+        End Get
+    End Property
+    Public ReadOnly Property CB_Language As ComboBox
+        Get
+            Return ComboBoxLanguage
+        End Get
+    End Property
+    Public ReadOnly Property LicenseStatus As Label
+        Get
+            Return LabelLicenseStatus1
+        End Get
+    End Property
+    Public ReadOnly Property ProductID As Label
+        Get
+            Return LabelLicenseExpDate1
+        End Get
+    End Property
+    Public ReadOnly Property ExpirationDate As Label
+        Get
+            Return LabelLicenseDaysLeft1
+        End Get
+    End Property
+    Public ReadOnly Property CPUSerialNo As Label
+        Get
+            Return Lb_DataSerials
+        End Get
+    End Property
+    'Start-up choices: cameras, depth sensors, gas analysers
+    Public ReadOnly Property CB_HDCameras As CheckBox
+        Get
+            Return CB_ShowCamera
+        End Get
+    End Property
+    Public ReadOnly Property RadioButtonVideo As CheckBox
+        Get
+            Return CB_ShowCamera
+        End Get
+    End Property
+    Public ReadOnly Property CB_DepthSensors As CheckBox
+        Get
+            Return CB_ShowSensor
+        End Get
+    End Property
+    Public ReadOnly Property RadioButtonDepth As CheckBox
+        Get
+            Return CB_ShowSensor
+        End Get
+    End Property
+    Public ReadOnly Property CB_GasAnalysers As CheckBox
+        Get
+            Return CB_ShowGasAnalyser
+        End Get
+    End Property
+    Public ReadOnly Property RadioButtonNoLicense As CheckBox
+        Get
+            Return CB_ShowGasAnalyser
+        End Get
+    End Property
 End Class

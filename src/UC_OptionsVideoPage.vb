@@ -352,6 +352,7 @@ Public Class UC_OptionsVideoPage
             NumericUpDownMaxMinutesFile.Value = Integer.Parse(separator(7))
             Slice = Integer.Parse(separator(7)) * 60
             NumericUpDownSnapshotTime.Value = Integer.Parse(separator(8))
+            SnapshotDisplayTime = NumericUpDownSnapshotTime.Value
 
             ' Field 9 chooses between showing the secondary panel and showing the video config
             ' box.
@@ -444,6 +445,7 @@ Public Class UC_OptionsVideoPage
         SetVideoQuality(1)
         NumericUpDownMaxMinutesFile.Value = 10
         NumericUpDownSnapshotTime.Value = 3
+        SnapshotDisplayTime = NumericUpDownSnapshotTime.Value
 
         frmMain.UC_SecPl.Visible = False
         frmMain.UC_SecPl.FlowPanel.Visible = False
@@ -1496,4 +1498,70 @@ Public Class UC_OptionsVideoPage
         Changecontrols(Me, Nothing)
 
     End Sub
+
+#Region "Names other forms use for this page's controls"
+    ''' <summary>
+    ''' Disk space and recording time left (Frm1_Main.UpdateRecordingLeft), the minutes per file
+    ''' (Frm1_Main.VideoDeviceCheck, and with its two buttons the demo licence lock) and the screen
+    ''' of the popped-out video.
+    ''' </summary>
+    Friend ReadOnly Property t_spaceleft As Label
+        Get
+            Return LabelSpaceFree
+        End Get
+    End Property
+    Friend ReadOnly Property t_videohoursleft As Label
+        Get
+            Return LabelVideoRemaining
+        End Get
+    End Property
+    Friend ReadOnly Property n_maxrecordtime As NumericUpDown
+        Get
+            Return NumericUpDownMaxMinutesFile
+        End Get
+    End Property
+    Friend ReadOnly Property NumericUpDown5 As NumericUpDown
+        Get
+            Return NumericUpDownMaxMinutesFile
+        End Get
+    End Property
+    Friend ReadOnly Property Button5 As Button
+        Get
+            Return ButtonMinutesByFilePlus
+        End Get
+    End Property
+    Friend ReadOnly Property Button10 As Button
+        Get
+            Return ButtonMinutesByFileMinus
+        End Get
+    End Property
+    Friend ReadOnly Property cmb_screennbr As ComboBox
+        Get
+            Return CB_SCREEN
+        End Get
+    End Property
+    ''' <summary>
+    ''' The HD camera address boxes (Frm1_SensorLoading).
+    ''' </summary>
+    Friend ReadOnly Property tb_HD0 As TextBox
+        Get
+            Return TextBoxHDAddress0
+        End Get
+    End Property
+    Friend ReadOnly Property tb_HD1 As TextBox
+        Get
+            Return TextBoxHDAddress1
+        End Get
+    End Property
+    Friend ReadOnly Property tb_HD2 As TextBox
+        Get
+            Return TextBoxHDAddress2
+        End Get
+    End Property
+    Friend ReadOnly Property tb_HD3 As TextBox
+        Get
+            Return TextBoxHDAddress3
+        End Get
+    End Property
+#End Region
 End Class

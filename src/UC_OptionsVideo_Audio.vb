@@ -28,4 +28,18 @@ Public Class UC_OptionsVideo_Audio
         Catch ex As Exception
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The names the options page uses for the number label and the preview button.
+    ''' </summary>
+    Friend ReadOnly Property GroupBoxCamera As Label
+        Get
+            Return Lb_AudioNbr
+        End Get
+    End Property
+    Friend ReadOnly Property ButtonAudioMuteOnOff As Button
+        Get
+            Return B_AudioPreview
+        End Get
+    End Property
 End Class

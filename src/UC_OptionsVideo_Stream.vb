@@ -12,7 +12,7 @@ Public Class UC_OptionsVideo_Stream
         If TextBoxStreamName.Text <> My.Resources.Underscore Then
             ' A name already beginning with the ForwardSlash resource is appended directly, so no
             ' second separator appears.
-            If TextBoxStreamName.Text.Substring(0, 1) = My.Resources.ForwardSlash Then
+            If TextBoxStreamName.Text.StartsWith(My.Resources.ForwardSlash) Then
                 TextBoxServer.Text = TextBoxServerURL.Text & TextBoxStreamName.Text
             ElseIf TextBoxServerURL.Text <> My.Resources.Underscore Then
                 TextBoxServer.Text = TextBoxServerURL.Text & My.Resources.ForwardSlash & TextBoxStreamName.Text
@@ -32,7 +32,7 @@ Public Class UC_OptionsVideo_Stream
         ' Same rules as UpdateText, so the output matches whichever box changed; keep both in
         ' step.
         If TextBoxStreamName.Text <> My.Resources.Underscore Then
-            If TextBoxStreamName.Text.Substring(0, 1) = My.Resources.ForwardSlash Then
+            If TextBoxStreamName.Text.StartsWith(My.Resources.ForwardSlash) Then
                 TextBoxServer.Text = TextBoxServerURL.Text & TextBoxStreamName.Text
             ElseIf TextBoxServerURL.Text <> My.Resources.Underscore Then
                 TextBoxServer.Text = TextBoxServerURL.Text & My.Resources.ForwardSlash & TextBoxStreamName.Text
@@ -54,4 +54,50 @@ Public Class UC_OptionsVideo_Stream
 
 #End Region
 
+#Region "Names the options page uses for these controls"
+    Friend ReadOnly Property CheckBoxStreamEnable As CheckBox
+        Get
+            Return CheckBoxEnableStream
+        End Get
+    End Property
+    Friend ReadOnly Property ComboBoxStreamFormat As ComboBox
+        Get
+            Return ComboBoxStreamSize
+        End Get
+    End Property
+    ''' <summary>
+    ''' The output address (server URL and stream name joined) is where the stream goes.
+    ''' </summary>
+    Friend ReadOnly Property TextBoxOnlinePath As TextBox
+        Get
+            Return TextBoxServer
+        End Get
+    End Property
+    Friend ReadOnly Property TextBoxStreamPath1 As TextBox
+        Get
+            Return TextBoxServerURL
+        End Get
+    End Property
+    Friend ReadOnly Property TextBoxStreamPath2 As TextBox
+        Get
+            Return TextBoxStreamName
+        End Get
+    End Property
+    Friend ReadOnly Property LabelStreamFormat As Label
+        Get
+            Return Label5
+        End Get
+    End Property
+    Friend ReadOnly Property LabelStreamPath As Label
+        Get
+            Return Label2
+        End Get
+    End Property
+    ''' <summary>
+    ''' Protocol choice and browse button the page's language texts also set; this control has
+    ''' none, so these are not shown.
+    ''' </summary>
+    Friend ComboBoxStreamProtocol As New ComboBox
+    Friend BtnBrowse As New Button
+#End Region
 End Class

@@ -41,18 +41,18 @@ Partial Public Class UC_ReportPage0
     End Sub
 
 
-    Private Sub ButtonChangePreDive_Click(sender As Object, e As EventArgs) Handles ButtonChangePreDive.Click
+    Private Sub ButtonChangePreDive_Click(sender As Object, e As EventArgs) Handles btnClear.Click
         ' The button caption is the edit-mode flag. Editing starts only when it equals
         ' StrChangePreDive0, so both captions must stay distinct resource strings.
-        If ButtonChangePreDive.Text = StrChangePreDive0 Then
-            ButtonChangePreDive.Text = StrChangePreDive1
-            TLP_Predive0.Enabled = True
-            TLP_Predive1.Enabled = True
+        If btnClear.Text = StrChangePreDive0 Then
+            btnClear.Text = StrChangePreDive1
+            TableLayoutPanel3.Enabled = True
+            Panel1.Enabled = True
             FlowLayoutPanel1.BackColor = Color.Sienna
-            ButtonSavePreDive.Visible = True
-            ButtonResetPreDive.Visible = True
+            btnConnectionAll.Visible = True
+            btnDisconnectAll.Visible = True
             ' Switching layouts while editing is blocked. Cancel and save re-enable the combo box.
-            ComboBoxPreDivePage.Enabled = False
+            ComboBox5.Enabled = False
         Else
             CancelPreDiveChange()
         End If
@@ -64,88 +64,88 @@ Partial Public Class UC_ReportPage0
     ''' callers outside this control can end editing without saving.
     ''' </summary>
     Public Sub CancelPreDiveChange()
-        ButtonChangePreDive.Text = StrChangePreDive0
-        TLP_Predive0.Enabled = False
-        TLP_Predive1.Enabled = False
+        btnClear.Text = StrChangePreDive0
+        TableLayoutPanel3.Enabled = False
+        Panel1.Enabled = False
         FlowLayoutPanel1.BackColor = Color.Silver
-        ButtonSavePreDive.Visible = False
-        ButtonResetPreDive.Visible = False
+        btnConnectionAll.Visible = False
+        btnDisconnectAll.Visible = False
 
         ' With this layout selected, the site, client and team are discarded before the project is
         ' reloaded. This team is left without divers, unlike the one built by Reset.
-        If ComboBoxPreDivePage.SelectedIndex = ComboBoxPreDivePage.Items.IndexOf(Strings.Str20_Mermaid) Then
+        If ComboBox5.SelectedIndex = ComboBox5.Items.IndexOf(Strings.Str20_Mermaid) Then
 
-            ComboBoxSite.SelectedIndex = -1
+            cmbAnalyerList.SelectedIndex = -1
             CurrentClient = New DiveClient
 
             CurrentTeam = New DiveTeam
 
 
-            Access1.LoadProject0()
+            FrmMain.LoadProject0()
 
         End If
 
 
         ' Puts the dive-number toggle back to its default. The guard skips the reset when the
         ' toggle is already there.
-        If TextBoxDiveNo.Text <> StrDiveNbr0 Then
-            TextBoxDiveNo.Text = StrDiveNbr0
-            LabelPDP1DiveNumberIncrement.Visible = False
-            ComboBoxPDP1DiveNo.Enabled = False
+        If btnFull.Text <> StrDiveNbr0 Then
+            btnFull.Text = StrDiveNbr0
+            btnNormal.Visible = False
+            TextBox3.Enabled = False
         End If
 
 
-        If ButtonPDP1DiveNo.Text <> StrDiveNbr0 Then
-            ButtonPDP1DiveNo.Text = StrDiveNbr0
-            ButtonPDP1DiveNoCancel.Visible = False
-            TextBoxPDP1DiveNo.Enabled = False
+        If btnFull2.Text <> StrDiveNbr0 Then
+            btnFull2.Text = StrDiveNbr0
+            btnNormal2.Visible = False
+            TextBox180.Enabled = False
         End If
 
         ' IndexOf returns -1 for a missing item, and -1 is also SelectedIndex when nothing is
         ' selected. The Contains check stops that pair from counting as a match.
-        If ComboBoxPreDivePage.Items.Contains(Strings.Str22_Custom) Then
-            If ComboBoxPreDivePage.SelectedIndex = ComboBoxPreDivePage.Items.IndexOf(Strings.Str22_Custom) Then
-                Access1.LoadProject1()
+        If ComboBox5.Items.Contains(Strings.Str22_Custom) Then
+            If ComboBox5.SelectedIndex = ComboBox5.Items.IndexOf(Strings.Str22_Custom) Then
+                FrmMain.LoadProject1()
             End If
         End If
-        ComboBoxPreDivePage.Enabled = True
+        ComboBox5.Enabled = True
     End Sub
 
 
-    Private Sub ButtonSavePreDive_Click(sender As Object, e As EventArgs) Handles ButtonSavePreDive.Click
+    Private Sub ButtonSavePreDive_Click(sender As Object, e As EventArgs) Handles btnConnectionAll.Click
 
-        Access1.SaveProjectInfo()
-        Access1.SaveUserInfo()
+        FrmMain.SaveProjectInfo()
+        FrmMain.SaveUserInfo()
         ' The saved diver count is the size of the in-memory team list, whatever layout is shown.
-        Access1.ChangeNbrOfDivers(CurrentTeam.Divers.Count)
-        TLP_Predive0.Enabled = False
-        TLP_Predive1.Enabled = False
+        FrmMain.ChangeNbrOfDivers(CurrentTeam.Divers.Count)
+        TableLayoutPanel3.Enabled = False
+        Panel1.Enabled = False
         FlowLayoutPanel1.BackColor = Color.Silver
-        ButtonSavePreDive.Visible = False
-        ButtonResetPreDive.Visible = False
+        btnConnectionAll.Visible = False
+        btnDisconnectAll.Visible = False
         ' Saving also ends edit mode. The caption must be reset, or the next click would act as a
         ' cancel.
-        If ButtonChangePreDive.Text <> StrChangePreDive0 Then
-            ButtonChangePreDive.Text = StrChangePreDive0
+        If btnClear.Text <> StrChangePreDive0 Then
+            btnClear.Text = StrChangePreDive0
         End If
-        ComboBoxPreDivePage.Enabled = True
+        ComboBox5.Enabled = True
     End Sub
 
 
-    Private Sub ComboBoxPreDivePage_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxPreDivePage.SelectedIndexChanged
+    Private Sub ComboBoxPreDivePage_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox5.SelectedIndexChanged
 
         ' With no selection, SelectedItem is Nothing and ToString throws. The empty Catch then
         ' skips both the layout change and LoadProject0.
         Try
             ' Choosing the custom item shows the customer layout. Any other item shows the
             ' standard one. Both then reload project 0.
-            If ComboBoxPreDivePage.SelectedItem.ToString = Strings.Str22_Custom Then
+            If ComboBox5.SelectedItem.ToString = Strings.Str22_Custom Then
                 ShowMermaidPage()
 
             Else
                 ShowDefaultPage()
             End If
-            Access1.LoadProject0()
+            FrmMain.LoadProject0()
         Catch ex As Exception
 
         End Try
@@ -156,11 +156,11 @@ Partial Public Class UC_ReportPage0
     ''' Only the layout that is currently visible is cleared. Fields on the hidden layout keep their
     ''' values.
     ''' </summary>
-    Private Sub ButtonResetPreDive_Click(sender As Object, e As EventArgs) Handles ButtonResetPreDive.Click
-        If TLP_Predive0.Visible Then
-            TextBoxClient.Text = Nothing
-            TextBoxVessel.Text = Nothing
-            ComboBoxSite.SelectedIndex = -1
+    Private Sub ButtonResetPreDive_Click(sender As Object, e As EventArgs) Handles btnDisconnectAll.Click
+        If TableLayoutPanel3.Visible Then
+            TextBox2.Text = Nothing
+            TextBox1.Text = Nothing
+            cmbAnalyerList.SelectedIndex = -1
             CurrentClient = New DiveClient()
             ' The team is rebuilt with one diver per device, as Init does, so the diver count
             ' stays at deviceqty.
@@ -171,59 +171,59 @@ Partial Public Class UC_ReportPage0
 
         End If
 
-        If TLP_Predive1.Visible Then
+        If Panel1.Visible Then
 
-            TextBoxPDP1Vessel.Text = Nothing
-            TextBoxPDP1Location.Text = Nothing
-            TextBoxPDP1Client.Text = Nothing
-            TextBoxPDP1JobNo.Text = Nothing
-            TextBoxPDP1OCM.Text = Nothing
-            TextBoxPDP1Supervisor.Text = Nothing
-            TextBoxPDP1Assistant.Text = Nothing
-            TextBoxPDP1Depth.Text = Nothing
-            TextBoxPDP1Contact1.Text = Nothing
-            TextBoxPDP1Contact2.Text = Nothing
-            TextBoxPDP1Contact3.Text = Nothing
-            TextBoxPDP1Diver10.Text = Nothing
-            TextBoxPDP1Diver11.Text = Nothing
-            TextBoxPDP1Standby0.Text = Nothing
-            TextBoxPDP1Tender10.Text = Nothing
-            TextBoxPDP1Tender11.Text = Nothing
-            TextBoxPDP1Bank10.Text = Nothing
-            TextBoxPDP1Bank11.Text = Nothing
-            TextBoxPDP1s1cyl1.Text = Nothing
-            TextBoxPDP1s1cyl2.Text = Nothing
-            TextBoxPDP1s2cyl1.Text = Nothing
-            TextBoxPDP1s2cyl2.Text = Nothing
-            TextBoxPDP1Bailout0.Text = Nothing
-            TextBoxPDP1Bailout1.Text = Nothing
-            TextBoxPDP1Notes.Text = Nothing
+            TextBox182.Text = Nothing
+            TextBox184.Text = Nothing
+            TextBox179.Text = Nothing
+            TextBox181.Text = Nothing
+            TextBox183.Text = Nothing
+            TextBox185.Text = Nothing
+            TextBox186.Text = Nothing
+            TextBox195.Text = Nothing
+            TextBox200.Text = Nothing
+            TextBox192.Text = Nothing
+            TextBox193.Text = Nothing
+            TextBox194.Text = Nothing
+            TextBox197.Text = Nothing
+            TextBox198.Text = Nothing
+            TextBox199.Text = Nothing
+            TextBox201.Text = Nothing
+            TextBox187.Text = Nothing
+            TextBox196.Text = Nothing
+            TextBox188.Text = Nothing
+            TextBox190.Text = Nothing
+            TextBox189.Text = Nothing
+            TextBox191.Text = Nothing
+            TextBox202.Text = Nothing
+            TextBox203.Text = Nothing
+            TextBox204.Text = Nothing
 
-            CheckBoxPDP1FFP.Checked = False
-            CheckBoxPDP1DMSV.Checked = False
-            CheckBoxPDP1Hose.Checked = False
-            CheckBoxPDP1Scuba.Checked = False
-            CheckBoxPDP1Fins.Checked = False
-            CheckBoxPDP1Vampr.Checked = False
-            CheckBoxPDP1Light.Checked = False
-            CheckBoxPDP1Mask.Checked = False
-            CheckBoxPDP1BootHarn.Checked = False
-            CheckBoxPDP1Belt.Checked = False
-            CheckBoxPDP1Comms.Checked = False
-            CheckBoxPDP1Strobe.Checked = False
-            CheckBoxPDP1Boots.Checked = False
-            CheckBoxPDP1Hood.Checked = False
-            CheckBoxPDP1Glove.Checked = False
-            CheckBoxPDP1Suit.Checked = False
+            CheckBox285.Checked = False
+            CheckBox286.Checked = False
+            CheckBox287.Checked = False
+            CheckBox288.Checked = False
+            CheckBox289.Checked = False
+            CheckBox290.Checked = False
+            CheckBox291.Checked = False
+            CheckBox292.Checked = False
+            CheckBox293.Checked = False
+            CheckBox294.Checked = False
+            CheckBox295.Checked = False
+            CheckBox296.Checked = False
+            CheckBox297.Checked = False
+            CheckBox298.Checked = False
+            CheckBox299.Checked = False
+            CheckBox300.Checked = False
 
-            ButtonPDP1DOB.Text = Nothing
-            ButtonPDP1Phone.Text = Nothing
-            ButtonPDP1Email.Text = Nothing
-            ButtonPDP1Address.Text = Nothing
+            TextBox205.Text = Nothing
+            TextBox206.Text = Nothing
+            TextBox207.Text = Nothing
+            TextBox208.Text = Nothing
 
-            ButtonPDP1WeBSO.Checked = False
-            ButtonPDP1DOBR.Checked = False
-            ButtonPDPEmailresultsCancel.Checked = False
+            CheckBox282.Checked = False
+            CheckBox283.Checked = False
+            CheckBox284.Checked = False
 
         End If
 
@@ -231,20 +231,20 @@ Partial Public Class UC_ReportPage0
     End Sub
     Public Sub ShowDefaultPage()
 
-        Access1.UC_Report1.PanelFilters.Visible = False
-        Access1.UC_Report1.TableLayoutPanelFilters.Visible = False
+        FrmMain.UC_Report1.PanelFilters.Visible = False
+        FrmMain.UC_Report1.TableLayoutPanelFilters.Visible = False
 
-        Access1.UC_Report1.GroupBoxFilterByView.Visible = True
-        Access1.UC_Report1.GroupBoxFilterByTeam.Visible = True
+        FrmMain.UC_Report1.GroupBoxFilterByView.Visible = True
+        FrmMain.UC_Report1.GroupBoxFilterByTeam.Visible = True
 
 
-        TLP_Predive0.Visible = True
-        TLP_Predive1.Visible = False
+        TableLayoutPanel3.Visible = True
+        Panel1.Visible = False
         Try
             ' This raises SelectedIndexChanged only when the index actually changes, so the
             ' re-entrant call stops. The Catch covers an empty list, where index 0 is out of
             ' range.
-            ComboBoxPreDivePage.SelectedIndex = 0
+            ComboBox5.SelectedIndex = 0
         Catch ex As Exception
 
         End Try
@@ -252,18 +252,18 @@ Partial Public Class UC_ReportPage0
     Public Sub ShowMermaidPage()
         ' The filter table is stacked 5 px below the filter panel. For example, a panel at y = 5
         ' with height 40 puts the table at y = 50.
-        Access1.UC_Report1.PanelFilters.Location = New Point(5, 5)
-        Dim y As Integer = Access1.UC_Report1.PanelFilters.Location.Y + Access1.UC_Report1.PanelFilters.Height
-        Access1.UC_Report1.TableLayoutPanelFilters.Location = New Point(5, y + 5)
+        FrmMain.UC_Report1.PanelFilters.Location = New Point(5, 5)
+        Dim y As Integer = FrmMain.UC_Report1.PanelFilters.Location.Y + FrmMain.UC_Report1.PanelFilters.Height
+        FrmMain.UC_Report1.TableLayoutPanelFilters.Location = New Point(5, y + 5)
 
-        Access1.UC_Report1.PanelFilters.Visible = True
-        Access1.UC_Report1.TableLayoutPanelFilters.Visible = True
+        FrmMain.UC_Report1.PanelFilters.Visible = True
+        FrmMain.UC_Report1.TableLayoutPanelFilters.Visible = True
 
-        Access1.UC_Report1.GroupBoxFilterByView.Visible = False
-        Access1.UC_Report1.GroupBoxFilterByTeam.Visible = False
+        FrmMain.UC_Report1.GroupBoxFilterByView.Visible = False
+        FrmMain.UC_Report1.GroupBoxFilterByTeam.Visible = False
 
-        TLP_Predive0.Visible = False
-        TLP_Predive1.Visible = True
+        TableLayoutPanel3.Visible = False
+        Panel1.Visible = True
     End Sub
 
 End Class

@@ -85,27 +85,27 @@ Partial Public Class UC_ReportPage0
         str.Append(devID.ToString)
         str.Append(dip.ps)
         ' With no selection, dip.ext is written so the field count stays fixed at seven.
-        If CurrentTeam.Divers(devID).ComboBoxDiver1.SelectedItem IsNot Nothing Then
-            s = CurrentTeam.Divers(devID).ComboBoxDiver1.SelectedItem.ToString.Replace(dip.ps, dip.ext)
+        If CurrentTeam.Divers(devID).Cb_Diver.SelectedItem IsNot Nothing Then
+            s = CurrentTeam.Divers(devID).Cb_Diver.SelectedItem.ToString.Replace(dip.ps, dip.ext)
         Else
             s = dip.ext
         End If
         str.Append(s)
         str.Append(dip.ps)
-        If CurrentTeam.Divers(devID).ComboBoxDiver2.SelectedItem IsNot Nothing Then
-            s = CurrentTeam.Divers(devID).ComboBoxDiver2.SelectedItem.ToString.Replace(dip.ps, dip.ext)
+        If CurrentTeam.Divers(devID).Cb_Tender.SelectedItem IsNot Nothing Then
+            s = CurrentTeam.Divers(devID).Cb_Tender.SelectedItem.ToString.Replace(dip.ps, dip.ext)
         Else
             s = dip.ext
         End If
         str.Append(s)
         str.Append(dip.ps)
-        s = CurrentTeam.Divers(devID).NumericUpDownDiver1.Text.Replace(dip.ps, dip.ext)
+        s = CurrentTeam.Divers(devID).TB_Bank1.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = CurrentTeam.Divers(devID).NumericUpDownDiver2.Text.Replace(dip.ps, dip.ext)
+        s = CurrentTeam.Divers(devID).TB_Bank2.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = CurrentTeam.Divers(devID).NumericUpDownDiver3.Text.Replace(dip.ps, dip.ext)
+        s = CurrentTeam.Divers(devID).TB_Bailout.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         Return str.ToString
     End Function
@@ -149,17 +149,17 @@ Partial Public Class UC_ReportPage0
                 End If
                 ' A ComboBox only selects an item already in its list, so the name is added before
                 ' SelectedItem is set.
-                If Not CurrentTeam.Divers(devID).ComboBoxDiver1.Items.Contains(s(2)) Then
-                    CurrentTeam.Divers(devID).ComboBoxDiver1.Items.Add(s(2))
+                If Not CurrentTeam.Divers(devID).Cb_Diver.Items.Contains(s(2)) Then
+                    CurrentTeam.Divers(devID).Cb_Diver.Items.Add(s(2))
                 End If
-                If Not CurrentTeam.Divers(devID).ComboBoxDiver2.Items.Contains(s(3)) Then
-                    CurrentTeam.Divers(devID).ComboBoxDiver2.Items.Add(s(3))
+                If Not CurrentTeam.Divers(devID).Cb_Tender.Items.Contains(s(3)) Then
+                    CurrentTeam.Divers(devID).Cb_Tender.Items.Add(s(3))
                 End If
-                CurrentTeam.Divers(devID).ComboBoxDiver1.SelectedItem = s(2)
-                CurrentTeam.Divers(devID).ComboBoxDiver2.SelectedItem = s(3)
-                CurrentTeam.Divers(devID).NumericUpDownDiver1.Text = s(4)
-                CurrentTeam.Divers(devID).NumericUpDownDiver2.Text = s(5)
-                CurrentTeam.Divers(devID).NumericUpDownDiver3.Text = s(6)
+                CurrentTeam.Divers(devID).Cb_Diver.SelectedItem = s(2)
+                CurrentTeam.Divers(devID).Cb_Tender.SelectedItem = s(3)
+                CurrentTeam.Divers(devID).TB_Bank1.Text = s(4)
+                CurrentTeam.Divers(devID).TB_Bank2.Text = s(5)
+                CurrentTeam.Divers(devID).TB_Bailout.Text = s(6)
             Catch ex As Exception
             End Try
         End If
@@ -168,7 +168,7 @@ Partial Public Class UC_ReportPage0
     ''' <summary>
     ''' Hands the shared Members list and CurrentTeam to the modal team dialog.
     ''' </summary>
-    Private Sub S2PButton1_Click(sender As Object, e As EventArgs)
+    Private Sub S2PButton1_Click(sender As Object, e As EventArgs) Handles btn_SetHomPos.Click
         cxs = New Frm2_Team(Members, CurrentTeam, cxu)
         cxs.ShowDialog()
     End Sub
@@ -244,10 +244,10 @@ Partial Public Class UC_ReportPage0
                     c.city = s(7)
                     c.zipcode = s(8)
                     c.country = s(9)
-                    ' DiveClients and the ComboBoxClient3 items are added together so a selection
+                    ' DiveClients and the cmbAnalyerList items are added together so a selection
                     ' can be looked up by profile name.
                     DiveClients.Add(c)
-                    ComboBoxClient3.Items.Add(c.clientprofile)
+                    cmbAnalyerList.Items.Add(c.clientprofile)
                 End If
             Catch ex As Exception
             End Try
@@ -263,14 +263,14 @@ Partial Public Class UC_ReportPage0
         Dim str As New StringBuilder
         str.Append(dip.city1)
         str.Append(dip.ps)
-        s = ComboBoxClient1.Text.Replace(dip.ps, dip.ext)
+        s = TextBox1.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = ComboBoxClient2.Text.Replace(dip.ps, dip.ext)
+        s = TextBox2.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        If ComboBoxClient3.SelectedItem IsNot Nothing Then
-            s = ComboBoxClient3.SelectedItem.ToString.Replace(dip.ps, dip.ext)
+        If cmbAnalyerList.SelectedItem IsNot Nothing Then
+            s = cmbAnalyerList.SelectedItem.ToString.Replace(dip.ps, dip.ext)
         Else
             s = dip.ext
         End If
@@ -312,13 +312,13 @@ Partial Public Class UC_ReportPage0
         Dim s() As String = Split(Params, dip.ps)
         If s.Count >= 17 Then
             Try
-                ComboBoxClient1.Text = s(1)
-                ComboBoxClient2.Text = s(2)
+                TextBox1.Text = s(1)
+                TextBox2.Text = s(2)
                 ' Every matching item sets the selection, so with duplicate profile names the last
                 ' one wins.
-                For i = 0 To ComboBoxClient3.Items.Count - 1
-                    If ComboBoxClient3.Items(i) = s(3) Then
-                        ComboBoxClient3.SelectedIndex = i
+                For i = 0 To cmbAnalyerList.Items.Count - 1
+                    If cmbAnalyerList.Items(i) = s(3) Then
+                        cmbAnalyerList.SelectedIndex = i
                         existedClient = True
                     End If
                 Next
@@ -334,8 +334,8 @@ Partial Public Class UC_ReportPage0
                     c.zipcode = s(10)
                     c.country = s(11)
                     DiveClients.Add(c)
-                    ComboBoxClient3.Items.Add(c.clientprofile)
-                    ComboBoxClient3.SelectedItem = c.clientprofile
+                    cmbAnalyerList.Items.Add(c.clientprofile)
+                    cmbAnalyerList.SelectedItem = c.clientprofile
                 End If
                 ' Restores the supervisor fields whether or not a client profile matched.
                 InitProjectSupervisor(s(12), s(13), s(14))
@@ -348,12 +348,12 @@ Partial Public Class UC_ReportPage0
     ''' Never leaves CurrentClient as Nothing: no selection, no match or any error all yield an
     ''' empty DiveClient.
     ''' </summary>
-    Private Sub ComboBoxClient3_SelectedValueChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBoxClient3_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmbAnalyerList.SelectedValueChanged
         Try
-            If ComboBoxClient3.SelectedIndex <> -1 Then
+            If cmbAnalyerList.SelectedIndex <> -1 Then
                 ' SelectedItem is an Object here, so the comparison with clientprofile is
                 ' late-bound.
-                CurrentClient = DiveClients.Find(Function(q) q.clientprofile = ComboBoxClient3.SelectedItem)
+                CurrentClient = DiveClients.Find(Function(q) q.clientprofile = cmbAnalyerList.SelectedItem)
                 If CurrentClient Is Nothing Then
                     CurrentClient = New DiveClient
                 End If
@@ -365,7 +365,7 @@ Partial Public Class UC_ReportPage0
         End Try
     End Sub
 
-    Private Sub C3PButton1_Click(sender As Object, e As EventArgs)
+    Private Sub C3PButton1_Click(sender As Object, e As EventArgs) Handles btnGetInfo.Click
         cxt = New Frm2_ClientProfile(cxu)
         cxt.ShowDialog()
     End Sub
@@ -378,34 +378,34 @@ Partial Public Class UC_ReportPage0
         Dim str As New StringBuilder
         str.Append(dip.SWCFN)
         str.Append(dip.ps)
-        s = TextBoxCompany5.Text.Replace(dip.ps, dip.ext)
+        s = FrmMain.UC_Report1.TextBoxContact.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBoxCompany10.Text.Replace(dip.ps, dip.ext)
+        s = FrmMain.UC_Report1.TextBoxCity.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = FrmMain.UC_Report1.CompanyName.Text.Replace(dip.ps, dip.ext)
+        s = FrmMain.UC_Report1.TextBoxCompany.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = FrmMain.UC_Report1.CompanyAddress.Text.Replace(dip.ps, dip.ext)
+        s = FrmMain.UC_Report1.TextBoxAddress.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = FrmMain.UC_Report1.CompanyTel.Text.Replace(dip.ps, dip.ext)
+        s = FrmMain.UC_Report1.TextBoxPhone.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
         s = FrmMain.UC_Report1.CompanyFax.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = FrmMain.UC_Report1.CompanyMail.Text.Replace(dip.ps, dip.ext)
+        s = FrmMain.UC_Report1.TextBoxEmail.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
         s = FrmMain.UC_Report1.CompanyWeb.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = FrmMain.UC_Report1.TextBox3.Text.Replace(dip.ps, dip.ext)
+        s = FrmMain.UC_Report1.TextBoxCountry.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = FrmMain.UC_Report1.TextBox4.Text.Replace(dip.ps, dip.ext)
+        s = FrmMain.UC_Report1.TextBoxZipCode.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
         s = FrmMain.UC_Report1.CompanyLogo.Text.Replace(dip.ps, dip.ext)
@@ -427,16 +427,16 @@ Partial Public Class UC_ReportPage0
         Dim s() As String = Split(Params, dip.ps)
         If s.Count >= 14 Then
             Try
-                TextBoxCompany5.Text = s(1)
-                TextBoxCompany10.Text = s(2)
-                FrmMain.UC_Report1.CompanyName.Text = s(3)
-                FrmMain.UC_Report1.CompanyAddress.Text = s(4)
-                FrmMain.UC_Report1.CompanyTel.Text = s(5)
+                FrmMain.UC_Report1.TextBoxContact.Text = s(1)
+                FrmMain.UC_Report1.TextBoxCity.Text = s(2)
+                FrmMain.UC_Report1.TextBoxCompany.Text = s(3)
+                FrmMain.UC_Report1.TextBoxAddress.Text = s(4)
+                FrmMain.UC_Report1.TextBoxPhone.Text = s(5)
                 FrmMain.UC_Report1.CompanyFax.Text = s(6)
-                FrmMain.UC_Report1.CompanyMail.Text = s(7)
+                FrmMain.UC_Report1.TextBoxEmail.Text = s(7)
                 FrmMain.UC_Report1.CompanyWeb.Text = s(8)
-                FrmMain.UC_Report1.TextBox3.Text = s(9)
-                FrmMain.UC_Report1.TextBox4.Text = s(10)
+                FrmMain.UC_Report1.TextBoxCountry.Text = s(9)
+                FrmMain.UC_Report1.TextBoxZipCode.Text = s(10)
                 FrmMain.UC_Report1.CompanyLogo.Text = s(11)
                 FrmMain.UC_Report1.TextBox2.Text = s(12)
                 FrmMain.UC_Report1.TextBox1.Text = s(13)
@@ -517,131 +517,131 @@ Partial Public Class UC_ReportPage0
         Dim str As New StringBuilder
         str.Append(dip.ximmer)
         str.Append(dip.ps)
-        s = TextBoxWeightAir.Text.Replace(dip.ps, dip.ext)
+        s = TextBox179.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBoxWeightWater.Text.Replace(dip.ps, dip.ext)
+        s = TextBox181.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBoxHoist.Text.Replace(dip.ps, dip.ext)
+        s = TextBox182.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBoxWinch.Text.Replace(dip.ps, dip.ext)
+        s = TextBox183.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBoxSling.Text.Replace(dip.ps, dip.ext)
+        s = TextBox184.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBoxDBV.Text.Replace(dip.ps, dip.ext)
+        s = TextBox185.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox49.Text.Replace(dip.ps, dip.ext)
+        s = TextBox186.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox30.Text.Replace(dip.ps, dip.ext)
+        s = TextBox195.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox31.Text.Replace(dip.ps, dip.ext)
+        s = TextBox200.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox32.Text.Replace(dip.ps, dip.ext)
+        s = TextBox187.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox33.Text.Replace(dip.ps, dip.ext)
+        s = TextBox192.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox34.Text.Replace(dip.ps, dip.ext)
+        s = TextBox193.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox35.Text.Replace(dip.ps, dip.ext)
+        s = TextBox194.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox36.Text.Replace(dip.ps, dip.ext)
+        s = TextBox196.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox37.Text.Replace(dip.ps, dip.ext)
+        s = TextBox197.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox38.Text.Replace(dip.ps, dip.ext)
+        s = TextBox198.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox39.Text.Replace(dip.ps, dip.ext)
+        s = TextBox199.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox40.Text.Replace(dip.ps, dip.ext)
+        s = TextBox201.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox41.Text.Replace(dip.ps, dip.ext)
+        s = TextBox202.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox42.Text.Replace(dip.ps, dip.ext)
+        s = TextBox203.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox43.Text.Replace(dip.ps, dip.ext)
+        s = TextBox204.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox44.Text.Replace(dip.ps, dip.ext)
+        s = TextBox188.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox45.Text.Replace(dip.ps, dip.ext)
+        s = TextBox189.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox46.Text.Replace(dip.ps, dip.ext)
+        s = TextBox190.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox47.Text.Replace(dip.ps, dip.ext)
+        s = TextBox191.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
         ' Checkboxes are written 31 down to 24, then 32 to 39, then 44 to 46, not in numeric
         ' order. CheckState.ToString writes the enum name, such as Checked or Indeterminate.
-        str.Append(CheckBox31.CheckState.ToString)
+        str.Append(CheckBox300.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox30.CheckState.ToString)
+        str.Append(CheckBox299.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox29.CheckState.ToString)
+        str.Append(CheckBox298.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox28.CheckState.ToString)
+        str.Append(CheckBox297.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox27.CheckState.ToString)
+        str.Append(CheckBox296.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox26.CheckState.ToString)
+        str.Append(CheckBox295.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox25.CheckState.ToString)
+        str.Append(CheckBox294.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox24.CheckState.ToString)
+        str.Append(CheckBox293.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox32.CheckState.ToString)
+        str.Append(CheckBox292.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox33.CheckState.ToString)
+        str.Append(CheckBox291.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox34.CheckState.ToString)
+        str.Append(CheckBox290.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox35.CheckState.ToString)
+        str.Append(CheckBox289.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox36.CheckState.ToString)
+        str.Append(CheckBox288.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox37.CheckState.ToString)
+        str.Append(CheckBox287.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox38.CheckState.ToString)
+        str.Append(CheckBox286.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox39.CheckState.ToString)
+        str.Append(CheckBox285.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox44.CheckState.ToString)
+        str.Append(CheckBox282.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox45.CheckState.ToString)
+        str.Append(CheckBox283.Checked.ToString)
         str.Append(dip.ps)
-        str.Append(CheckBox46.CheckState.ToString)
+        str.Append(CheckBox284.Checked.ToString)
         str.Append(dip.ps)
-        s = TextBox50.Text.Replace(dip.ps, dip.ext)
+        s = TextBox205.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox51.Text.Replace(dip.ps, dip.ext)
+        s = TextBox206.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox52.Text.Replace(dip.ps, dip.ext)
+        s = TextBox207.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         str.Append(dip.ps)
-        s = TextBox53.Text.Replace(dip.ps, dip.ext)
+        s = TextBox208.Text.Replace(dip.ps, dip.ext)
         str.Append(s)
         Return str.ToString
     End Function

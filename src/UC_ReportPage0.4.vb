@@ -15,56 +15,56 @@ Partial Public Class UC_ReportPage0
             ' fields keep their old values and the exception is dropped. The fields already
             ' assigned keep their new values.
             Try
-                txtd_D2XY.Text = part(1)
-                txtd_D2X.Text = part(2)
-                txtd_D2Y.Text = part(3)
-                txtd_D1XY.Text = part(4)
-                txtd_D1Y.Text = part(5)
-                txtd_D1X.Text = part(6)
-                txtd_donmstart.Text = part(7)
-                txtd_donmend.Text = part(8)
-                txtd_donmbank4.Text = part(9)
-                txtd_donmbank3.Text = part(10)
-                txtd_donmbank2.Text = part(11)
-                txtd_banktend1.Text = part(12)
-                txtd_banktend2.Text = part(13)
-                txtd_banktend4.Text = part(14)
-                txtd_banktend3.Text = part(15)
-                txtd_bailoutstart.Text = part(16)
-                txtd_bailoutend.Text = part(17)
-                txtd_bailoutbank4.Text = part(18)
-                txtd_bailoutbank3.Text = part(19)
-                txtd_bailoutbank2.Text = part(20)
-                txtd_divestart.Text = part(21)
-                txtd_divebank4.Text = part(22)
-                txtd_divebank3.Text = part(23)
-                txtd_divebank2.Text = part(24)
-                txtd_diveend.Text = part(25)
+                TextBox179.Text = part(1)
+                TextBox181.Text = part(2)
+                TextBox182.Text = part(3)
+                TextBox183.Text = part(4)
+                TextBox184.Text = part(5)
+                TextBox185.Text = part(6)
+                TextBox186.Text = part(7)
+                TextBox195.Text = part(8)
+                TextBox200.Text = part(9)
+                TextBox187.Text = part(10)
+                TextBox192.Text = part(11)
+                TextBox193.Text = part(12)
+                TextBox194.Text = part(13)
+                TextBox196.Text = part(14)
+                TextBox197.Text = part(15)
+                TextBox198.Text = part(16)
+                TextBox199.Text = part(17)
+                TextBox201.Text = part(18)
+                TextBox202.Text = part(19)
+                TextBox203.Text = part(20)
+                TextBox204.Text = part(21)
+                TextBox188.Text = part(22)
+                TextBox189.Text = part(23)
+                TextBox190.Text = part(24)
+                TextBox191.Text = part(25)
                 ' Boolean.Parse accepts only True or False, in any case and with surrounding
                 ' spaces. Any other text throws and stops loading here.
-                chkd_donmstart.CheckState = IIf(Boolean.Parse(part(26)), CheckState.Checked, CheckState.Unchecked)
-                chkd_donmend.CheckState = IIf(Boolean.Parse(part(27)), CheckState.Checked, CheckState.Unchecked)
-                chkd_donmbank4.CheckState = IIf(Boolean.Parse(part(28)), CheckState.Checked, CheckState.Unchecked)
-                chkd_donmbank3.CheckState = IIf(Boolean.Parse(part(29)), CheckState.Checked, CheckState.Unchecked)
-                chkd_banktend1.CheckState = IIf(Boolean.Parse(part(30)), CheckState.Checked, CheckState.Unchecked)
-                chkd_banktend2.CheckState = IIf(Boolean.Parse(part(31)), CheckState.Checked, CheckState.Unchecked)
-                chkd_banktend4.CheckState = IIf(Boolean.Parse(part(32)), CheckState.Checked, CheckState.Unchecked)
-                chkd_banktend3.CheckState = IIf(Boolean.Parse(part(33)), CheckState.Checked, CheckState.Unchecked)
-                chkd_bailoutstart.CheckState = IIf(Boolean.Parse(part(34)), CheckState.Checked, CheckState.Unchecked)
-                chkd_bailoutend.CheckState = IIf(Boolean.Parse(part(35)), CheckState.Checked, CheckState.Unchecked)
-                chkd_bailoutbank4.CheckState = IIf(Boolean.Parse(part(36)), CheckState.Checked, CheckState.Unchecked)
-                chkd_bailoutbank3.CheckState = IIf(Boolean.Parse(part(37)), CheckState.Checked, CheckState.Unchecked)
-                chkd_divestart.CheckState = IIf(Boolean.Parse(part(38)), CheckState.Checked, CheckState.Unchecked)
-                chkd_divebank4.CheckState = IIf(Boolean.Parse(part(39)), CheckState.Checked, CheckState.Unchecked)
-                chkd_divebank3.CheckState = IIf(Boolean.Parse(part(40)), CheckState.Checked, CheckState.Unchecked)
-                chkd_divebank2.CheckState = IIf(Boolean.Parse(part(41)), CheckState.Checked, CheckState.Unchecked)
-                chkd_diveend.CheckState = IIf(Boolean.Parse(part(42)), CheckState.Checked, CheckState.Unchecked)
-                chkd_d2x.CheckState = IIf(Boolean.Parse(part(43)), CheckState.Checked, CheckState.Unchecked)
-                chkd_d2y.CheckState = IIf(Boolean.Parse(part(44)), CheckState.Checked, CheckState.Unchecked)
-                txtd_D1X2.Text = part(45)
-                txtd_D1Y2.Text = part(46)
-                txtd_D2Y2.Text = part(47)
-                txtd_D2X2.Text = part(48)
+                CheckBox300.CheckState = IIf(Boolean.Parse(part(26)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox299.CheckState = IIf(Boolean.Parse(part(27)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox298.CheckState = IIf(Boolean.Parse(part(28)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox297.CheckState = IIf(Boolean.Parse(part(29)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox296.CheckState = IIf(Boolean.Parse(part(30)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox295.CheckState = IIf(Boolean.Parse(part(31)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox294.CheckState = IIf(Boolean.Parse(part(32)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox293.CheckState = IIf(Boolean.Parse(part(33)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox292.CheckState = IIf(Boolean.Parse(part(34)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox291.CheckState = IIf(Boolean.Parse(part(35)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox290.CheckState = IIf(Boolean.Parse(part(36)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox289.CheckState = IIf(Boolean.Parse(part(37)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox288.CheckState = IIf(Boolean.Parse(part(38)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox287.CheckState = IIf(Boolean.Parse(part(39)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox286.CheckState = IIf(Boolean.Parse(part(40)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox285.CheckState = IIf(Boolean.Parse(part(41)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox282.CheckState = IIf(Boolean.Parse(part(42)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox283.CheckState = IIf(Boolean.Parse(part(43)), CheckState.Checked, CheckState.Unchecked)
+                CheckBox284.CheckState = IIf(Boolean.Parse(part(44)), CheckState.Checked, CheckState.Unchecked)
+                TextBox205.Text = part(45)
+                TextBox206.Text = part(46)
+                TextBox207.Text = part(47)
+                TextBox208.Text = part(48)
             Catch ex As Exception
 
             End Try
@@ -75,19 +75,19 @@ Partial Public Class UC_ReportPage0
     ''' Entering edit mode copies the current number into txtd_DiveNbr as a backup. Leaving it
     ''' copies the edited number there instead and publishes it to ReportDiveNbr.
     ''' </summary>
-    Private Sub lbl_DiveNbr_MouseClick(sender As Object, e As EventArgs)
+    Private Sub lbl_DiveNbr_MouseClick(sender As Object, e As EventArgs) Handles btnFull.Click
 
-        If lbl_DiveNbr.Text = StrDiveNbr0 Then
-            txtd_DiveNbr.Text = txt_DiveNbr.Text
-            lbl_DiveNbr.Text = StrDiveNbr1
-            btn_DiveNbrClear.Visible = True
-            txt_DiveNbr.Enabled = True
+        If btnFull.Text = StrDiveNbr0 Then
+            txtd_DiveNbr = TextBox3.Text
+            btnFull.Text = StrDiveNbr1
+            btnNormal.Visible = True
+            TextBox3.Enabled = True
         Else
-            txtd_DiveNbr.Text = txt_DiveNbr.Text
-            lbl_DiveNbr.Text = StrDiveNbr0
-            btn_DiveNbrClear.Visible = False
-            txt_DiveNbr.Enabled = False
-            Global.A.B.b.C.ReportDiveNbr = txtd_DiveNbr.Text
+            txtd_DiveNbr = TextBox3.Text
+            btnFull.Text = StrDiveNbr0
+            btnNormal.Visible = False
+            TextBox3.Enabled = False
+            Global.A.B.b.C.ReportDiveNbr = txtd_DiveNbr
         End If
 
     End Sub
@@ -96,12 +96,12 @@ Partial Public Class UC_ReportPage0
     ''' Cancels editing: restores the number saved on entry and locks the box without publishing
     ''' anything.
     ''' </summary>
-    Private Sub btn_DiveNbrClear_Click(sender As Object, e As EventArgs)
+    Private Sub btn_DiveNbrClear_Click(sender As Object, e As EventArgs) Handles btnNormal.Click
 
-        txt_DiveNbr.Text = txtd_DiveNbr.Text
-        lbl_DiveNbr.Text = StrDiveNbr0
-        btn_DiveNbrClear.Visible = False
-        txt_DiveNbr.Enabled = False
+        TextBox3.Text = txtd_DiveNbr
+        btnFull.Text = StrDiveNbr0
+        btnNormal.Visible = False
+        TextBox3.Enabled = False
 
     End Sub
 
@@ -109,7 +109,7 @@ Partial Public Class UC_ReportPage0
     ''' Only backspace (8) and the digits 0 to 9 (codes 48 to 57) reach the box. Every other key
     ''' press is swallowed.
     ''' </summary>
-    Private Sub txt_DiveNbr_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txt_DiveNbr_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox3.KeyPress
 
         If Not (Asc(e.KeyChar) = 8) Then
             If Not (Asc(e.KeyChar) >= 48 And Asc(e.KeyChar) <= 57) Then
@@ -123,26 +123,26 @@ Partial Public Class UC_ReportPage0
     ''' Same toggle as the dive number, but the state captions are the fixed ajd.alo.iu and
     ''' ajd.alo.cs. They are not the language-dependent StrChangePreDive0 and StrChangePreDive1.
     ''' </summary>
-    Private Sub lbl_ChangePreviousDive_MouseClick(sender As Object, e As EventArgs)
+    Private Sub lbl_ChangePreviousDive_MouseClick(sender As Object, e As EventArgs) Handles btnFull2.Click
 
-        If lbl_ChangePreviousDive.Text = ajd.alo.iu Then
+        If btnFull2.Text = ajd.alo.iu Then
 
-            txtd_ChangePreviousDive.Text = txt_ChangePreviousDive.Text
+            txtd_ChangePreviousDive = TextBox180.Text
 
-            lbl_ChangePreviousDive.Text = ajd.alo.cs
+            btnFull2.Text = ajd.alo.cs
 
-            btn_ChangePreviousDiveClear.Visible = True
-            txt_ChangePreviousDive.Enabled = True
+            btnNormal2.Visible = True
+            TextBox180.Enabled = True
 
         Else
-            txtd_ChangePreviousDive.Text = txt_ChangePreviousDive.Text
+            txtd_ChangePreviousDive = TextBox180.Text
 
-            lbl_ChangePreviousDive.Text = ajd.alo.iu
+            btnFull2.Text = ajd.alo.iu
 
-            btn_ChangePreviousDiveClear.Visible = False
-            txt_ChangePreviousDive.Enabled = False
+            btnNormal2.Visible = False
+            TextBox180.Enabled = False
 
-            Global.A.B.b.C.ReportDiveNbr = txtd_ChangePreviousDive.Text
+            Global.A.B.b.C.ReportDiveNbr = txtd_ChangePreviousDive
 
         End If
 
@@ -151,16 +151,16 @@ Partial Public Class UC_ReportPage0
     ''' <summary>
     ''' Restores the value saved when editing began and locks the box.
     ''' </summary>
-    Private Sub btn_ChangePreviousDiveClear_Click(sender As Object, e As EventArgs)
+    Private Sub btn_ChangePreviousDiveClear_Click(sender As Object, e As EventArgs) Handles btnNormal2.Click
 
-        txt_ChangePreviousDive.Text = txtd_ChangePreviousDive.Text
-        lbl_ChangePreviousDive.Text = ajd.alo.iu
-        btn_ChangePreviousDiveClear.Visible = False
-        txt_ChangePreviousDive.Enabled = False
+        TextBox180.Text = txtd_ChangePreviousDive
+        btnFull2.Text = ajd.alo.iu
+        btnNormal2.Visible = False
+        TextBox180.Enabled = False
 
     End Sub
 
-    Private Sub txt_ChangePreviousDive_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txt_ChangePreviousDive_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox180.KeyPress
 
         If Not (Asc(e.KeyChar) = 8) Then
             If Not (Asc(e.KeyChar) >= 48 And Asc(e.KeyChar) <= 57) Then
@@ -177,59 +177,59 @@ Partial Public Class UC_ReportPage0
 
         cxu = _language
 
-        ' Each branch resets lbl_DiveNbr to its locked caption but leaves txt_DiveNbr.Enabled as
+        ' Each branch resets btnFull to its locked caption but leaves TextBox3.Enabled as
         ' it was. The next click then always takes the enter-edit path.
         Select Case _language
 
             Case ajd.alo.bE
 
-                lbl_DiveProjectReport.Text = ajd.alo.OT
+                GroupBox7.Text = ajd.alo.OT
 
-                lbl_DiveNewJob.Text = ajd.alo.CV
+                Label1.Text = ajd.alo.CV
 
-                lbl_DiveNMTStart.Text = ajd.alo.aeE
+                Label54.Text = ajd.alo.aeE
 
-                lbl_DiveNMTEnd.Text = ajd.alo.aee
+                Label55.Text = ajd.alo.aee
 
-                lbl_DiveNMTBank.Text = ajd.alo.aeF
+                Label8.Text = ajd.alo.aeF
 
                 StrDiveNbr0 = ajd.alo.aef
 
                 StrDiveNbr1 = ajd.alo.cX
 
-                lbl_DiveNbr.Text = StrDiveNbr0
+                btnFull.Text = StrDiveNbr0
 
-                btn_DiveNbrClear.Text = ajd.alo.cx
+                btnNormal.Text = ajd.alo.cx
 
-                lbl_BankTender.Text = ajd.alo.aeG
+                Label11.Text = ajd.alo.aeG
 
-                lbl_BailoutStart.Text = ajd.alo.aDf
+                GroupBox6.Text = ajd.alo.aDf
 
-                lbl_Bailout.Text = ajd.alo.aeg
+                Label137.Text = ajd.alo.aeg
 
                 ' A new Font is built on every call. Two codes use 10 pt bold here and 12 pt bold
-                ' for lbl_ChangePreDive.
-                lbl_Bailout.Font = New Drawing.Font(lbl_Bailout.Font.FontFamily, 10, FontStyle.Bold)
+                ' for btnClear.
+                Label137.Font = New Drawing.Font(Label137.Font.FontFamily, 10, FontStyle.Bold)
 
-                lbl_BailoutEnd.Text = ajd.alo.aeH
+                btnGetInfo.Text = ajd.alo.aeH
 
-                lbl_Dive.Text = ajd.alo.cv
+                GroupBox18.Text = ajd.alo.cv
 
-                lbl_DiveChange.Text = ajd.alo.aeh
+                btn_SetHomPos.Text = ajd.alo.aeh
 
                 StrChangePreDive0 = ajd.alo.aeI
 
                 StrChangePreDive1 = ajd.alo.cx
 
-                lbl_ChangePreDive.Text = StrChangePreDive0
+                btnClear.Text = StrChangePreDive0
 
-                lbl_ChangePreDive.Font = New Drawing.Font(lbl_ChangePreDive.Font.FontFamily, 12, FontStyle.Bold)
+                btnClear.Font = New Drawing.Font(btnClear.Font.FontFamily, 12, FontStyle.Bold)
 
-                lbl_ChangeBank.Text = ajd.alo.aei
+                btnConnectionAll.Text = ajd.alo.aei
 
-                lbl_ChangeTender.Text = ajd.alo.aeJ
+                btnDisconnectAll.Text = ajd.alo.aeJ
 
-                lbl_ChangeDiver.Text = ajd.alo.aej
+                Label64.Text = ajd.alo.aej
 
                 StrSupervisor = ajd.alo.cW
 
@@ -248,51 +248,51 @@ Partial Public Class UC_ReportPage0
 
             Case ajd.alo.be
 
-                lbl_DiveProjectReport.Text = ajd.alo.oa
+                GroupBox7.Text = ajd.alo.oa
 
-                lbl_DiveNewJob.Text = ajd.alo.lh
+                Label1.Text = ajd.alo.lh
 
-                lbl_DiveNMTStart.Text = ajd.alo.aeK
+                Label54.Text = ajd.alo.aeK
 
-                lbl_DiveNMTEnd.Text = ajd.alo.aek
+                Label55.Text = ajd.alo.aek
 
-                lbl_DiveNMTBank.Text = ajd.alo.aeL
+                Label8.Text = ajd.alo.aeL
 
                 StrDiveNbr0 = ajd.alo.ael
 
                 StrDiveNbr1 = ajd.alo.cz
 
-                lbl_DiveNbr.Text = StrDiveNbr0
+                btnFull.Text = StrDiveNbr0
 
-                btn_DiveNbrClear.Text = ajd.alo.DA
+                btnNormal.Text = ajd.alo.DA
 
-                lbl_BankTender.Text = ajd.alo.aeM
+                Label11.Text = ajd.alo.aeM
 
-                lbl_BailoutStart.Text = ajd.alo.aem
+                GroupBox6.Text = ajd.alo.aem
 
-                lbl_Bailout.Text = ajd.alo.aeN
+                Label137.Text = ajd.alo.aeN
 
-                lbl_Bailout.Font = New Drawing.Font(lbl_Bailout.Font.FontFamily, 10, FontStyle.Bold)
+                Label137.Font = New Drawing.Font(Label137.Font.FontFamily, 10, FontStyle.Bold)
 
-                lbl_BailoutEnd.Text = ajd.alo.aen
+                btnGetInfo.Text = ajd.alo.aen
 
-                lbl_Dive.Text = ajd.alo.cY
+                GroupBox18.Text = ajd.alo.cY
 
-                lbl_DiveChange.Text = ajd.alo.aeO
+                btn_SetHomPos.Text = ajd.alo.aeO
 
                 StrChangePreDive0 = ajd.alo.aeo
 
                 StrChangePreDive1 = ajd.alo.DA
 
-                lbl_ChangePreDive.Text = StrChangePreDive0
+                btnClear.Text = StrChangePreDive0
 
-                lbl_ChangePreDive.Font = New Drawing.Font(lbl_ChangePreDive.Font.FontFamily, 12, FontStyle.Bold)
+                btnClear.Font = New Drawing.Font(btnClear.Font.FontFamily, 12, FontStyle.Bold)
 
-                lbl_ChangeBank.Text = ajd.alo.aeP
+                btnConnectionAll.Text = ajd.alo.aeP
 
-                lbl_ChangeTender.Text = ajd.alo.aep
+                btnDisconnectAll.Text = ajd.alo.aep
 
-                lbl_ChangeDiver.Text = ajd.alo.aeQ
+                Label64.Text = ajd.alo.aeQ
 
                 StrSupervisor = ajd.alo.cP
 
@@ -311,52 +311,52 @@ Partial Public Class UC_ReportPage0
 
             Case ajd.alo.bF
 
-                lbl_DiveProjectReport.Text = ajd.alo.aeR
+                GroupBox7.Text = ajd.alo.aeR
 
-                lbl_DiveNewJob.Text = ajd.alo.lq
+                Label1.Text = ajd.alo.lq
 
-                lbl_DiveNMTStart.Text = ajd.alo.aer
+                Label54.Text = ajd.alo.aer
 
-                lbl_DiveNMTEnd.Text = ajd.alo.aeS
+                Label55.Text = ajd.alo.aeS
 
-                lbl_DiveNMTBank.Text = ajd.alo.aes
+                Label8.Text = ajd.alo.aes
 
                 StrDiveNbr0 = ajd.alo.abj
 
                 StrDiveNbr1 = ajd.alo.DC
 
-                lbl_DiveNbr.Text = StrDiveNbr0
+                btnFull.Text = StrDiveNbr0
 
-                btn_DiveNbrClear.Text = ajd.alo.lL
+                btnNormal.Text = ajd.alo.lL
 
-                lbl_BankTender.Text = ajd.alo.aeT
+                Label11.Text = ajd.alo.aeT
 
-                lbl_BailoutStart.Text = ajd.alo.PF
+                GroupBox6.Text = ajd.alo.PF
 
-                lbl_Bailout.Text = ajd.alo.aet
+                Label137.Text = ajd.alo.aet
 
                 ' This code alone uses regular weight, at 9 pt here and 10 pt below.
-                lbl_Bailout.Font = New Drawing.Font(lbl_Bailout.Font.FontFamily, 9)
+                Label137.Font = New Drawing.Font(Label137.Font.FontFamily, 9)
 
-                lbl_BailoutEnd.Text = ajd.alo.aeU
+                btnGetInfo.Text = ajd.alo.aeU
 
-                lbl_Dive.Text = ajd.alo.aeu
+                GroupBox18.Text = ajd.alo.aeu
 
-                lbl_DiveChange.Text = ajd.alo.aeV
+                btn_SetHomPos.Text = ajd.alo.aeV
 
                 StrChangePreDive0 = ajd.alo.aev
 
                 StrChangePreDive1 = ajd.alo.lL
 
-                lbl_ChangePreDive.Text = StrChangePreDive0
+                btnClear.Text = StrChangePreDive0
 
-                lbl_ChangePreDive.Font = New Drawing.Font(lbl_ChangePreDive.Font.FontFamily, 10)
+                btnClear.Font = New Drawing.Font(btnClear.Font.FontFamily, 10)
 
-                lbl_ChangeBank.Text = ajd.alo.aeW
+                btnConnectionAll.Text = ajd.alo.aeW
 
-                lbl_ChangeTender.Text = ajd.alo.aew
+                btnDisconnectAll.Text = ajd.alo.aew
 
-                lbl_ChangeDiver.Text = ajd.alo.aeX
+                Label64.Text = ajd.alo.aeX
 
                 StrSupervisor = ajd.alo.Da
 
@@ -374,52 +374,52 @@ Partial Public Class UC_ReportPage0
 
             Case Else
 
-                lbl_DiveProjectReport.Text = ajd.alo.lY
+                GroupBox7.Text = ajd.alo.lY
 
-                lbl_DiveNewJob.Text = ajd.alo.CV
+                Label1.Text = ajd.alo.CV
 
-                lbl_DiveNMTStart.Text = ajd.alo.CW
+                Label54.Text = ajd.alo.CW
 
-                lbl_DiveNMTEnd.Text = ajd.alo.aDm
+                Label55.Text = ajd.alo.aDm
 
-                lbl_DiveNMTBank.Text = ajd.alo.aDl
+                Label8.Text = ajd.alo.aDl
 
-                ' These are the same constants lbl_ChangePreviousDive uses as its state captions.
+                ' These are the same constants btnFull2 uses as its state captions.
                 StrDiveNbr0 = ajd.alo.iu
 
                 StrDiveNbr1 = ajd.alo.cs
 
-                lbl_DiveNbr.Text = StrDiveNbr0
+                btnFull.Text = StrDiveNbr0
 
-                btn_DiveNbrClear.Text = ajd.alo.cr
+                btnNormal.Text = ajd.alo.cr
 
-                lbl_BankTender.Text = ajd.alo.aex
+                Label11.Text = ajd.alo.aex
 
-                lbl_BailoutStart.Text = ajd.alo.aDf
+                GroupBox6.Text = ajd.alo.aDf
 
-                lbl_Bailout.Text = ajd.alo.jL
+                Label137.Text = ajd.alo.jL
 
-                lbl_Bailout.Font = New Drawing.Font(lbl_Bailout.Font.FontFamily, 10, FontStyle.Bold)
+                Label137.Font = New Drawing.Font(Label137.Font.FontFamily, 10, FontStyle.Bold)
 
-                lbl_BailoutEnd.Text = ajd.alo.aeY
+                btnGetInfo.Text = ajd.alo.aeY
 
-                lbl_Dive.Text = ajd.alo.aey
+                GroupBox18.Text = ajd.alo.aey
 
-                lbl_DiveChange.Text = ajd.alo.cq
+                btn_SetHomPos.Text = ajd.alo.cq
 
                 StrChangePreDive0 = ajd.alo.aEZ
 
                 StrChangePreDive1 = ajd.alo.cr
 
-                lbl_ChangePreDive.Text = StrChangePreDive0
+                btnClear.Text = StrChangePreDive0
 
-                lbl_ChangePreDive.Font = New Drawing.Font(lbl_ChangePreDive.Font.FontFamily, 12, FontStyle.Bold)
+                btnClear.Font = New Drawing.Font(btnClear.Font.FontFamily, 12, FontStyle.Bold)
 
-                lbl_ChangeBank.Text = ajd.alo.aeZ
+                btnConnectionAll.Text = ajd.alo.aeZ
 
-                lbl_ChangeTender.Text = ajd.alo.aeb
+                btnDisconnectAll.Text = ajd.alo.aeb
 
-                lbl_ChangeDiver.Text = ajd.alo.aea
+                Label64.Text = ajd.alo.aea
 
                 StrSupervisor = ajd.alo.cP
 
@@ -444,7 +444,7 @@ Partial Public Class UC_ReportPage0
     ''' Opens the on-screen keyboard only when the setting is on. Any exception from reading the
     ''' setting or showing the keyboard is ignored.
     ''' </summary>
-    Private Sub UC_JobReportPage_MouseClick(sender As Object, e As EventArgs)
+    Private Sub UC_JobReportPage_MouseClick(sender As Object, e As EventArgs) Handles Me.MouseClick
 
         Try
             If Global.A.B.b.b().ShowVirtualKeyboard Then

@@ -24,47 +24,47 @@ Partial Public Class UC_ReportPage0
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents LabelPDP1s2cyl1 As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1s1cyl1 As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1Bank10 As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1Diver11 As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1Standby0 As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1Diver10 As System.Windows.Forms.Label
-    Friend WithEvents GroupBoxPDP1ProjectDetails As System.Windows.Forms.GroupBox
-    Friend WithEvents ButtonPDP1DiveNo As System.Windows.Forms.Button
-    Friend WithEvents ButtonPDP1DiveNoCancel As System.Windows.Forms.Button
-    Friend WithEvents TextBoxPDP1Supervisor As System.Windows.Forms.TextBox
-    Friend WithEvents TextBoxPDP1Location As System.Windows.Forms.TextBox
-    Friend WithEvents TextBoxPDP1OCM As System.Windows.Forms.TextBox
-    Friend WithEvents TextBoxPDP1Vessel As System.Windows.Forms.TextBox
-    Friend WithEvents TextBoxPDP1JobNo As System.Windows.Forms.TextBox
-    Friend WithEvents TextBoxPDP1DiveNo As System.Windows.Forms.TextBox
-    Friend WithEvents TextBoxPDP1Client As System.Windows.Forms.TextBox
-    Friend WithEvents LabelPDP1Supervisor As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1OCM As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1Location As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1JobNo As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1Vessel As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1Client As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1DiveNo As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1DiveNo1 As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1Date1 As System.Windows.Forms.Label
-    Friend WithEvents LabelPDP1Date0 As System.Windows.Forms.Label
+    Friend WithEvents Label165 As System.Windows.Forms.Label
+    Friend WithEvents Label166 As System.Windows.Forms.Label
+    Friend WithEvents Label167 As System.Windows.Forms.Label
+    Friend WithEvents Label168 As System.Windows.Forms.Label
+    Friend WithEvents Label169 As System.Windows.Forms.Label
+    Friend WithEvents Label170 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnFull2 As System.Windows.Forms.Button
+    Friend WithEvents btnNormal2 As System.Windows.Forms.Button
+    Friend WithEvents TextBox185 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox184 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox183 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox182 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox181 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox180 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox179 As System.Windows.Forms.TextBox
+    Friend WithEvents Label171 As System.Windows.Forms.Label
+    Friend WithEvents Label172 As System.Windows.Forms.Label
+    Friend WithEvents Label173 As System.Windows.Forms.Label
+    Friend WithEvents Label174 As System.Windows.Forms.Label
+    Friend WithEvents Label175 As System.Windows.Forms.Label
+    Friend WithEvents Label176 As System.Windows.Forms.Label
+    Friend WithEvents Label177 As System.Windows.Forms.Label
+    Friend WithEvents Label178 As System.Windows.Forms.Label
+    Friend WithEvents Label179 As System.Windows.Forms.Label
+    Friend WithEvents Label180 As System.Windows.Forms.Label
     Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
-    Friend WithEvents Panel5 As System.Windows.Forms.Panel
-    Friend WithEvents LabelProjectName1 As System.Windows.Forms.Label
-    Friend WithEvents LabelProjectName0 As System.Windows.Forms.Label
-    Friend WithEvents ButtonChangePreDive As System.Windows.Forms.Button
-    Friend WithEvents ComboBoxPreDivePage As System.Windows.Forms.ComboBox
-    Friend WithEvents LabelPreDiveSheet As System.Windows.Forms.Label
-    Friend WithEvents ButtonResetPreDive As System.Windows.Forms.Button
-    Friend WithEvents ButtonSavePreDive As System.Windows.Forms.Button
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents ComboBox5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents btnDisconnectAll As System.Windows.Forms.Button
+    Friend WithEvents btnConnectionAll As System.Windows.Forms.Button
     ''' <summary>
     ''' The unqualified TableLayoutPanel resolves through an Imports of System.Windows.Forms. It is
     ''' the same type family as the fully qualified controls above.
     ''' </summary>
-    Friend WithEvents TLP_Predive0 As TableLayoutPanel
+    Friend WithEvents TableLayoutPanel3 As TableLayoutPanel
 
     ''' <summary>
     ''' Dim at class level declares a Private field. Because there is no WithEvents here, Handles

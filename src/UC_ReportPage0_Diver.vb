@@ -65,7 +65,7 @@ Public Class UC_ReportPage0_Diver
     Private Sub UC_ReportPage0_Diver_Click(sender As Object, e As EventArgs) Handles TB_Bank2.Click, TB_Bank1.Click, TB_Bailout.Click
 
         Try
-            If Command.Get_Def_Settings.ShowVirtualKeyboard Then
+            If My.Settings.ShowVirtualKeyboard Then
                 VirtualKeyboard.ShowVirtualKeyboard()
             End If
         Catch ex As Exception
@@ -74,5 +74,31 @@ Public Class UC_ReportPage0_Diver
 
     End Sub
 
+
+    ' Diver details written to the report log, and the dive device this diver uses.
+    Friend B_gsm As New TextBox
+    Friend B_email As New TextBox
+    Friend b_life As New TextBox
+    Friend b_death As New TextBox
+    Friend b_incident As New TextBox
+    Friend CBDevice As New ComboBox
+
+    Friend ReadOnly Property B_fullname As ComboBox
+        Get
+            Return Cb_Diver
+        End Get
+    End Property
+
+    Friend ReadOnly Property txt_DiverName As ComboBox
+        Get
+            Return Cb_Diver
+        End Get
+    End Property
+
+    Friend ReadOnly Property DevicesNumberUC_Dive As ComboBox
+        Get
+            Return CBDevice
+        End Get
+    End Property
 
 End Class

@@ -179,4 +179,19 @@ Public Class UC_SecondaryPanel
         Catch ex As Exception
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The table of cameras and data columns, under the names the main form and the options page
+    ''' use for it.
+    ''' </summary>
+    Friend ReadOnly Property tl_SeconPanel As TableLayoutPanel
+        Get
+            Return TLP1
+        End Get
+    End Property
+    Friend ReadOnly Property FlowPanel As TableLayoutPanel
+        Get
+            Return TLP1
+        End Get
+    End Property
 End Class

@@ -600,4 +600,77 @@ Public Class UC_VideoMultiPage
                 LabelFavoriteConfig.Font = New Font(LabelFavoriteConfig.Font.FontFamily, 12, FontStyle.Bold)
         End Select
     End Sub
+
+#Region "Names other forms use for this page's controls"
+    ''' <summary>
+    ''' The four preview panels (Frm1_Main.SetPreviewWindow).
+    ''' </summary>
+    Friend ReadOnly Property Preview_1 As Panel
+        Get
+            Return Pl_Display1
+        End Get
+    End Property
+    Friend ReadOnly Property Preview_2 As Panel
+        Get
+            Return Pl_Display2
+        End Get
+    End Property
+    Friend ReadOnly Property Preview_3 As Panel
+        Get
+            Return Pl_Display3
+        End Get
+    End Property
+    Friend ReadOnly Property Preview_4 As Panel
+        Get
+            Return Pl_Display4
+        End Get
+    End Property
+    ''' <summary>
+    ''' The favourite buttons, which take the picture of the layout saved in them (Frm3_MutliMenu).
+    ''' </summary>
+    Friend ReadOnly Property Bx3_1 As Button
+        Get
+            Return ButtonFav1
+        End Get
+    End Property
+    Friend ReadOnly Property Bx3_3 As Button
+        Get
+            Return ButtonFav2
+        End Get
+    End Property
+    Friend ReadOnly Property Bx3_4 As Button
+        Get
+            Return ButtonFav3
+        End Get
+    End Property
+    ''' <summary>
+    ''' The two-camera layout (Frm1_Main.INIT): p1 the two-camera layout buttons, p3 the preview
+    ''' frame, and p2, p5, p6 the favourites controls it hides.
+    ''' </summary>
+    Friend ReadOnly Property p1 As Panel
+        Get
+            Return PanelMultiTwoEncoders
+        End Get
+    End Property
+    Friend ReadOnly Property p2 As Button
+        Get
+            Return ButtonMultiOpen
+        End Get
+    End Property
+    Friend ReadOnly Property p3 As Panel
+        Get
+            Return PanelCadreMulti
+        End Get
+    End Property
+    Friend ReadOnly Property p5 As Panel
+        Get
+            Return Panel5
+        End Get
+    End Property
+    Friend ReadOnly Property p6 As Label
+        Get
+            Return LabelFavoriteConfig
+        End Get
+    End Property
+#End Region
 End Class

@@ -421,4 +421,89 @@ Public Class UC_VideoPage
     Private Sub RefreshDevice(sender As Object, e As EventArgs) Handles B_RefreshDevice.Click
         Module_Video.RestartDevice(DIVER_INDEX)
     End Sub
+
+#Region "Names other forms use for this page's controls"
+    Friend ReadOnly Property Preview As Panel
+        Get
+            Return Pl_Display
+        End Get
+    End Property
+    Friend ReadOnly Property b_rec As Button
+        Get
+            Return ButtonRecord
+        End Get
+    End Property
+    ''' <summary>
+    ''' The page box whose dive data goes into the OSD (Module_Video) and the main form's page
+    ''' lists: CB_Diver under its other names.
+    ''' </summary>
+    Friend ReadOnly Property CBvideo As ComboBox
+        Get
+            Return CB_Diver
+        End Get
+    End Property
+    Friend ReadOnly Property CB_Page As ComboBox
+        Get
+            Return CB_Diver
+        End Get
+    End Property
+    Friend ReadOnly Property DevicesNumber As ComboBox
+        Get
+            Return CB_Diver
+        End Get
+    End Property
+    ''' <summary>
+    ''' The button that opens the timer window, flashed by its alarm (Frm3_Timer).
+    ''' </summary>
+    Friend ReadOnly Property ButtonSubMenu As Button
+        Get
+            Return ButtonShowTimer
+        End Get
+    End Property
+    ''' <summary>
+    ''' The OSD controls the camera reassignment returns to idle (UC_OptionsVideoPage).
+    ''' </summary>
+    Friend ReadOnly Property ButtonOn As Button
+        Get
+            Return ButtonOsdDate
+        End Get
+    End Property
+    Friend ReadOnly Property ButtonBlack As Button
+        Get
+            Return ButtonOsdCompany
+        End Get
+    End Property
+    Friend ReadOnly Property Button_AdvancedOptions As Button
+        Get
+            Return ButtonOsdDiver
+        End Get
+    End Property
+    Friend ReadOnly Property LabelVideoType As TextBox
+        Get
+            Return TextBoxOnScreen
+        End Get
+    End Property
+    ''' <summary>
+    ''' Licence controls (Frm1_Main.License): the GPS OSD button shown with the GPS option, and the
+    ''' hidden notice shown when the licence is not valid.
+    ''' </summary>
+    Friend ReadOnly Property FileInfoButton As Button
+        Get
+            Return ButtonOSDGPS
+        End Get
+    End Property
+    Friend ReadOnly Property CardNumber As TableLayoutPanel
+        Get
+            Return TLP_Stolen
+        End Get
+    End Property
+    ''' <summary>
+    ''' Player and sharing controls the licence code also sets; this page has none, so these are
+    ''' not shown.
+    ''' </summary>
+    Friend Next_btn As New Button
+    Friend Facebook_btn As New Button
+    Friend Youtube_btn As New Button
+    Friend PlayerTime As New Label
+#End Region
 End Class

@@ -30,7 +30,7 @@ Public Class V_yCam2253
             Dim sResult As String
             Try
                 Dim iId As Integer = id
-                YCamSdk.GetSerialNumber(iId, DeviceID)
+                YCamSdk.GetSerialNumber(iId, _Address)
                 id = iId
             Catch ex As Exception
             End Try
@@ -300,7 +300,7 @@ Public Class V_yCam2253
                 fmpegmoduleserialiser.InputVideoPath = "udp://" & udpIP & ":" & udpVideoPort
                 ' The output file takes the directory of path plus the text after its last "-";
                 ' D:\rec\cam2-take.mp4 becomes D:\rec\take.mp4.
-                fmpegmoduleserialiser.FileOutputPath = System.IO.Path.GetDirectoryName(path) & "\" & path.Split("-")(path.Split("-").Count - 1)
+                fmpegmoduleserialiser.FileOutputPath = System.IO.Path.GetDirectoryName(path) & AppText.PathSeparator & path.Split("-")(path.Split("-").Count - 1)
                 fmpegmoduleserialiser.FileOutputFrameRate = 30
                 fmpegmoduleserialiser.FileOutputSlice = Slice
                 fmpegmoduleserialiser.OnlineOutputDestination = OnlinePath(_Address)
@@ -651,7 +651,7 @@ Public Class V_yCam2253
     Public Sub StopAudioPreview() Implements Interface_Camera.StopAudioPreview
         Try
             If wavePlayer IsNot Nothing Then
-                wavePlayer.Play()
+                wavePlayer.Stop()
             End If
 
         Catch e As Exception
@@ -718,7 +718,7 @@ Public Class V_yCam2253
             Dim fmpegmoduleserialiser As New V_zFFMPEGserialiser
             fmpegmoduleserialiser.InputAudioPath = "udp://" & udpIP & ":" & udpAudioPort
             fmpegmoduleserialiser.InputVideoPath = "udp://" & udpIP & ":" & udpVideoPort
-            fmpegmoduleserialiser.FileOutputPath = System.IO.Path.GetDirectoryName(path) & "\" & path.Split("-")(path.Split("-").Count - 1)
+            fmpegmoduleserialiser.FileOutputPath = System.IO.Path.GetDirectoryName(path) & AppText.PathSeparator & path.Split("-")(path.Split("-").Count - 1)
             fmpegmoduleserialiser.FileOutputFrameRate = 30
             fmpegmoduleserialiser.FileOutputSlice = Slice
             fmpegmoduleserialiser.OnlineOutputDestination = OnlinePath(_Address)

@@ -3,7 +3,7 @@ Imports System.Text
 Imports System.Text.RegularExpressions
 Imports System.IO
 Imports System.Windows.Threading
-Imports ajd
+Imports TalneVik.ajd
 
 ''' <summary>
 ''' Drives the camera through an embedded web page and HTTP POSTs to the camera. Nothing is sent to

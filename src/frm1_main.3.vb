@@ -140,6 +140,8 @@ Partial Public Class Frm1_Main
         ReDim gobuttonarrow(0 To deviceqty - 1)
         ReDim gorecord(0 To deviceqty - 1)
         ReDim leftgo(0 To deviceqty - 1)
+        ReDim CameraReconnecting(0 To deviceqty - 1)
+        ReDim CameraReconnectingDone(0 To deviceqty - 1)
         For i As Integer = 0 To deviceqty - 1
             UC_Video(i) = New UC_VideoPage(i)
             UC_Video(i).Dock = System.Windows.Forms.DockStyle.Fill
@@ -166,7 +168,7 @@ Partial Public Class Frm1_Main
         pagesnametcdive(UC_Dive.Length) = LNGcommon.multi
 
         If deviceqty = 1 Then
-            wpf_tc_submenu(1).tcMain.Items(deviceqty).visibility = False
+            wpf_tc_submenu(1).tcMain.Items(deviceqty).visibility = WPF.Visibility.Collapsed
         End If
 
 

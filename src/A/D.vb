@@ -125,6 +125,20 @@ Module D
         End If
     End Function
 
+    ''' <summary>
+    ''' Detects the gauges, then polls them (RefreshData) on the main form's one-second timer, the
+    ''' pace the speed formula assumes.
+    ''' </summary>
+    Public Async Sub AutomaticDiveModeEnable(ByVal progress As ProgressBar)
+        Await DetectDevices(progress)
+        RemoveHandler B.b.C().TimerSecond.Tick, AddressOf RefreshTick
+        AddHandler B.b.C().TimerSecond.Tick, AddressOf RefreshTick
+    End Sub
+
+    Private Sub RefreshTick(sender As Object, e As EventArgs)
+        RefreshData()
+    End Sub
+
     Private Sub UpdateProgressBar(percent As Integer)
         Try
             If DetectProgressBar IsNot Nothing Then
@@ -144,7 +158,7 @@ Module D
     Private Async Function openComports() As Task
         'Modificar el porcentaje asignado a cada puerto en función de la cantidad de puertos
         'de forma que vaya cambiando progresivamente hasta el 95%
-        Dim Comports() As String
+        Dim PortNames() As String
         Dim Found As Boolean
         Dim index As Integer
         Dim j As Integer
@@ -166,8 +180,8 @@ Module D
         Else
             increment = 95
         End If
-        Comports = System.IO.Ports.SerialPort.GetPortNames()
-        For Each manual As String In Comports
+        PortNames = System.IO.Ports.SerialPort.GetPortNames()
+        For Each manual As String In PortNames
             Found = False
             'Ver si el puerto corresponde al puerto de oxígeno manual
             Try

@@ -42,5 +42,67 @@ Partial Friend NotInheritable Class MySettings
             Return defaultInstance
         End Get
     End Property
+    
+    ' The start-up choices are made and kept by the project-selection window; these names point at it.
+    Public ReadOnly Property SystemType() As Byte
+        Get
+            Return Global.TalneVik.My.Forms.Frm0_ProjectSelection.SystemType
+        End Get
+    End Property
+
+    Public ReadOnly Property ShowVirtualKeyboard() As Boolean
+        Get
+            Return Global.TalneVik.My.Forms.Frm0_ProjectSelection.ShowVirtualKeyboard
+        End Get
+    End Property
+
+    Public ReadOnly Property FolderAllProjects() As String
+        Get
+            Return Global.TalneVik.My.Forms.Frm0_ProjectSelection.FolderAllProjects
+        End Get
+    End Property
+
+    Public ReadOnly Property strProjectName() As String
+        Get
+            Return Global.TalneVik.My.Forms.Frm0_ProjectSelection.strProjectName
+        End Get
+    End Property
+
+    <Global.System.Configuration.UserScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+    Public Property DateFormat() As String
+        Get
+            Return CType(Me("DateFormat"),String)
+        End Get
+        Set
+            Me("DateFormat") = value
+        End Set
+    End Property
+    
+    <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.")>  _
+    Public ReadOnly Property HDAddressPrefix() As String
+        Get
+            Return CType(Me("HDAddressPrefix"),String)
+        End Get
+    End Property
 End Class
+End Namespace
+
+Namespace My
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.TalneVik.My.MySettings
+            Get
+                Return Global.TalneVik.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace

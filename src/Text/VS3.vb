@@ -1,0 +1,7 @@
+''' <summary>
+''' What the text-input dialog (Frm3_TextInput) returns when it is cancelled: the dive page's
+''' "not filled" text, which the dive page reads as "no reply" (UC_DivePage.3).
+''' </summary>
+Public Class VS3
+    Public Shared ReadOnly Property txtESC As String = Config.NotFilled
+End Class

@@ -1,0 +1,2 @@
+' Forms created by tests in parallel crash Mono's WinForms.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
