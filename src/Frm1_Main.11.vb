@@ -118,7 +118,7 @@ Partial Public Class Frm1_Main
                 pagesnametcoptions(3) = ajd.alo.oA()
                 SetHeaderSub(4, 3, pagesnametcoptions(3))
 
-            Case ajd.alo.be()
+            Case LCase(ajd.alo.be())
                 'English
                 Me.pagesnametcgeneral(0) = ajd.alo.oa()
                 Me.pagesnametcgeneral(1) = ajd.alo.ly()
@@ -322,7 +322,7 @@ Partial Public Class Frm1_Main
                 Me.strmessage18 = ajd.alo.oV()
                 Me.strmessage19 = ajd.alo.ov()
 
-            Case ajd.alo.be()
+            Case LCase(ajd.alo.be())
 
                 'English
 
@@ -414,7 +414,7 @@ Partial Public Class Frm1_Main
                     UC_SecPl.cam(i).LabelDeviceName.Text = ajd.alo.PN() & (i + 1).ToString
                 Next
 
-            Case ajd.alo.be()
+            Case LCase(ajd.alo.be())
 
                 'English
 
@@ -480,7 +480,7 @@ Partial Public Class Frm1_Main
                 FrmCommonDialog.LabelStr1.Text = ajd.alo.PY()
                 FrmCommonDialog.LabelStr2.Text = ajd.alo.cx()
 
-            Case ajd.alo.be()
+            Case LCase(ajd.alo.be())
 
 
                 'English

@@ -57,7 +57,7 @@ Partial Public Class Frm1_Main
     ''' fields.
     ''' </summary>
     Public filesystemconfig As String = ajd.alo.lV()
-    Public filesystemdata As String = ajd.alo.lv()
+    Public filesystemdata As String = LCase(ajd.alo.lv())
     Public fileproject As String = FrmStartingConfig.strProjectName & ajd.alo.lW()
 
     Public folderimage As String = FrmStartingConfig.FolderAllProjects & ajd.alo.kV() & FrmStartingConfig.strProjectName & ajd.alo.Ld()
@@ -423,7 +423,7 @@ Partial Public Class Frm1_Main
                             Catch ex As Exception
                             End Try
                         ' Both keys go to the same gas analyser initialiser.
-                        Case ajd.alo.Mx()
+                        Case GetType(UC_GasPage).ToString
                             Try
                                 UC_Gas.InitGasAnalyserParameters(filecontentsplit(i))
                             Catch ex As Exception
@@ -482,7 +482,7 @@ Partial Public Class Frm1_Main
                     Select Case Split(filecontentsplit(i), ajd.alo.Eu())(0)
                         Case ajd.alo.MZ()
                             UC_Report0.InitClientInfo(filecontentsplit(i))
-                        Case ajd.alo.Mz()
+                        Case LCase(ajd.alo.Mz())
                             UC_Report0.InitMemberInfo(filecontentsplit(i))
                         Case ajd.alo.mA()
                             UC_Report0.InitCompanyInfo(filecontentsplit(i))
@@ -536,7 +536,7 @@ Partial Public Class Frm1_Main
                 Dim filecontentsplit() As String = Split(filecontent, Environment.NewLine) 'split line
 
                 For i As Integer = 0 To filecontentsplit.GetUpperBound(0)
-                    If Split(filecontentsplit(i), ajd.alo.Eu())(0) = ajd.alo.mb() Then
+                    If Split(filecontentsplit(i), ajd.alo.Eu())(0) = LCase(ajd.alo.mb()) Then
                         UC_Report0.InitProjectPage1(filecontentsplit(i))
                     End If
                 Next

@@ -512,7 +512,7 @@ Public Class Frm1_SensorLoading
                 B_AddGasAnalyser.Text = ajd.alo.bO
                 B_InitGasAnalyser.Text = ajd.alo.bk
                 B_Finish2.Text = ajd.alo.bN
-            Case ajd.alo.be
+            Case LCase(ajd.alo.be())
                 Label3.Text = ajd.alo.bo
                 Lb_HD0.Text = ajd.alo.bP
                 Lb_HD1.Text = ajd.alo.bp

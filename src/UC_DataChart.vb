@@ -663,7 +663,7 @@ Public Class UC_DataChart
                 B_AutoscaleX.Text = ajd.alo.aGh()
                 B_MuteRed.Text = ajd.alo.aGI()
                 B_MuteYellow.Text = ajd.alo.aGI()
-            Case ajd.alo.be()
+            Case LCase(ajd.alo.be())
                 Gb_ChartTitle.Text = ajd.alo.aGi()
                 Gb_ChartAlarm.Text = ajd.alo.aGJ()
                 Gb_ChartAxis.Text = ajd.alo.aGj()

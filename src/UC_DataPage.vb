@@ -1875,7 +1875,7 @@ Public Class UC_DataPage
                     Next
                     'Instancias de otros objetos.
                     DataChartUC.Language(_language)
-                Case LANG.GetStrbe
+                Case LCase(LANG.GetStrbe)
                     B_DisplayDepthDevices.Text = LANG.GetStrel
                     B_DisplayTempDevices.Text = LANG.GetStreM
                     B_DisplaySDADevices.Text = LANG.GetStrem

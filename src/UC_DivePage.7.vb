@@ -245,7 +245,7 @@ Partial Public Class UC_DivePage
 
             ' The second language key. Several captions reuse the same sources as the first branch
             ' (vc, vD, ve, th).
-            Case TalneVik.ajd.alo.be()
+            Case LCase(TalneVik.ajd.alo.be())
                 Label61.Text = TalneVik.ajd.alo.WJ()
 
                 Label95.Text = TalneVik.ajd.alo.Wj()

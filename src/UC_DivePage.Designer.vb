@@ -151,9 +151,9 @@ Partial Class UC_DivePage
         Me.TLP_DiveData.Controls.Add(Me.NUD_BTwarning)
         Me.TLP_DiveData.Controls.Add(Me.Cb_NoDwarning)
         Me.TLP_DiveData.Controls.Add(Me.NUD_NoDwarning)
-        Me.TLP_DiveData.Controls.Add(Me.B_FinishPlanning)
         Me.TLP_DiveData.Controls.Add(Me.DivePlanning)
         Me.TLP_DiveData.SetColumnSpan(Me.DivePlanning, 2)
+        Me.TLP_DiveData.Controls.Add(Me.B_FinishPlanning)
         Me.TLP_DiveData.Name = "TLP_DiveData"
         Me.DivePlanning.AutoSize = True
         Me.DivePlanning.Name = "DivePlanning"

@@ -110,7 +110,7 @@ Partial Class UC_OptionsLicensePage
         Me.ComboBoxLanguage.Font = New System.Drawing.Font(ajd.alo.aC(), 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.ComboBoxLanguage.ForeColor = System.Drawing.Color.Black
         Me.ComboBoxLanguage.FormattingEnabled = True
-        Me.ComboBoxLanguage.Items.AddRange(New Object() {ajd.alo.FD(), ajd.alo.bE(), ajd.alo.be(), ajd.alo.bF()})
+        Me.ComboBoxLanguage.Items.AddRange(New Object() {ajd.alo.FD(), ajd.alo.bE(), LCase(ajd.alo.be()), ajd.alo.bF()})
         Me.ComboBoxLanguage.Location = New System.Drawing.Point(20, 49)
         Me.ComboBoxLanguage.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
         Me.ComboBoxLanguage.Name = ajd.alo.xz()

@@ -268,7 +268,7 @@ Public Class UC_OptionsLicensePage
             Select Case currentLanguage
                 Case ajd.alo.bE()
                     MessageBox.Show(ajd.alo.yf)
-                Case ajd.alo.be()
+                Case LCase(ajd.alo.be())
                     MessageBox.Show(ajd.alo.yG)
                 Case ajd.alo.bF()
                     MessageBox.Show(ajd.alo.yg)
@@ -280,7 +280,7 @@ Public Class UC_OptionsLicensePage
         Select Case currentLanguage
             Case ajd.alo.bE()
                 tmpmsg = MessageBox.Show(ajd.alo.yh, ajd.alo.ec, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-            Case ajd.alo.be()
+            Case LCase(ajd.alo.be())
                 tmpmsg = MessageBox.Show(ajd.alo.yI, ajd.alo.PZ, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             Case ajd.alo.bF()
                 tmpmsg = MessageBox.Show(ajd.alo.yi, ajd.alo.XX, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
@@ -336,7 +336,7 @@ Public Class UC_OptionsLicensePage
                 For i = 0 To deviceqty - 1
                     Serial(i).LabelDataSerials2.Text = ajd.alo.yu & (i + 1).ToString & ajd.alo.iR
                 Next
-            Case ajd.alo.be()
+            Case LCase(ajd.alo.be())
                 GroupBoxLanguage.Text = ajd.alo.yV
                 GroupBoxLicense.Text = ajd.alo.yv()
                 LabelLicenseKey.Text = ajd.alo.yW()

@@ -246,7 +246,7 @@ Partial Public Class UC_ReportPage0
                 StrBailout = ajd.alo.Kp
 
 
-            Case ajd.alo.be
+            Case LCase(ajd.alo.be())
 
                 GroupBox7.Text = ajd.alo.oa
 

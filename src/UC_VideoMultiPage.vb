@@ -585,7 +585,7 @@ Public Class UC_VideoMultiPage
                 ButtonMultiOpen.Text = ajd.alo.agk()
                 LabelFavoriteConfig.Text = ajd.alo.agL()
                 LabelFavoriteConfig.Font = New Font(LabelFavoriteConfig.Font.FontFamily, 12, FontStyle.Bold)
-            Case ajd.alo.be()
+            Case LCase(ajd.alo.be())
                 ButtonMultiOpen.Text = ajd.alo.agl()
                 LabelFavoriteConfig.Text = ajd.alo.agM()
                 LabelFavoriteConfig.Font = New Font(LabelFavoriteConfig.Font.FontFamily, 12, FontStyle.Bold)

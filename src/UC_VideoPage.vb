@@ -319,7 +319,7 @@ Public Class UC_VideoPage
                 VideoTimer.Text = ajd.alo.Ff & (DIVER_INDEX + 1).ToString
 
 
-            Case ajd.alo.be
+            Case LCase(ajd.alo.be())
                 ButtonRecord.Text = ajd.alo.aHB
                 ButtonSnapShot.Text = ajd.alo.aHk
                 ButtonSnapShot.Font = New Font(ButtonSnapShot.Font.FontFamily, 10, FontStyle.Bold)

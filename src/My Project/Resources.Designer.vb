@@ -1630,11 +1630,11 @@ Namespace My.Resources
         End Property
 
         '''<summary>
-        '''  Language code: item ajd.alo.be of the language combo box (second case of the language switches).
+        '''  Language code: item ajd.alo.be, in lower case, of the language combo box (second case of the language switches).
         '''</summary>
         Friend Shared ReadOnly Property EN() As String
             Get
-                Return Global.TalneVik.ajd.alo.be
+                Return LCase(Global.TalneVik.ajd.alo.be())
             End Get
         End Property
 

@@ -5,7 +5,7 @@
 ''' COMPARATOR_STRING counts as not entered.
 ''' </summary>
 Public Module ClientProfileText
-    Public ReadOnly LANGUAGE_ENGLISH As String = ajd.alo.be
+    Public ReadOnly LANGUAGE_ENGLISH As String = LCase(ajd.alo.be())
     Public Const LANGUAGE_JAPANESE As String = "Japanese"
     Public Const LANGUAGE_KYRILLIC As String = "Russian"
 

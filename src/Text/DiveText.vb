@@ -17,7 +17,7 @@ Public Module DiveText
     Public Const s_DRDepth As String = "Depth"
     Public Const s_DRBT As String = "BottomTime"
     Public Const s_RecColumn As String = "Recommendation"
-    Public Const DataColumnTD As String = "TotalDecoTime"
+    Public Const DataColumnTD As String = "0_RT_Air"
     ' Marker of the repetitive (run time) columns.
     Public Const s_RT As String = "RT"
     Public Const s_SelDepth As String = s_DRDepth & " = '"

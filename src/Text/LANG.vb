@@ -10,7 +10,7 @@ Public Module LANG
         Return ajd.alo.aq
     End Function
     Public Function GetStrbe() As String
-        Return ajd.alo.be
+        Return ajd.alo.bE
     End Function
     Public Function GetStrbF() As String
         Return ajd.alo.bF

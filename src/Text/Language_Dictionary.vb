@@ -4,7 +4,7 @@
 ''' Russian and German are no items of it), and the name of the log its sensor messages go to.
 ''' </summary>
 Public Class Language_Dictionary
-    Public Shared ReadOnly Property ENG As String = ajd.alo.be
+    Public Shared ReadOnly Property ENG As String = LCase(ajd.alo.be())
     Public Shared ReadOnly Property RUS As String = "RUS"
     Public Shared ReadOnly Property GER As String = "GER"
     ' Log file name (folderdata & COM & ".txt").

@@ -4,7 +4,7 @@
 ''' (Frm1_Main.11); German is no item of it.
 ''' </summary>
 Public Class Languages
-    Public Shared ReadOnly Property English As String = ajd.alo.be
+    Public Shared ReadOnly Property English As String = LCase(ajd.alo.be())
     Public Shared ReadOnly Property Deutsch As String = "Deutsch"
     Public Shared ReadOnly Property Francais As String = ajd.alo.bE
 End Class

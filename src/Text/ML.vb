@@ -7,7 +7,7 @@
 ''' </summary>
 Public Class ML
     Public Shared ReadOnly Property Language1 As String = ajd.alo.bE
-    Public Shared ReadOnly Property Language2 As String = ajd.alo.be
+    Public Shared ReadOnly Property Language2 As String = LCase(ajd.alo.be())
     Public Shared ReadOnly Property Language3 As String = ajd.alo.bF
 
     Public Shared ReadOnly Property Add As String = "Add"

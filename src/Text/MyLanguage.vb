@@ -6,7 +6,7 @@ Namespace My
     ''' "minus" buttons Pls, so Min is the plus sign and Pls the minus sign.
     ''' </summary>
     Public Class MyLanguage
-        Public Shared ReadOnly Property English As String = ajd.alo.be
+        Public Shared ReadOnly Property English As String = LCase(ajd.alo.be())
         Public Shared ReadOnly Property Dutch As String = "Dutch"
         Public Shared ReadOnly Property Swedisch As String = "Swedish"
 

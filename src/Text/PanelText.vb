@@ -4,7 +4,7 @@
 ''' (Frm1_Main.11); German is no item of it.
 ''' </summary>
 Public Module PanelText
-    Public ReadOnly Txt_English As String = ajd.alo.be
+    Public ReadOnly Txt_English As String = LCase(ajd.alo.be())
     Public ReadOnly Txt_French As String = ajd.alo.bE
     Public Const Txt_German As String = "German"
 End Module

@@ -2,8 +2,9 @@
 ''' Record tags and separators of the user-info and project files that UC_ReportPage0 writes and
 ''' Frm1_Main reads back (InitUserInfo, LoadProject0, LoadProject1). The reader splits each line on
 ''' ajd.alo.Eu and matches the first field against ajd.alo tags, so the separator and the tags it
-''' matches are those same members. Members and ximmer need values of their own: the reader's tags
-''' for them (Mz, mb) are the same member as the ClientInfo and MemberInfo tags (MZ, mB).
+''' matches are those same members. The reader's tags for Members and ximmer (Mz, mb) are the same
+''' members as the ClientInfo and MemberInfo tags (MZ, mB) but for letter case: both sides take them
+''' in lower case.
 ''' </summary>
 Public Class dip
     ' Field separator, shared with the reader.
@@ -17,11 +18,11 @@ Public Class dip
 
     ' User-info file tags.
     Public Shared ReadOnly Property ClientInfo As String = ajd.alo.MZ
-    Public Shared ReadOnly Property Members As String = "Members"
+    Public Shared ReadOnly Property Members As String = LCase(ajd.alo.Mz)
     Public Shared ReadOnly Property SWCFN As String = ajd.alo.mA
 
     ' Project file tags.
     Public Shared ReadOnly Property city1 As String = ajd.alo.ma
     Public Shared ReadOnly Property MemberInfo As String = ajd.alo.mB
-    Public Shared ReadOnly Property ximmer As String = "ProjectPage1"
+    Public Shared ReadOnly Property ximmer As String = LCase(ajd.alo.mb)
 End Class

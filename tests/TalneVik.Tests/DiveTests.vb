@@ -12,6 +12,7 @@ Imports System.Reflection
 ''' through its private members. Mono's Chart is a stub: the page catches its errors.
 ''' </summary>
 Public Class DiveTests
+    Implements IDisposable
 
     Public Class WindowsFactAttribute
         Inherits FactAttribute
@@ -34,6 +35,24 @@ Public Class DiveTests
         Return o.GetType().GetMethod(name, Flags).Invoke(o, args)
     End Function
 
+    Private ReadOnly Pages As New List(Of UC_DivePage)
+
+    ''' <summary>A page; its gauge handlers are taken off module A.D after the test.</summary>
+    Private Function NewPage(diver As Byte) As UC_DivePage
+        Dim page As New UC_DivePage(diver)
+        Pages.Add(page)
+        Return page
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dim d As Type = GetType(UC_DivePage).Assembly.GetType("A.D")
+        For Each page In Pages
+            d.GetEvent("NewDiveDate").RemoveEventHandler(Nothing, [Delegate].CreateDelegate(GetType(NewDiveDateEventHandler), page, "DiverEvents_NewDiveDate"))
+            d.GetEvent("DiveError").RemoveEventHandler(Nothing, [Delegate].CreateDelegate(GetType(DiveErrorEventHandler), page, "DiverEvents_DiveError"))
+            page.Dispose()
+        Next
+    End Sub
+
     ''' <summary>Raises A.D.NewDiveDate, the event the depth gauges raise, as the program does.</summary>
     Private Shared Sub RaiseDepth(index As Integer, temperature As Double, depth As Double)
         Dim d As Type = GetType(UC_DivePage).Assembly.GetType("A.D")
@@ -54,8 +73,8 @@ Public Class DiveTests
     End Function
 
     ''' <summary>A page whose planning applies the sample air table, as TS_DiveForm_Load does.</summary>
-    Private Shared Function PageWithTable(depth As Double, bt As Double) As UC_DivePage
-        Dim page As New UC_DivePage(0)
+    Private Function PageWithTable(depth As Double, bt As Double) As UC_DivePage
+        Dim page = NewPage(0)
         page.DivePlanning.PlannedDepth = depth
         page.DivePlanning.PlannedBottomTime = bt
         SetPriv(page, "DecoTable", TalneVik.Language.Entry_LB_Unit_Air)
@@ -105,117 +124,110 @@ Public Class DiveTests
 
     <Fact>
     Public Sub LiveDepth_GaugeReadingsShowDepthTemperatureEadAndPpo2BeforeTheStart()
-        Using page As New UC_DivePage(0)
-            SetPriv(page, "DiveWithNitrox", True)
-            SetPriv(page, "OxygenLevel", 0.32)
-            RaiseDepth(0, 18.5, 1.2)
-            RaiseDepth(5, 30, 1.4)                      ' a gauge this page does not follow
-            Assert.Equal((1.2).ToString(Config.C2Hui), page.Lb_DataDepth.Text)
-            Assert.Equal((18.5).ToString(Config.C2Hui), page.Lb_DataTemperature.Text)
-            Assert.Equal((0.25).ToString(Config.C2Hui), page.Lb_DataSpeed.Text)
-            Assert.Equal(((1.2 / DepthPerAtm() + 1) * 0.32).ToString(Config.C3), page.Lb_PPO2.Text)
-            Assert.Equal((0.0).ToString(Config.C1), page.Lb_EAD.Text)   ' shallow nitrox: EAD clamped at 0
-            Assert.Equal(DiveStates.Predive, Priv(page, "DiveState"))
-            Assert.Equal(0.0, Priv(page, "DiveMaxDepth"))               ' not counted before the start
-        End Using
+        Dim page = NewPage(0)
+        SetPriv(page, "DiveWithNitrox", True)
+        SetPriv(page, "OxygenLevel", 0.32)
+        RaiseDepth(0, 18.5, 1.2)
+        RaiseDepth(5, 30, 1.4)                      ' a gauge this page does not follow
+        Assert.Equal((1.2).ToString(Config.C2Hui), page.Lb_DataDepth.Text)
+        Assert.Equal((18.5).ToString(Config.C2Hui), page.Lb_DataTemperature.Text)
+        Assert.Equal((0.25).ToString(Config.C2Hui), page.Lb_DataSpeed.Text)
+        Assert.Equal(((1.2 / DepthPerAtm() + 1) * 0.32).ToString(Config.C3), page.Lb_PPO2.Text)
+        Assert.Equal((0.0).ToString(Config.C1), page.Lb_EAD.Text)   ' shallow nitrox: EAD clamped at 0
+        Assert.Equal(DiveStates.Predive, Priv(page, "DiveState"))
+        Assert.Equal(0.0, Priv(page, "DiveMaxDepth"))               ' not counted before the start
     End Sub
 
     <Fact>
     Public Sub LiveDepth_GaugeErrorClearsTheReadings()
-        Using page As New UC_DivePage(0)
-            RaiseDepth(0, 18.5, 1.0)
-            RaiseError(0)
-            Assert.Equal(Config.NotFilled, page.Lb_DataDepth.Text)
-            Assert.Equal(Config.NotFilled, page.Lb_DataTemperature.Text)
-            Assert.True(CBool(Priv(page, "SensorError")))
-        End Using
+        Dim page = NewPage(0)
+        RaiseDepth(0, 18.5, 1.0)
+        RaiseError(0)
+        Assert.Equal(Config.NotFilled, page.Lb_DataDepth.Text)
+        Assert.Equal(Config.NotFilled, page.Lb_DataTemperature.Text)
+        Assert.True(CBool(Priv(page, "SensorError")))
     End Sub
 
     <WindowsFact>
     Public Sub LiveDepth_MovesTheDiveThroughItsStatesAndCountsTheTimes()
-        Using page As New UC_DivePage(0)
-            MainForm.UC_Dive = {page}
-            MainForm.UC_SecPl = New UC_SecondaryPanel()
-            RaiseDepth(0, 18, 12)                        ' below the start depth: the dive starts
-            Assert.Equal(DiveStates.Descent, Priv(page, "DiveState"))
-            page.DiveActions()
-            Assert.Equal(DiveStates.Bottom, Priv(page, "DiveState"))
-            page.TS_DiveStarted = Now.AddMinutes(-20)
-            page.DiveValuesUpdate()
-            Assert.InRange(page.Data_DiveTime.TotalMinutes, 20.0, 21.0)
-            page.DiveActions()                          ' no decompression: plain ascent
-            Assert.Equal(DiveStates.Ascent, Priv(page, "DiveState"))
-            page.DiveActions()
-            Assert.Equal(DiveStates.Predive, Priv(page, "DiveState"))
-            Assert.NotNull(page.Ts_StrArrivedSurface)
-            Assert.Equal(12.0, Priv(page, "DiveMaxDepth"))
-        End Using
+        Dim page = NewPage(0)
+        MainForm.UC_Dive = {page}
+        MainForm.UC_SecPl = New UC_SecondaryPanel()
+        RaiseDepth(0, 18, 12)                        ' below the start depth: the dive starts
+        Assert.Equal(DiveStates.Descent, Priv(page, "DiveState"))
+        page.DiveActions()
+        Assert.Equal(DiveStates.Bottom, Priv(page, "DiveState"))
+        page.TS_DiveStarted = Now.AddMinutes(-20)
+        page.DiveValuesUpdate()
+        Assert.InRange(page.Data_DiveTime.TotalMinutes, 20.0, 21.0)
+        page.DiveActions()                          ' no decompression: plain ascent
+        Assert.Equal(DiveStates.Ascent, Priv(page, "DiveState"))
+        page.DiveActions()
+        Assert.Equal(DiveStates.Predive, Priv(page, "DiveState"))
+        Assert.NotNull(page.Ts_StrArrivedSurface)
+        Assert.Equal(12.0, Priv(page, "DiveMaxDepth"))
     End Sub
 
     <Fact>
     Public Sub Schedule_LookupRoundsUpToTheNextTableRow_NoDecoAndExceeded()
-        Using page = PageWithTable(10, 35)
-            Assert.Equal("12" & DepthBTSeparSTRING & "60", page.Lb_DecoPlannedSched.Text)
-            Dim noDeco = CType(CallPriv(page, "DiveStr_RawData", 8, 100, False), String())
-            Assert.Equal({"9", s_NDL}, noDeco)
-            Assert.Equal(-1.0, CallPriv(page, "DiveStr_NoDeco", "9"))
-            Dim beyond = CType(CallPriv(page, "DiveStr_RawData", 16, 10, False), String())
-            Assert.Equal({s_NoEntry, s_NoEntry}, beyond)
-            Assert.Equal({15.0, 90.0}, CType(CallPriv(page, "DiveStr_MaxBotTime"), Double()))
-        End Using
+        Dim page = PageWithTable(10, 35)
+        Assert.Equal("12" & DepthBTSeparSTRING & "60", page.Lb_DecoPlannedSched.Text)
+        Dim noDeco = CType(CallPriv(page, "DiveStr_RawData", 8, 100, False), String())
+        Assert.Equal({"9", s_NDL}, noDeco)
+        Assert.Equal(-1.0, CallPriv(page, "DiveStr_NoDeco", "9"))
+        Dim beyond = CType(CallPriv(page, "DiveStr_RawData", 16, 10, False), String())
+        Assert.Equal({s_NoEntry, s_NoEntry}, beyond)
+        Assert.Equal({15.0, 90.0}, CType(CallPriv(page, "DiveStr_MaxBotTime"), Double()))
     End Sub
 
     <Fact>
     Public Sub Schedule_TableWithoutDataGivesNoSchedule()
-        Using page As New UC_DivePage(0)
-            SetPriv(page, "DecoTable", TalneVik.Language.Entry_LB_Unit_NitroxTable)
-            SetPriv(page, "TableSelected", True)
-            CallPriv(page, "UpdateScheduleDisplay")
-            Assert.Equal(s_NoEntry & DepthBTSeparSTRING & s_NoEntry, page.Lb_DecoPlannedSched.Text)
-        End Using
+        Dim page = NewPage(0)
+        SetPriv(page, "DecoTable", TalneVik.Language.Entry_LB_Unit_NitroxTable)
+        SetPriv(page, "TableSelected", True)
+        CallPriv(page, "UpdateScheduleDisplay")
+        Assert.Equal(s_NoEntry & DepthBTSeparSTRING & s_NoEntry, page.Lb_DecoPlannedSched.Text)
     End Sub
 
     <Fact>
     Public Sub DecoStart_ChosenScheduleFillsTheGridAndTheStopTimerRuns()
-        Using page = PageWithTable(10, 35)
-            Dim dlg As New Frm3_StartDeco(Nothing, CType(Priv(page, "DecoTableData"), DataTable), TalneVik.Language.Entry_LB_Unit_Air)
-            Using f = dlg
-                dlg.Show()
-                dlg.SetCurrentSchedule("10.0", "10.0", "35.0", "35.0", "12", "60", False, False)
-                dlg.B_BT_Plus.PerformClick()
-                dlg.B_CustomSched.PerformClick()
-                Assert.Equal(SelectedDeco.Custom, dlg.Selection)
-                Assert.Equal("12 / 90", dlg.Lb_xSched.Text)
+        Dim page = PageWithTable(10, 35)
+        Dim dlg As New Frm3_StartDeco(Nothing, CType(Priv(page, "DecoTableData"), DataTable), TalneVik.Language.Entry_LB_Unit_Air)
+        Using f = dlg
+            dlg.Show()
+            dlg.SetCurrentSchedule("10.0", "10.0", "35.0", "35.0", "12", "60", False, False)
+            dlg.B_BT_Plus.PerformClick()
+            dlg.B_CustomSched.PerformClick()
+            Assert.Equal(SelectedDeco.Custom, dlg.Selection)
+            Assert.Equal("12 / 90", dlg.Lb_xSched.Text)
 
-                Dim recs = page.FillDecoGrid(dlg.CustomDepth, dlg.CustomBT, True)
-                Assert.Equal({"D", "12_90"}, recs)
-                CallPriv(page, "DiveStr_SetDecoStartValues", 12.0, 90.0)
-                Assert.Equal(DiveStates.DecoAscent, Priv(page, "DiveState"))
-                Dim row As Integer = CInt(Priv(page, "LastScheduledIndex"))
-                Assert.StartsWith("3", CStr(page.DGV_Deco.Rows(row).Cells(0).Value))   ' first stop, deepest
+            Dim recs = page.FillDecoGrid(dlg.CustomDepth, dlg.CustomBT, True)
+            Assert.Equal({"D", "12_90"}, recs)
+            CallPriv(page, "DiveStr_SetDecoStartValues", 12.0, 90.0)
+            Assert.Equal(DiveStates.DecoAscent, Priv(page, "DiveState"))
+            Dim row As Integer = CInt(Priv(page, "LastScheduledIndex"))
+            Assert.StartsWith("3", CStr(page.DGV_Deco.Rows(row).Cells(0).Value))   ' first stop, deepest
 
-                SetPriv(page, "DecoStartTime", Now.AddSeconds(-65))
-                CallPriv(page, "DiveStr_CountDownDeco")
-                Assert.Equal("00:01:05", CStr(page.DGV_Deco.Rows(row).Cells(3).Value))
-                Assert.Equal("00:01:05", page.Lb_DecoElapsedTime.Text)
-            End Using
+            SetPriv(page, "DecoStartTime", Now.AddSeconds(-65))
+            CallPriv(page, "DiveStr_CountDownDeco")
+            Assert.Equal("00:01:05", CStr(page.DGV_Deco.Rows(row).Cells(3).Value))
+            Assert.Equal("00:01:05", page.Lb_DecoElapsedTime.Text)
         End Using
     End Sub
 
     <Fact>
     Public Sub Bailout_PromptRecordedCancelledPromptNot()
-        Using page As New UC_DivePage(0)
-            For Each cancel As Boolean In {False, True}
-                Using dlg As New Frm3_TextInput("Bailout", "bar", "", Nothing)
-                    AddHandler dlg.FormClosing, CType([Delegate].CreateDelegate(GetType(FormClosingEventHandler), page, "Form3_FourReponses_FormClosing"), FormClosingEventHandler)
-                    dlg.Show()
-                    dlg.Tb_TextInput.Text = "180"
-                    If cancel Then dlg.ButtonCancel.PerformClick() Else dlg.ButtonApply.PerformClick()
-                End Using
-            Next
-            Assert.Single(page.Bailouts)
-            Assert.Equal("180", page.Bailouts(0).Text)
-        End Using
+        Dim page = NewPage(0)
+        For Each cancel As Boolean In {False, True}
+            Using dlg As New Frm3_TextInput("Bailout", "bar", "", Nothing)
+                AddHandler dlg.FormClosing, CType([Delegate].CreateDelegate(GetType(FormClosingEventHandler), page, "Form3_FourReponses_FormClosing"), FormClosingEventHandler)
+                dlg.Show()
+                dlg.Tb_TextInput.Text = "180"
+                If cancel Then dlg.ButtonCancel.PerformClick() Else dlg.ButtonApply.PerformClick()
+            End Using
+        Next
+        Assert.Single(page.Bailouts)
+        Assert.Equal("180", page.Bailouts(0).Text)
     End Sub
 
     <Fact>
@@ -243,10 +255,13 @@ Public Class DiveTests
         Using t As New Frm3_Timer()
             t.Show()
             t.ButtonStopwatchStart00.PerformClick()
-            Dim started = CType(Priv(t, "TimeButtonPrsd"), Date())
-            started(0) = Now.AddSeconds(-70)
+            CType(Priv(t, "TimeButtonPrsd"), Date())(0) = Now.AddSeconds(-70)   ' started 70 s ago
+            t.ButtonStopwatchStart00.PerformClick()                             ' stopped
+            CType(Priv(t, "TimeButtonRelsd"), Date())(0) = Now.AddSeconds(-20)  ' 20 s ago
             CallPriv(t, "TimerSW_Tick", t.TimerSW, EventArgs.Empty)
-            Assert.Equal("00:01:10", t.TextBoxStopwatchTime00.Text)
+            t.ButtonStopwatchStart00.PerformClick()                             ' resumed
+            CallPriv(t, "TimerSW_Tick", t.TimerSW, EventArgs.Empty)
+            Assert.Equal("00:00:50", t.TextBoxStopwatchTime00.Text)
 
             t.TextBoxCountdownTime0.Text = "00"
             t.TextBoxCountdownTime1.Text = "01"
@@ -285,21 +300,20 @@ Public Class DiveTests
 
     <WindowsFact>
     Public Sub Settings_PageSavesItsSettingsAndReadsThemBack()
-        Using page As New UC_DivePage(0), other As New UC_DivePage(1)
-            page.DivePlanning.nud_1.Value = 30
-            page.DivePlanning.nud_2.Value = 40
-            page.DivePlanning.txb_1.Text = "0.5"
-            page.Cb_Bailout.Checked = True
-            page.NUD_Bailout.Value = 15
-            page.Cb_ChamberSensor.SelectedIndex = 2
-            other.InitParameters(page.SaveParameters())
-            Assert.Equal(30D, other.DivePlanning.nud_1.Value)
-            Assert.Equal(40D, other.DivePlanning.nud_2.Value)
-            Assert.Equal("0.5", other.DivePlanning.txb_1.Text)
-            Assert.True(other.Cb_Bailout.Checked)
-            Assert.Equal(15D, other.NUD_Bailout.Value)
-            Assert.Equal(2, other.Cb_ChamberSensor.SelectedIndex)
-        End Using
+        Dim page = NewPage(0), other = NewPage(1)
+        page.DivePlanning.nud_1.Value = 30
+        page.DivePlanning.nud_2.Value = 40
+        page.DivePlanning.txb_1.Text = "0.5"
+        page.Cb_Bailout.Checked = True
+        page.NUD_Bailout.Value = 15
+        page.Cb_ChamberSensor.SelectedIndex = 2
+        other.InitParameters(page.SaveParameters())
+        Assert.Equal(30D, other.DivePlanning.nud_1.Value)
+        Assert.Equal(40D, other.DivePlanning.nud_2.Value)
+        Assert.Equal("0.5", other.DivePlanning.txb_1.Text)
+        Assert.True(other.Cb_Bailout.Checked)
+        Assert.Equal(15D, other.NUD_Bailout.Value)
+        Assert.Equal(2, other.Cb_ChamberSensor.SelectedIndex)
     End Sub
 
 End Class
