@@ -20,7 +20,9 @@ Public Module FormAliases
             Return My.Forms.Frm1_Main
         End Get
     End Property
-    Public ReadOnly Property frmFrontOffice As Frm1_Main
+    ' Typed as Object (reached late-bound), so that the project selection, which asks
+    ' for the main window last, runs where the main window's WPF types cannot load (Mono).
+    Public ReadOnly Property frmFrontOffice As Object
         Get
             Return My.Forms.Frm1_Main
         End Get
