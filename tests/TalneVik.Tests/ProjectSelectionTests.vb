@@ -140,6 +140,32 @@ Public Class ProjectSelectionTests
     End Sub
 
     <Fact>
+    Public Sub ExportCopiesTheProjectIntoTheChosenFolderWithTheProgressWindow()
+        Directory.CreateDirectory(Projects & "Pier" & SubFolderPhotos)
+        File.WriteAllText(Projects & "Pier" & SubFolderPhotos & Path.DirectorySeparatorChar & "a.jpg", "photo")
+        Dim target As String = Path.Combine(Root, "usb")
+        Directory.CreateDirectory(target)
+        Dim w = Start()
+        w.ListViewProjects.Items(0).Selected = True
+        ' The folder dialog is answered as a user would: the target folder chosen, then OK.
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   Dim tree = f.Controls.Cast(Of Control).FirstOrDefault(Function(c) c.GetType().Name = "FolderBrowserTreeView")
+                                   If tree Is Nothing Then Continue For
+                                   Dim dialog = tree.GetType().GetField("parentDialog", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(tree)
+                                   GetType(FolderBrowserDialog).GetField("selectedPath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(dialog, target)
+                                   f.DialogResult = DialogResult.OK
+                               Next
+                           End Sub
+        t.Start()
+        w.ButtonExportProject.PerformClick()
+        t.Dispose()
+        Assert.Equal("photo", File.ReadAllText(Path.Combine(target, "Pier") & SubFolderPhotos & Path.DirectorySeparatorChar & "a.jpg"))
+        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is Frm0_ProgressBar)
+    End Sub
+
+    <Fact>
     Public Sub SystemTypeCamerasAndKeyboardAreSavedAndComeBackAtTheNextStart()
         Dim w = Start()
         Click(w.B_DataOnly)
