@@ -247,6 +247,12 @@ Public Class Frm2_Team
     End Sub
 
     Private Sub RemoveDiver(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Remove.Click
+        ' Takes off the last diver row, the one AddDiver placed last.
+        If Divers.Count > 0 Then
+            Dim i As Integer = Divers.Count - 1 'Last Index
+            Me.Pl_Team.Controls.Remove(Divers.Item(i))
+            Divers.RemoveAt(i)
+        End If
     End Sub
 
     Public Sub Language(_language As Object)

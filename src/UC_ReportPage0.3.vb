@@ -308,7 +308,7 @@ Partial Public Class UC_ReportPage0
     End Function
 
     Sub InitProjectClient(Params As String)
-        Dim existedClient As Boolean = True
+        Dim existedClient As Boolean
         Dim s() As String = Split(Params, dip.ps)
         If s.Count >= 17 Then
             Try
@@ -593,7 +593,7 @@ Partial Public Class UC_ReportPage0
         str.Append(s)
         str.Append(dip.ps)
         ' Checkboxes are written 31 down to 24, then 32 to 39, then 44 to 46, not in numeric
-        ' order. CheckState.ToString writes the enum name, such as Checked or Indeterminate.
+        ' order. Checked.ToString writes True or False, which InitProjectPage1 reads back.
         str.Append(CheckBox300.Checked.ToString)
         str.Append(dip.ps)
         str.Append(CheckBox299.Checked.ToString)
