@@ -463,7 +463,6 @@ Partial Public Class Frm1_Main
         strstmp = strstmp & DataSeparater & ReportFXtoTXT(UC_Report0.CurrentTeam.Divers(divernbr).b_incident.Text)
         strstmp = strstmp & DataSeparater & ReportFXtoTXT(UC_Dive(divernbr).Ts_StrDiveStarted)
         strstmp = strstmp & DataSeparater & ReportFXtoTXT(UC_Dive(divernbr).Ts_StrArrivedBottom)
-        strstmp = strstmp & DataSeparater & ReportFXtoTXT(UC_Dive(divernbr).b_startascent.Text)
         strstmp = strstmp & DataSeparater & ReportFXtoTXT(UC_Dive(divernbr).Ts_StrAscentStarted)
         strstmp = strstmp & DataSeparater & ReportFXtoTXT(UC_Dive(divernbr).Ts_StrArrivedSurface)
         strstmp = strstmp & DataSeparater & ReportFXtoTXT(UC_Dive(divernbr).Data_DiveTime.ToString(ReportTimeFormatFull))

@@ -398,14 +398,6 @@ Partial Public Class UC_DivePage
             Return DivePlanning.Tb_TimePenality
         End Get
     End Property
-    ''' <summary>
-    ''' The dive button, which starts the ascent at the bottom.
-    ''' </summary>
-    Friend ReadOnly Property b_startascent As Button
-        Get
-            Return B_Dive
-        End Get
-    End Property
     Friend ReadOnly Property Label_Temperature As Label
         Get
             Return Lb_StrTemperature0

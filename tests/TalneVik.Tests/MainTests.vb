@@ -1,9 +1,16 @@
+Imports System.Reflection
+
 ''' <summary>
-''' The main window's event log window (Frm5_ErrorLog, plain WinForms): it lists each entry the
-''' program logs, after the date and time. The other jobs of the main window (start-up reading back
-''' the system-config, user and project files, quit with and without saving, the setup dialog's
-''' depth-sensor check) go through Frm1_Main, whose tab host is WPF: it does not load under Mono,
-''' so they are followed through the code and not tested here.
+''' The main window's jobs that run here: the event log window (Frm5_ErrorLog) and the start-up
+''' setup dialog's camera-number check (Frm1_SensorLoading), both plain WinForms.
+''' Followed through the code, not tested here: Frm1_Main holds fields of its WPF tab host
+''' (TC_TabControl_Main), so under Mono any method whose body names it fails with a
+''' TypeLoadException. That covers start-up reading back the system-config, user and project files
+''' (InitLicensePage, InitSystemConfig, InitUserInfo, InitProject/LoadProject0/1 are members of
+''' Frm1_Main, reached only from InitMainForm, and the file names are its fields: none of it is
+''' reachable without loading it), quit with and without saving (Frm1_Main_FormClosing,
+''' QuitApplication, FinalizeClosing) and the setup dialog's depth-sensor check
+''' (ButtonAutoConfigure_Click reaches the depth devices through GlobalVariables.MainForm).
 ''' </summary>
 Public Class MainLogWindowTests
     <Fact>
@@ -16,5 +23,83 @@ Public Class MainLogWindowTests
             Assert.EndsWith("program started", list.Items(0).ToString())
             Assert.EndsWith("camera lost", list.Items(1).ToString())
         End Using
+    End Sub
+End Class
+
+Public Class MainSetupDialogTests
+
+    Private Shared Function Ctl(Of T)(owner As Object, name As String) As T
+        Return CType(owner.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(owner), T)
+    End Function
+
+    ''' <summary>Clicks the dialog's button; returns how many message boxes it opened (each is closed).</summary>
+    Private Shared Function Click(b As Button) As Integer
+        Dim boxes As Integer = 0
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If f.GetType().Name.Contains("MessageBox") Then
+                                       boxes += 1
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return boxes
+    End Function
+
+    ''' <summary>
+    ''' Two HD cameras. Letters cannot be typed in a camera box; 11 (below 12) and a number given twice
+    ''' are refused with a message and start no scan; 12 and 13 pass and ask for the scan. The scan
+    ''' itself pings the cameras and hands its result to the main window as well
+    ''' (Module_Video.ScanForHDEventHandler), so here a scan is held as already running and the
+    ''' dialog is given the scan's result: camera 12 answered, 13 did not.
+    ''' </summary>
+    <Fact>
+    Public Sub CameraNumbersAreCheckedAndTheScanResultIsShown()
+        Dim scanning As FieldInfo = GetType(Module_Video).GetField("HDisScanning", BindingFlags.Static Or BindingFlags.NonPublic)
+        Dim qty As Integer = Module_Video.deviceqty
+        Module_Video.deviceqty = 2
+        Try
+            Using w As New Frm1_SensorLoading()
+                Dim cam0 = Ctl(Of TextBox)(w, "TB_HD0"), cam1 = Ctl(Of TextBox)(w, "TB_HD1")
+                Dim connect = Ctl(Of Button)(w, "B_CameraConnect"), progress = Ctl(Of ProgressBar)(w, "ProgressBar2")
+
+                Dim key As New KeyPressEventArgs("x"c)
+                GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cam0, {key})
+                Assert.True(key.Handled)
+
+                cam0.Text = "12" : cam1.Text = "11"
+                Assert.Equal(1, Click(connect))
+                cam1.Text = "12"
+                Assert.Equal(1, Click(connect))
+                Assert.Equal(0, progress.Value)
+                Assert.True(connect.Enabled)
+
+                scanning.SetValue(Nothing, True)
+                cam1.Text = "13"
+                Assert.Equal(0, Click(connect))
+                Assert.Equal(10, progress.Value)
+                Assert.False(connect.Enabled)
+
+                w.GetType().GetMethod("HDcamScan_Completed", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(w, {Nothing, New HDscanEventArgs(1, {True, False}, {"12", "13", "", ""})})
+                Assert.Equal(100, progress.Value)
+                Assert.True(connect.Enabled)
+                Dim status As String = Ctl(Of Label)(w, "Lb_CamStatus").Text
+                Dim notFound As Integer = status.IndexOf(ajd.alo.BA)
+                Assert.InRange(status.IndexOf("12"), 0, notFound)
+                Assert.True(status.IndexOf("13") > notFound)
+                GetType(Module_Video).GetEvent("HDcamScanned").RemoveEventHandler(Nothing, [Delegate].CreateDelegate(GetType(HDscanEventHandler), w, "HDcamScan_Completed"))
+            End Using
+        Finally
+            scanning.SetValue(Nothing, False)
+            Module_Video.deviceqty = qty
+        End Try
     End Sub
 End Class
