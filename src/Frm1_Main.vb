@@ -423,7 +423,7 @@ Partial Public Class Frm1_Main
                             Catch ex As Exception
                             End Try
                         ' Both keys go to the same gas analyser initialiser.
-                        Case GetType(UC_GasPage).ToString
+                        Case ajd.alo.Mx()
                             Try
                                 UC_Gas.InitGasAnalyserParameters(filecontentsplit(i))
                             Catch ex As Exception
