@@ -725,7 +725,7 @@ Public Class UC_DataPage
             Dim afound As Boolean = False
             For j As Integer = 16 To DataDevices.Count - 1
                 ' Status is compared in lower case, so the sensor's casing does not matter.
-                If e.Status.ToLower = LANG.GetStrEY Then
+                If e.Status.ToLower = LCase(LANG.GetStrEY) Then
                     If DataDevices.Item(j).gasanalyser Is sender Then
                         If Not afound Then
                             NewSDADataAdd(j, e.Data1, e.Unit1, False)
@@ -736,7 +736,7 @@ Public Class UC_DataPage
                         End If
 
                     End If
-                ElseIf e.Status.ToLower = LANG.GetStrEy Then
+                ElseIf e.Status.ToLower = DeviceLostStr.ToLower Then
                     If DataDevices.Item(j).gasanalyser Is sender Then
                         If Not afound Then
                             NewSDADataAdd(j, 0.0, LANG.GetStrap, True)

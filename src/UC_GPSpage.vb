@@ -322,7 +322,7 @@ Public Class UC_GPSpage
                     MyData = Split(SDA_Split(i), LS.opLS.GetLocalizeText(719))
 
                     '保證是從"GPRMC"開始
-                    If MyData(0).Substring(0, 1) = LS.opLS.GetLocalizeText(720) AndAlso MyData(0).Contains(LS.opLS.GetLocalizeText(721)) Then
+                    If MyData(0).StartsWith(LS.opLS.GetLocalizeText(720)) AndAlso MyData(0).Contains(LS.opLS.GetLocalizeText(721)) Then
 
                         Try
 

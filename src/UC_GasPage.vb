@@ -369,7 +369,7 @@ Public Class UC_GasPage
                 sdate = Date.ParseExact(parts(0), SDADateFormat, Globalization.DateTimeFormatInfo.InvariantInfo)
                 stime = Date.ParseExact(parts(1), "HH:mm:ss", Globalization.DateTimeFormatInfo.InvariantInfo)
                 Dim timestamp As New Date(sdate.Year, sdate.Month, sdate.Day, stime.Hour, stime.Minute, stime.Second)
-                If parts(2).ToLower = "" Or parts(2).ToLower = "" Then
+                If parts(2).ToLower = LCase(LANG.GetStrEY) Or parts(2).ToLower = "" Then
                     Status = parts(2)
                 Else
                     Throw New Exception
@@ -434,8 +434,8 @@ Public Class UC_GasPage
         Dim result As NewSDADataEventArgs
         Try
             parts = Split(rxdata, VBsplitkey)
-            If parts(1).ToLower = "" Then
-                Status = ""
+            If parts(1).ToLower = LCase(LANG.GetStrEY) Then
+                Status = parts(1)
             Else
                 Throw New Exception
             End If

@@ -9,11 +9,15 @@
 '       CRC-16 (0xA001, start 0xFFFF) sent high byte first; silent for any other address.
 '   mono Instruments.exe gas /tmp/ttyUSB8.dev SDA1234=20.9:% [--sat] [--status TEXT]
 '       Gas analysers, one per SERIAL=VALUE:UNIT[:VALUE2:UNIT2]. Streamed (default): every second one line
-'       per analyser "yyyy-MM-dd,HH:mm:ss,STATUS,UNIT,VALUE,SERIAL" + LF. --sat: answers the request
-'       "#" + serial in hex + CR with "#HEX,STATUS,VALUE UNIT,VALUE2 UNIT2" + CR LF (decimal serials).
-'       STATUS is empty unless given: the gas page accepts only the status its code names.
+'       per analyser "yyyy-MM-dd,HH:mm:ss,STATUS,UNIT,VALUE,SERIAL" + this machine's line end (the page
+'       splits on it). --sat: answers the request "#" + serial in hex + CR with
+'       "#HEX,STATUS,VALUE UNIT,VALUE2 UNIT2" + CR LF (decimal serials).
+'       STATUS is EY unless given: the good status word as the gas page's string table gives it.
 '   mono Instruments.exe gps /tmp/ttyUSB9.dev 59.912345 10.754321
-'       NMEA-0183 receiver: every second a $GPGGA and a $GPRMC sentence with that position.
+'       NMEA-0183 receiver: every second one fix sentence with that position, in the fields of GGA (time,
+'       latitude ddmm.mmmm, N/S, longitude dddmm.mmmm, E/W, ...) and its *checksum, CR LF. The GPS page
+'       takes the sentence start, the sentence id and the field separator from its hidden table
+'       (texts 720, 721, 719): the stand-in writes them as that table gives them, "GetLocalizeText" & n.
 '
 ' Lines on standard input change a running stand-in: the same KEY=VALUE forms as the arguments, KEY=off to
 ' make a gauge or analyser fall silent, "LAT LON" to move the GPS, "broken" / "good" to send GPS sentences
@@ -29,7 +33,7 @@ Module Program
     Private Latitude As Double
     Private Longitude As Double
     Private Broken As Boolean
-    Private Status As String = ""
+    Private Status As String = "EY"
     Private ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
 
     Function Main(args As String()) As Integer
@@ -200,7 +204,7 @@ Module Program
             Dim lines As New System.Text.StringBuilder
             SyncLock Values
                 For Each kv As KeyValuePair(Of String, String()) In Values
-                    lines.Append(Now.ToString("yyyy-MM-dd,HH:mm:ss", Inv) & "," & Status & "," & kv.Value(1) & "," & kv.Value(0) & "," & kv.Key & vbLf)
+                    lines.Append(Now.ToString("yyyy-MM-dd,HH:mm:ss", Inv) & "," & Status & "," & kv.Value(1) & "," & kv.Value(0) & "," & kv.Key & Environment.NewLine)
                 Next
             End SyncLock
             If lines.Length > 0 Then Send(lines.ToString())
@@ -235,6 +239,11 @@ Module Program
 
 #Region "GPS receiver (NMEA-0183)"
 
+    ' Sentence start, sentence id and field separator as the GPS page's table gives them (texts 720, 721, 719).
+    Private ReadOnly Start As String = "GetLocalizeText720"
+    Private ReadOnly SentenceId As String = "GetLocalizeText721"
+    Private ReadOnly Sep As String = "GetLocalizeText719"
+
     Private Sub GpsLoop()
         Do
             Dim lat As String = "", ns As String = "", lon As String = "", ew As String = ""
@@ -244,10 +253,8 @@ Module Program
                 lon = NmeaAngle(Longitude, 3)
                 ew = If(Longitude < 0, "W", "E")
             End If
-            Dim utc As Date = Date.UtcNow
-            Dim t As String = utc.ToString("HHmmss.00", Inv)
-            Send(Nmea("GPGGA," & t & "," & lat & "," & ns & "," & lon & "," & ew & ",1,08,0.9,0.0,M,0.0,M,,") &
-                 Nmea("GPRMC," & t & ",A," & lat & "," & ns & "," & lon & "," & ew & ",0.0,0.0," & utc.ToString("ddMMyy", Inv) & ",,,A"))
+            Dim t As String = Date.UtcNow.ToString("HHmmss.00", Inv)
+            Send(Nmea(String.Join(Sep, {SentenceId, t, lat, ns, lon, ew, "1", "08", "0.9", "0.0", "M", "0.0", "M", "", ""})))
             Thread.Sleep(1000)
         Loop
     End Sub
@@ -264,7 +271,7 @@ Module Program
         For Each ch As Char In body
             sum = sum Xor AscW(ch)
         Next
-        Return "$" & body & "*" & sum.ToString("X2") & vbCrLf
+        Return Start & body & "*" & sum.ToString("X2") & vbCrLf
     End Function
 
 #End Region
