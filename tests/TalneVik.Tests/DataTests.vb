@@ -9,17 +9,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class DataPageTests
 
-    Public Class WindowsFactAttribute
-        Inherits FactAttribute
-        Public Sub New()
-            If Type.GetType("Mono.Runtime") IsNot Nothing Then Skip = "Needs WPF (PresentationCore) and a working Chart (not in Mono)."
-        End Sub
-    End Class
-
-    Private Shared Function Ctl(Of T)(owner As Object, name As String) As T
-        Return CType(owner.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(owner), T)
-    End Function
-
     Private Shared Sub Click(owner As Object, name As String)
         GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of Button)(owner, name), {EventArgs.Empty})
     End Sub
@@ -138,10 +127,6 @@ End Class
 ''' The colour panel and the device row of the data page, plain WinForms controls.
 ''' </summary>
 Public Class DataDeviceControlTests
-
-    Private Shared Function Ctl(Of T)(owner As Object, name As String) As T
-        Return CType(owner.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(owner), T)
-    End Function
 
     <Fact>
     Public Sub ColourChoiceIsAnnouncedForItsDevice()

@@ -14,13 +14,6 @@ Imports System.Reflection
 Public Class DiveTests
     Implements IDisposable
 
-    Public Class WindowsFactAttribute
-        Inherits FactAttribute
-        Public Sub New()
-            If Type.GetType("Mono.Runtime") IsNot Nothing Then Skip = "Reaches the main window (WPF), which Mono cannot load."
-        End Sub
-    End Class
-
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
     Private Shared Function Priv(o As Object, name As String) As Object

@@ -8,10 +8,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class LicencePageTests
 
-    Private Shared Function Ctl(Of T)(owner As Object, name As String) As T
-        Return CType(owner.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(owner), T)
-    End Function
-
     ' The visible text of a key value, as a user could type it.
     Private Shared Function Typed(key As String) As String
         Return New String(key.Where(Function(c) Not Char.IsControl(c)).ToArray())
@@ -111,13 +107,6 @@ End Class
 ''' run on Windows only; under Mono they are skipped.
 ''' </summary>
 Public Class LicencePageMainWindowTests
-
-    Public Class WindowsFactAttribute
-        Inherits FactAttribute
-        Public Sub New()
-            If Type.GetType("Mono.Runtime") IsNot Nothing Then Skip = "Needs the main window's WPF host (not in Mono)."
-        End Sub
-    End Class
 
     <WindowsFact>
     Public Sub KeyListSelectionAndStartupChoicesAreSavedAndReadBack()

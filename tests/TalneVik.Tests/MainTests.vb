@@ -28,32 +28,6 @@ End Class
 
 Public Class MainSetupDialogTests
 
-    Private Shared Function Ctl(Of T)(owner As Object, name As String) As T
-        Return CType(owner.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(owner), T)
-    End Function
-
-    ''' <summary>Clicks the dialog's button; returns how many message boxes it opened (each is closed).</summary>
-    Private Shared Function Click(b As Button) As Integer
-        Dim boxes As Integer = 0
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name.Contains("MessageBox") Then
-                                       boxes += 1
-                                       f.Close()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, {EventArgs.Empty})
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Return boxes
-    End Function
-
     ''' <summary>
     ''' Two HD cameras. Letters cannot be typed in a camera box; 11 (below 12) and a number given twice
     ''' are refused with a message and start no scan; 12 and 13 pass and ask for the scan. The scan

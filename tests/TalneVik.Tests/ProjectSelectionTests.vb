@@ -35,36 +35,6 @@ Public Class ProjectSelectionTests
         Return w
     End Function
 
-    ''' <summary>Clicks a button; a message box it opens is answered with the given button.</summary>
-    Private Shared Function Click(b As Button, Optional answer As DialogResult = DialogResult.OK) As Integer
-        Dim boxes As Integer = 0
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType().Name.Contains("MessageBox") Then
-                                       boxes += 1
-                                       f.DialogResult = answer
-                                       f.Close()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            b.PerformClick()
-        Catch ex As TypeLoadException
-            ' The main window is asked for (see the class comment).
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Application.DoEvents()
-        Return boxes
-    End Function
-
-    Private Shared Function Ctl(Of T As Control)(w As Form, name As String) As T
-        Return CType(w.Controls.Find(name, True)(0), T)
-    End Function
-
     Private Function ParmLines() As String()
         Return File.ReadAllLines(SystemData & Path.DirectorySeparatorChar & FileProjectParm)
     End Function

@@ -20,10 +20,6 @@ Public Class ReportTests
 
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
-    Private Shared Function Ctl(Of T)(owner As Object, name As String) As T
-        Return CType(owner.GetType().GetProperty(name, Flags).GetValue(owner), T)
-    End Function
-
     Private Shared Sub Click(owner As Object, name As String)
         GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of Button)(owner, name), {EventArgs.Empty})
     End Sub

@@ -73,13 +73,6 @@ End Class
 Public Class SensorsTests
     Implements IDisposable
 
-    Public Class WindowsFactAttribute
-        Inherits FactAttribute
-        Public Sub New()
-            If Type.GetType("Mono.Runtime") IsNot Nothing Then Skip = "Reaches the main window (WPF), which Mono cannot load."
-        End Sub
-    End Class
-
     Private Const PortName As String = "ttyUSB21"
     Private ReadOnly Gauge As StandIn
     Private ReadOnly Data As New List(Of NewDiveDataEventArgs)

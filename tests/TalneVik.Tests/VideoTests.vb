@@ -12,10 +12,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class VideoTests
 
-    Private Shared Function Ctl(Of T)(owner As Object, name As String) As T
-        Return CType(owner.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(owner), T)
-    End Function
-
     Private Shared Function Invoke(owner As Object, name As String, ParamArray args As Object()) As Object
         Return owner.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(owner, args)
     End Function
