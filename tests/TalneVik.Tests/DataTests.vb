@@ -9,10 +9,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class DataPageTests
 
-    Private Shared Sub Click(owner As Object, name As String)
-        GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of Button)(owner, name), {EventArgs.Empty})
-    End Sub
-
     ' Chart types are reached late-bound, so this project needs no DataVisualization reference.
     Private Shared Function Shown(page As UC_DataPage, j As Integer) As Boolean
         Return Ctl(Of Object)(page.DataChartUC, "Chart_Main").Series.Contains(CObj(page.DataDevices(j)).DataSerie)

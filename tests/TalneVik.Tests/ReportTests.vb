@@ -20,10 +20,6 @@ Public Class ReportTests
 
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
-    Private Shared Sub Click(owner As Object, name As String)
-        GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of Button)(owner, name), {EventArgs.Empty})
-    End Sub
-
     Private Shared Function Run(tool As String, args As String) As String
         Dim psi As New ProcessStartInfo(tool, args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using p As Process = Process.Start(psi)

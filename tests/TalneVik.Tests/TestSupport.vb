@@ -42,4 +42,8 @@ Public Module TestSupport
         Application.DoEvents()
         Return boxes
     End Function
+
+    Public Function Click(owner As Object, buttonName As String) As Integer
+        Return Click(Ctl(Of Button)(owner, buttonName))
+    End Function
 End Module

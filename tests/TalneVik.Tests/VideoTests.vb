@@ -16,10 +16,6 @@ Public Class VideoTests
         Return owner.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(owner, args)
     End Function
 
-    Private Shared Sub Click(owner As Object, name As String)
-        GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ctl(Of Button)(owner, name), {EventArgs.Empty})
-    End Sub
-
     ''' <summary>
     ''' SD cameras in slots 0 to n - 1, as Module_Video.GetDevices leaves them; returns camera 0.
     ''' </summary>
