@@ -77,7 +77,7 @@ Public Class UC_DataDevice
             ' Only the "Aeris" series follows the licence. When the licence is missing, the row is
             ' hidden and also deselected, and a False event is raised so listeners drop the
             ' device.
-            If _SerieName = "Aeris" Then
+            If _SerieName = LANG.GetStrET Then
                 If e.val Then
                     Me.Visible = True
                 Else

@@ -151,4 +151,21 @@ Public Class DataDeviceControlTests
             Assert.False(got(1).checked)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub GasAnalyserRowFollowsTheGasLicence()
+        Dim sensor As New GasSensor()
+        sensor.GasDisplay = New UC_GasPageDataDisplay(sensor, False)
+        Using f As New Form, row As New UC_DataDevice(New DataDevice With {.gasanalyser = sensor}, LANG.GetStrET)
+            f.Controls.Add(row)
+            f.Show()
+            Dim got As New List(Of DataCheckedEventArgs)
+            AddHandler row.DeviceCheckedEvnt, Sub(s, e) got.Add(e)
+            sensor.UpdateLicense(False)
+            Assert.False(row.Visible)
+            Assert.False(got.Single().checked)
+            sensor.UpdateLicense(True)
+            Assert.True(row.Visible)
+        End Using
+    End Sub
 End Class
