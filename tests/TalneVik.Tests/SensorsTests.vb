@@ -13,6 +13,7 @@ Friend Class StandIn
     Public ReadOnly PortName As String
     Private ReadOnly Socat As Process
     Private ReadOnly Instrument As Process
+    Private Shared Built As Boolean
 
     ''' <summary>args: the kind (gauge, gas, gps), then the stand-in's own arguments.</summary>
     Public Sub New(name As String, args As String)
@@ -22,7 +23,9 @@ Friend Class StandIn
             root = Path.GetDirectoryName(root.TrimEnd("/"c))
         End While
         Dim exe As String = Path.Combine(Path.GetTempPath(), "instruments", "Instruments.exe")
-        If Not File.Exists(exe) Then
+        ' Built once per test run, so the run uses the stand-in as it stands in stubs/.
+        If Not Built Then
+            Built = True
             Process.Start(New ProcessStartInfo("dotnet", "build """ & Path.Combine(root, "stubs", "Instruments") & """ -o """ & Path.GetDirectoryName(exe) & """") With {.UseShellExecute = False}).WaitForExit()
         End If
         Socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & PortName & " pty,raw,echo=0,link=/tmp/" & name & ".dev") With {.UseShellExecute = False})
