@@ -188,9 +188,8 @@ Public Class Frm0_ProjectSelection
             ' rejected.
             SaveProjectsParm()
             ' Encodes the name with txtFPEncoding, decodes the bytes as UTF-8 and drops trailing
-            ' spaces. Characters the two encodings do not share can come out changed, and the
-            ' folder is created from this result. Assigning Text raises TextChanged, which clears
-            ' the list selection.
+            ' spaces; the folder is created from this result. Assigning Text raises TextChanged,
+            ' which clears the list selection.
             TextBoxProjectName.Text = RTrim(System.Text.Encoding.UTF8.GetString(System.Text.Encoding.GetEncoding(txtFPEncoding).GetBytes(TextBoxProjectName.Text)))
             Dim AllItems = ListViewProjects.Items
             Dim ProjectFileExist As Boolean = False
@@ -199,6 +198,7 @@ Public Class Frm0_ProjectSelection
                 ' Windows folder names.
                 If StrComp(TextBoxProjectName.Text, ExistingProject.SubItems(0).Text, CompareMethod.Text) = 0 Then
                     MessageBox.Show(txtProject & TextBoxProjectName.Text & txtAlreadyExcist)
+                    frmLoading.Close()
                     ProjectFileExist = True
                     TextBoxProjectName.Focus()
                 End If

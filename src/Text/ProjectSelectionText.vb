@@ -22,7 +22,7 @@ Public Module ProjectSelectionText
     Public Const txtVirtualKeyboard As String = "VirtualKeyboard"
     Public Const txtSelectedLanguage As String = "SelectedLanguage"
     Public Const txtParmDeutsch As String = txtSelectedLanguage & ";0"
-    Public Const txtFPEncoding As String = "windows-1252"
+    Public Const txtFPEncoding As String = "utf-8"
 
     ' The keyboard toggle: an empty name box is not a project name.
     Public Const txtKeyboardOn As String = ""

@@ -89,6 +89,19 @@ Public Class ProjectSelectionTests
     End Sub
 
     <Fact>
+    Public Sub CreateClosesTheLoadingWindowOnARefusedName_KeepsAccentedLetters()
+        Directory.CreateDirectory(Projects & "Pier")
+        Dim w = Start()
+        w.TextBoxProjectName.Text = "pier"
+        Assert.Equal(1, Click(w.ButtonCreateNewProject))
+        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is Frm0_ProgressBar)
+
+        w.TextBoxProjectName.Text = "Tauchgang Müller"
+        Click(w.ButtonCreateNewProject)
+        Assert.True(Directory.Exists(Projects & Path.DirectorySeparatorChar & "Tauchgang Müller" & SubFolderPDF))
+    End Sub
+
+    <Fact>
     Public Sub DeleteAsksFirst_LoadWritesFoldersAndParmThenAsksForTheMainWindow()
         Directory.CreateDirectory(Projects & "Pier")
         Dim w = Start()
