@@ -132,8 +132,36 @@ Partial Public Class Frm1_Main
                 fdt = UC_OptionsLicense.ExpirationDate.Text
 
                 If fdt >= 0 Then
-                    If UC_OptionsLicense.ExpiryWarningDue(fdt) Then
+                    If fdt <= 30 Then
                         System.Windows.Forms.MessageBox.Show(fdt & My.Resources.LicExpired_Str)
+                        UC_OptionsLicense.ExpireShowed(0) = True
+                        UC_OptionsLicense.ExpireShowed(1) = True
+                        UC_OptionsLicense.ExpireShowed(2) = True
+                    ElseIf fdt <= 60 Then
+                        If UC_OptionsLicense.ExpireShowed(0) = False Then
+                            System.Windows.Forms.MessageBox.Show(fdt & My.Resources.LicExpired_Str)
+                        End If
+                        UC_OptionsLicense.ExpireShowed(0) = True
+                        UC_OptionsLicense.ExpireShowed(1) = True
+                        UC_OptionsLicense.ExpireShowed(2) = True
+                    ElseIf fdt <= 120 Then
+                        If UC_OptionsLicense.ExpireShowed(1) = False Then
+                            System.Windows.Forms.MessageBox.Show(fdt & My.Resources.LicExpired_Str)
+                        End If
+                        UC_OptionsLicense.ExpireShowed(0) = False
+                        UC_OptionsLicense.ExpireShowed(1) = True
+                        UC_OptionsLicense.ExpireShowed(2) = True
+                    ElseIf fdt <= 180 Then
+                        If UC_OptionsLicense.ExpireShowed(2) = False Then
+                            System.Windows.Forms.MessageBox.Show(fdt & My.Resources.LicExpired_Str)
+                        End If
+                        UC_OptionsLicense.ExpireShowed(0) = False
+                        UC_OptionsLicense.ExpireShowed(1) = False
+                        UC_OptionsLicense.ExpireShowed(2) = True
+                    Else
+                        UC_OptionsLicense.ExpireShowed(0) = False
+                        UC_OptionsLicense.ExpireShowed(1) = False
+                        UC_OptionsLicense.ExpireShowed(2) = False
                     End If
 
                     bsi = True

@@ -147,43 +147,6 @@ Public Class UC_OptionsLicensePage
             ReDim ExpireShowed(2)
         End Try
     End Sub
-    ''' <summary>
-    ''' The expiry warning bands of License(): at 30 days or less the warning is due at every start; at
-    ''' 60, 120 and 180 days or less once per band (ExpireShowed, saved in the system-config file).
-    ''' </summary>
-    Public Function ExpiryWarningDue(ByVal fdt As Double) As Boolean
-        If fdt <= 30 Then
-            ExpiryWarningDue = True
-            ExpireShowed(0) = True
-            ExpireShowed(1) = True
-            ExpireShowed(2) = True
-        ElseIf fdt <= 60 Then
-            If ExpireShowed(0) = False Then
-                ExpiryWarningDue = True
-            End If
-            ExpireShowed(0) = True
-            ExpireShowed(1) = True
-            ExpireShowed(2) = True
-        ElseIf fdt <= 120 Then
-            If ExpireShowed(1) = False Then
-                ExpiryWarningDue = True
-            End If
-            ExpireShowed(0) = False
-            ExpireShowed(1) = True
-            ExpireShowed(2) = True
-        ElseIf fdt <= 180 Then
-            If ExpireShowed(2) = False Then
-                ExpiryWarningDue = True
-            End If
-            ExpireShowed(0) = False
-            ExpireShowed(1) = False
-            ExpireShowed(2) = True
-        Else
-            ExpireShowed(0) = False
-            ExpireShowed(1) = False
-            ExpireShowed(2) = False
-        End If
-    End Function
     Public Sub DefaultLicenseParams()
         pHandler.ReportDiveNbr = 1
         pHandler.predivelastpage = 0

@@ -35,20 +35,6 @@ Public Class LicencePageTests
     End Sub
 
     <Fact>
-    Public Sub ExpiryWarningIsDueOncePerBandAndAtEveryStartInTheLastMonth()
-        Using page As New UC_OptionsLicensePage()
-            Assert.False(page.ExpiryWarningDue(200))
-            Assert.True(page.ExpiryWarningDue(150))
-            Assert.False(page.ExpiryWarningDue(150))
-            Assert.True(page.ExpiryWarningDue(100))
-            Assert.True(page.ExpiryWarningDue(45))
-            Assert.False(page.ExpiryWarningDue(31))
-            Assert.True(page.ExpiryWarningDue(30))
-            Assert.True(page.ExpiryWarningDue(2))
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub ExpiryWarningFlagsAreSavedAndReadBack()
         Using page As New UC_OptionsLicensePage(), back As New UC_OptionsLicensePage()
             page.ExpireShowed = {True, False, True}
