@@ -1,13 +1,8 @@
 ''' <summary>
-''' Opens the system's on-screen keyboard for touch screens: osk on Windows, onboard elsewhere.
-''' Every caller wraps the call in Try.
+''' Opens the Windows on-screen keyboard (osk) for touch screens. Every caller wraps the call in Try.
 ''' </summary>
 Public Module VirtualKeyboard
     Public Sub ShowVirtualKeyboard()
-        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
-            Process.Start("osk.exe")
-        Else
-            Process.Start("onboard")
-        End If
+        Process.Start("osk.exe")
     End Sub
 End Module
