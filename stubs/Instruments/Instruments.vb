@@ -1,6 +1,6 @@
 ' Instruments: stand-ins for the diving station's serial instruments (depth gauges, gas analysers, GPS
 ' receiver), so TalneVik can run and be tested without the hardware. Each one talks on the instrument end
-' (/tmp/NAME.dev) of a pseudo-terminal made by shared/tools/serial-pty NAME; the program sees the other end
+' (/tmp/NAME.dev) of a pseudo-terminal made by serial-pty NAME (beside this file); the program sees the other end
 ' as /dev/NAME (e.g. /dev/ttyUSB7) and needs the LD_PRELOAD that serial-pty prints to open it under Mono.
 '
 '   mono Instruments.exe gauge /tmp/ttyUSB7.dev 1=1.334:21.5 2=1.013:20

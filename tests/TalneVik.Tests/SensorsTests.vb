@@ -4,7 +4,7 @@ Imports System.Threading
 
 ''' <summary>
 ''' One instrument stand-in (stubs/Instruments) on its own pseudo-terminal, made as
-''' ../shared/tools/serial-pty makes it: the program's end is /dev/NAME, the stand-in's /tmp/NAME.dev.
+''' stubs/Instruments/serial-pty makes it: the program's end is /dev/NAME, the stand-in's /tmp/NAME.dev.
 ''' Opening a pty from Mono needs the LD_PRELOAD that serial-pty prints to be set for the test run.
 ''' </summary>
 Friend Class StandIn
@@ -68,7 +68,7 @@ End Class
 
 ''' <summary>
 ''' Depth gauges (module A.D over SerialComPort) against the gauge stand-in (stubs/Instruments) on a
-''' pseudo-terminal from ../shared/tools/serial-pty. Opening a pty from Mono needs the LD_PRELOAD that
+''' pseudo-terminal from stubs/Instruments/serial-pty. Opening a pty from Mono needs the LD_PRELOAD that
 ''' serial-pty prints to be set for the test run. Detection reaches the main window (WPF tab host),
 ''' which Mono cannot load, so that test runs on Windows only; polling, loss and a custom surface
 ''' pressure run here.
