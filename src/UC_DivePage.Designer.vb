@@ -64,15 +64,23 @@ Partial Class UC_DivePage
         Me.Column3 = New DataGridViewTextBoxColumn()
         Me.Column4 = New DataGridViewTextBoxColumn()
         Me.Column5 = New DataGridViewTextBoxColumn()
+        Me.Label9 = New Label()
+        Me.Label7 = New Label()
         Me.Lb_EAD = New Label()
         Me.Lb_EAD_Unit = New Label()
         Me.Lb_PPO2 = New Label()
+        Me.Label13 = New Label()
         Me.Lb_DataMEAD = New Label()
         Me.Lb_DataMEADunit = New Label()
         Me.Lb_DataEBT = New Label()
+        Me.Label22 = New Label()
+        Me.Label11 = New Label()
+        Me.Label1 = New Label()
         Me.Cb_Bailout = New CheckBox()
         Me.NUD_Bailout = New NumericUpDown()
         Me.Lb_InitialBailout = New Label()
+        Me.Label2 = New Label()
+        Me.Label3 = New Label()
         Me.Lb_DecoStep = New Label()
         Me.Lb_DecoStepTime = New Label()
         Me.Lb_DecoElapsedTime = New Label()
@@ -147,6 +155,8 @@ Partial Class UC_DivePage
         Me.TLP_DiveData.Controls.Add(Me.B_Dive)
         Me.TLP_DiveData.Controls.Add(Me.B_DiveSettings)
         Me.TLP_DiveData.Controls.Add(Me.TableLayoutPanel1)
+        Me.TLP_DiveData.Controls.Add(Me.Label22)
+        Me.TLP_DiveData.SetColumnSpan(Me.Label22, 2)
         Me.TLP_DiveData.Controls.Add(Me.Cb_BTwarning)
         Me.TLP_DiveData.Controls.Add(Me.NUD_BTwarning)
         Me.TLP_DiveData.Controls.Add(Me.Cb_NoDwarning)
@@ -203,16 +213,19 @@ Partial Class UC_DivePage
         'TLP_CurrentEAD
         '
         Me.TLP_CurrentEAD.AutoSize = True
-        Me.TLP_CurrentEAD.ColumnCount = 2
+        Me.TLP_CurrentEAD.ColumnCount = 4
+        Me.TLP_CurrentEAD.Controls.Add(Me.Label9)
         Me.TLP_CurrentEAD.Controls.Add(Me.Lb_EAD)
         Me.TLP_CurrentEAD.Controls.Add(Me.Lb_EAD_Unit)
+        Me.TLP_CurrentEAD.Controls.Add(Me.Label7)
         Me.TLP_CurrentEAD.Name = "TLP_CurrentEAD"
         '
         'TLP_CurrentPPO2
         '
         Me.TLP_CurrentPPO2.AutoSize = True
-        Me.TLP_CurrentPPO2.ColumnCount = 1
+        Me.TLP_CurrentPPO2.ColumnCount = 2
         Me.TLP_CurrentPPO2.Controls.Add(Me.Lb_PPO2)
+        Me.TLP_CurrentPPO2.Controls.Add(Me.Label13)
         Me.TLP_CurrentPPO2.Name = "TLP_CurrentPPO2"
         '
         'TLP_DataMEAD
@@ -233,7 +246,10 @@ Partial Class UC_DivePage
         'TableLayoutPanel1
         '
         Me.TableLayoutPanel1.AutoSize = True
-        Me.TableLayoutPanel1.ColumnCount = 3
+        Me.TableLayoutPanel1.ColumnCount = 4
+        Me.TableLayoutPanel1.Controls.Add(Me.Label11)
+        Me.TableLayoutPanel1.SetColumnSpan(Me.Label11, 4)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label1)
         Me.TableLayoutPanel1.Controls.Add(Me.Cb_Bailout)
         Me.TableLayoutPanel1.Controls.Add(Me.NUD_Bailout)
         Me.TableLayoutPanel1.Controls.Add(Me.Lb_InitialBailout)
@@ -243,8 +259,10 @@ Partial Class UC_DivePage
         '
         Me.TLP_DecoCurrentStep.Dock = System.Windows.Forms.DockStyle.Top
         Me.TLP_DecoCurrentStep.AutoSize = True
-        Me.TLP_DecoCurrentStep.ColumnCount = 3
+        Me.TLP_DecoCurrentStep.ColumnCount = 5
+        Me.TLP_DecoCurrentStep.Controls.Add(Me.Label2)
         Me.TLP_DecoCurrentStep.Controls.Add(Me.Lb_DecoStep)
+        Me.TLP_DecoCurrentStep.Controls.Add(Me.Label3)
         Me.TLP_DecoCurrentStep.Controls.Add(Me.Lb_DecoStepTime)
         Me.TLP_DecoCurrentStep.Controls.Add(Me.Lb_DecoElapsedTime)
         Me.TLP_DecoCurrentStep.Name = "TLP_DecoCurrentStep"

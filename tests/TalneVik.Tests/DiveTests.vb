@@ -161,6 +161,21 @@ Public Class DiveTests
         Assert.Equal(12.0, Priv(page, "DiveMaxDepth"))
     End Sub
 
+    ''' <summary>The main window's start-up sets the captions of each dive page it hosts (ChangeNbrOfDivers).</summary>
+    <WindowsFact>
+    Public Sub Language_HostedPageShowsTheCaptionsOfTheChosenLanguage()
+        Dim page = NewPage(0)
+        MainForm.UC_Dive = {page}
+        MainForm.UC_SecPl = New UC_SecondaryPanel()
+        Using f = Host(page)
+            page.Language(TalneVik.ajd.alo.bE())
+            For Each caption In {page.Label1, page.Label2, page.Label3, page.Label7, page.Label9, page.Label11, page.Label13, page.Label22}
+                Assert.True(page.Contains(caption))
+            Next
+            Assert.Equal(TalneVik.ajd.alo.vD(), page.Label9.Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Schedule_LookupRoundsUpToTheNextTableRow_NoDecoAndExceeded()
         Dim page = PageWithTable(10, 35)
