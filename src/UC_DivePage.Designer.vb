@@ -31,6 +31,7 @@ Partial Class UC_DivePage
         Me.TLP_DataMEAD = New TableLayoutPanel()
         Me.Lb_DataBT = New Label()
         Me.TLP_Data_EBT = New TableLayoutPanel()
+        Me.lbl_TypeSchedule = New Label()
         Me.B_Dive = New Button()
         Me.B_DiveSettings = New Button()
         Me.TableLayoutPanel1 = New TableLayoutPanel()
@@ -153,6 +154,8 @@ Partial Class UC_DivePage
         Me.TLP_DiveData.Controls.Add(Me.Lb_DataBT)
         Me.TLP_DiveData.Controls.Add(Me.TLP_Data_EBT)
         Me.TLP_DiveData.Controls.Add(Me.B_Dive)
+        Me.TLP_DiveData.Controls.Add(Me.lbl_TypeSchedule)
+        Me.TLP_DiveData.SetColumnSpan(Me.lbl_TypeSchedule, 2)
         Me.TLP_DiveData.Controls.Add(Me.B_DiveSettings)
         Me.TLP_DiveData.Controls.Add(Me.TableLayoutPanel1)
         Me.TLP_DiveData.Controls.Add(Me.Label22)
@@ -373,6 +376,7 @@ Partial Class UC_DivePage
         Me.ResumeLayout(False)
     End Sub
 
+    Friend WithEvents lbl_TypeSchedule As Label
     Friend WithEvents Lb_DataMDunit As Label
     Friend WithEvents Lb_StrMD1 As Label
     Friend WithEvents Lb_StrBT2 As Label

@@ -237,11 +237,6 @@ Partial Public Class UC_DivePage
             Return Lb_DecoStep
         End Get
     End Property
-    Friend ReadOnly Property lbl_TypeSchedule As Button
-        Get
-            Return B_Dive
-        End Get
-    End Property
     Friend ReadOnly Property Btn_DeleteDive As Button
         Get
             Return B_ResetDeco

@@ -161,6 +161,25 @@ Public Class DiveTests
         Assert.Equal(12.0, Priv(page, "DiveMaxDepth"))
     End Sub
 
+    ''' <summary>A dive without decompression: the dive button stays through the plain ascent and ends the dive.</summary>
+    <WindowsFact>
+    Public Sub DiveButton_EndsADiveWithoutDecompression()
+        Dim page = NewPage(0)
+        MainForm.UC_Dive = {page}
+        MainForm.UC_SecPl = New UC_SecondaryPanel()
+        Using f = Host(page)
+            For i As Integer = 1 To 3                   ' start, at the bottom, plain ascent
+                page.B_Dive.PerformClick()
+            Next
+            Assert.Equal(DiveStates.Ascent, Priv(page, "DiveState"))
+            Assert.False(page.lbl_TypeSchedule.Visible)
+            Assert.True(page.B_Dive.Visible)
+            page.B_Dive.PerformClick()
+            Assert.Equal(DiveStates.Predive, Priv(page, "DiveState"))
+            Assert.NotNull(page.Ts_StrArrivedSurface)
+        End Using
+    End Sub
+
     ''' <summary>The main window's start-up sets the captions of each dive page it hosts (ChangeNbrOfDivers).</summary>
     <WindowsFact>
     Public Sub Language_HostedPageShowsTheCaptionsOfTheChosenLanguage()
