@@ -1009,6 +1009,7 @@ Partial Public Class UC_DivePage
         U3_Group_DecoTable.Visible = False
         lbl_TypeSchedule.Visible = True
         Main.UC_SecPl.data(DiveIndex + 1).UC_DiveType.Text = str_StatusAscent
+        AutomaticReport()
     End Sub
 
     ''' <summary>

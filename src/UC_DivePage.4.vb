@@ -187,16 +187,23 @@ Partial Public Class UC_DivePage
             NewButtonStartDive.Visible = False
             My.Forms.FormMain.UC_SecPl.data(NumDive + 1).ButtonStartDive.Visible = False
             ButtonEndDive.Text = str_newdive
-            If My.Forms.FormMain.UC_OptionsDepth.AutomaticReportGeneration Then
-                If My.Forms.FormMain.UC_Report0.ComboBoxReport.SelectedItem.ToString() = s_ReportGeneric Then
-                    My.Forms.FormMain.GenericReport(NumDive, False)
-                ElseIf My.Forms.FormMain.UC_Report0.ComboBoxReport.SelectedItem.ToString() = s_ReportSeascape Then
-                    My.Forms.FormMain.ReportSeascapeMermaidPart1(NumDive)
-                End If
-            End If
+            AutomaticReport()
             ' The stage becomes Surfaced only on Yes. On No it stays in a phase, so the end button
             ' asks again.
             Stage = enm_PageStage.Surfaced
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The report the depth options ask for at the end of a dive (EndDive, DiveStr_EndOfDive).
+    ''' </summary>
+    Private Sub AutomaticReport()
+        If My.Forms.FormMain.UC_OptionsDepth.AutomaticReportGeneration Then
+            If My.Forms.FormMain.UC_Report0.ComboBoxReport.SelectedItem.ToString() = s_ReportGeneric Then
+                My.Forms.FormMain.GenericReport(NumDive, False)
+            ElseIf My.Forms.FormMain.UC_Report0.ComboBoxReport.SelectedItem.ToString() = s_ReportSeascape Then
+                My.Forms.FormMain.ReportSeascapeMermaidPart1(NumDive)
+            End If
         End If
     End Sub
 

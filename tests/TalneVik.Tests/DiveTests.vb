@@ -146,6 +146,7 @@ Public Class DiveTests
         Dim page = NewPage(0)
         MainForm.UC_Dive = {page}
         MainForm.UC_SecPl = New UC_SecondaryPanel()
+        MainForm.UC_OptionsDepth = New UC_OptionsDepthPage()     ' no automatic report at the end
         RaiseDepth(0, 18, 12)                        ' below the start depth: the dive starts
         Assert.Equal(DiveStates.Descent, Priv(page, "DiveState"))
         page.DiveActions()
@@ -167,6 +168,7 @@ Public Class DiveTests
         Dim page = NewPage(0)
         MainForm.UC_Dive = {page}
         MainForm.UC_SecPl = New UC_SecondaryPanel()
+        MainForm.UC_OptionsDepth = New UC_OptionsDepthPage()     ' no automatic report at the end
         Using f = Host(page)
             For i As Integer = 1 To 3                   ' start, at the bottom, plain ascent
                 page.B_Dive.PerformClick()
