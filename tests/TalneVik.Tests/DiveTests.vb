@@ -6,7 +6,7 @@ Imports System.Reflection
 ''' with the sample deco table of src/Data (resource "Air (Meter)") and the sample repetitive tables.
 ''' Under Mono the page's steps that reach the main window (Frm1_Main holds the WPF tab host, which
 ''' Mono cannot load: DiveStr_StartDive/ArrivedBottom/StartAsc/EndOfDive, DiveValuesUpdate,
-''' CheckWarnings, TS_DiveForm_Load, SaveParameters/InitParameters) and the timer's alarm (WPF
+''' CheckWarnings, TS_DiveForm_Load, SaveParameters/InitParameters, Language) and the timer's alarm (WPF
 ''' brushes) cannot run; those tests run on Windows and are skipped here, and the page's own logic
 ''' that runs without them (readings, lookups, deco grid and stop timer, bailout records) is driven
 ''' through its private members. Mono's Chart is a stub: the page catches its errors.
@@ -149,6 +149,7 @@ Public Class DiveTests
         MainForm.UC_OptionsDepth = New UC_OptionsDepthPage()     ' no automatic report at the end
         RaiseDepth(0, 18, 12)                        ' below the start depth: the dive starts
         Assert.Equal(DiveStates.Descent, Priv(page, "DiveState"))
+        RaiseDepth(0, 18, 12)                        ' the next reading counts for the deepest depth
         page.DiveActions()
         Assert.Equal(DiveStates.Bottom, Priv(page, "DiveState"))
         page.TS_DiveStarted = Now.AddMinutes(-20)
@@ -336,6 +337,7 @@ Public Class DiveTests
         page.Cb_Bailout.Checked = True
         page.NUD_Bailout.Value = 15
         page.Cb_ChamberSensor.SelectedIndex = 2
+        Click(page.B_FinishPlanning)                 ' the page saves the settings it applied
         other.InitParameters(page.SaveParameters())
         Assert.Equal(30D, other.DivePlanning.nud_1.Value)
         Assert.Equal(40D, other.DivePlanning.nud_2.Value)
