@@ -4,7 +4,12 @@ Imports System.Windows.Threading
 Partial Public Class Frm1_Main
     Inherits System.Windows.Forms.Form
 
-    Dim FormVideo As Frm3_PopupTab
+    ' The pop-out window is the one made in Frm1_Main.vb (popupTabForm).
+    Private ReadOnly Property FormVideo As Frm3_PopupTab
+        Get
+            Return popupTabForm
+        End Get
+    End Property
     Dim OSDON As Boolean
     ''' <summary>
     ''' True while a lost camera awaits reconnection. It is set in WndProc and cleared once the
