@@ -401,7 +401,12 @@ Public Class V_yCam2253
         Dim pin As GCHandle = GCHandle.Alloc(Bytes, GCHandleType.Pinned)
         Dim addr As IntPtr = pin.AddrOfPinnedObject()
         Dim size As New Integer()
-        Dim result As Integer = YCamSdk.GetSnapshot(addr, pixels, size, 100, _Address, 0)
+        ' Without the card the SDK call throws: result stays non-zero and Nothing comes back.
+        Dim result As Integer = -1
+        Try
+            result = YCamSdk.GetSnapshot(addr, pixels, size, 100, _Address, 0)
+        Catch ex As Exception
+        End Try
 
         pin.Free()
 

@@ -65,6 +65,14 @@ Public Class VideoTests
     End Sub
 
     <Fact>
+    Public Sub SnapshotWithoutCardGivesNoImage()
+        ' The Snapshot button's Module_Video.TakeSnapshot also names the main window (WPF), so
+        ' the camera is asked here as that method asks it.
+        Dim cam = OneCamera()
+        Assert.Null(cam.TakeSnapshot(Path.Combine(Path.GetTempPath(), "talnevik_nocard.bmp")))
+    End Sub
+
+    <Fact>
     Public Sub CommentAddedFromVideoPageAndEditedInDialog()
         OneCamera()
         Dim comments = AppForms.CommentsForm()
