@@ -120,6 +120,7 @@ Public Class V_yCam2253
     Public Property RecordingStartTime As Date Implements Interface_Camera.RecordingStartTime
     Private _RecordingFile As String
     Private _LastFileSize As Long
+    Private _RecordingSlice As Integer
     Public Property DeviceLost As Boolean Implements Interface_Camera.DeviceLost
         Get
             Dim bLost As Integer = 1
@@ -301,6 +302,7 @@ Public Class V_yCam2253
                 ' The output file takes the directory of path plus the text after its last "-";
                 ' D:\rec\cam2-take.mp4 becomes D:\rec\take.mp4.
                 fmpegmoduleserialiser.FileOutputPath = System.IO.Path.GetDirectoryName(path) & AppText.PathSeparator & path.Split("-")(path.Split("-").Count - 1)
+                path = fmpegmoduleserialiser.FileOutputPath ' the file ffmpeg writes, watched below
                 fmpegmoduleserialiser.FileOutputFrameRate = 30
                 fmpegmoduleserialiser.FileOutputSlice = Slice
                 fmpegmoduleserialiser.OnlineOutputDestination = OnlinePath(_Address)
@@ -325,9 +327,10 @@ Public Class V_yCam2253
 
             End Try
         End If
-        ' The monitor starts in both modes and watches path itself.
+        ' The monitor starts in both modes and watches the slices of path (%03d numbers them).
         _RecordingFile = path
         _LastFileSize = 0
+        _RecordingSlice = 0
         ' The previous timer is stopped first so that only one monitor ticks.
         If _RecordMonitor IsNot Nothing Then
             _RecordMonitor.Stop()
@@ -379,8 +382,14 @@ Public Class V_yCam2253
     ''' On the first tick any non-zero size passes, because _LastFileSize starts at 0.
     ''' </summary>
     Private Sub CheckRecordStatus()
-        If File.Exists(_RecordingFile) Then
-            Dim fi As New FileInfo(_RecordingFile)
+        ' The newest slice written is the one watched; a new slice starts from size 0.
+        While _RecordingFile.Contains("%03d") AndAlso File.Exists(_RecordingFile.Replace("%03d", (_RecordingSlice + 1).ToString("000")))
+            _RecordingSlice += 1
+            _LastFileSize = 0
+        End While
+        Dim current As String = _RecordingFile.Replace("%03d", _RecordingSlice.ToString("000"))
+        If File.Exists(current) Then
+            Dim fi As New FileInfo(current)
             If fi.Length > _LastFileSize Then
                 _LastFileSize = fi.Length
                 Return

@@ -118,6 +118,29 @@ Public Class VideoTests
     End Sub
 
     <Fact>
+    Public Sub RecordingWatchdogFollowsTheGrowingSlice()
+        Dim cam = OneCamera()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "talnevik_watch")
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Directory.CreateDirectory(dir)
+        Dim file As String = dir & AppText.PathSeparator & "2024-05-10_10h00m00s_Cam1" & AppText.VideoFileExtension
+        cam.StartRecord(file, False)
+        Dim tick As New Button
+        AddHandler tick.Click, Sub() Invoke(cam, "CheckRecordStatus")
+        ' Slice 000 grows over two ticks, then slice 001 begins smaller: no REC_ABORTED box.
+        For Each slice As String In {"000", "000", "001"}
+            Using f As New FileStream(file.Replace("%03d", slice), FileMode.Append)
+                f.Write(New Byte(999) {}, 0, 1000)
+            End Using
+            Assert.Equal(0, Click(tick))
+        Next
+        Assert.True(cam.IsRecording)
+        ' A slice that stops growing still stops the recording.
+        Assert.Equal(1, Click(tick))
+        Assert.False(cam.IsRecording)
+    End Sub
+
+    <Fact>
     Public Sub DeviceVideoOptionsAreSavedAndReadBack()
         OneCamera()
         Module_Video.OSDmsg(0, 0) = True
