@@ -465,7 +465,7 @@ Public Class UC_OptionsVideoPage
     Function SaveIndividualVideoParameters(ByVal devID As Integer) As String
         ' Fields are separated by ObjGralLng.Eu: 0 marker, 1 device id, 2 five OSD flags and three
         ' OSD strings joined by ObjGralLng.aQ, 3 camera order, 4 audio preview, 5 stream enabled,
-        ' 6 stream format index, 7 and 8 the two stream paths. The loader reads 4 to 8 by
+        ' 6 stream format index, 7 and 8 the two stream paths. The loader reads 2 and 4 to 8 by
         ' position.
         Dim launchSettings As New Text.StringBuilder
         launchSettings.Append(ObjGralLng.aB)
@@ -534,6 +534,13 @@ Public Class UC_OptionsVideoPage
 
             End If
 
+            Dim osd() As String = Strings.Split(separator(2), ObjGralLng.aQ, Compare:=CompareMethod.Binary)
+            For i As Integer = 0 To 4
+                OSDmsg(devID, i) = System.Boolean.Parse(osd(i))
+            Next
+            For i As Integer = 0 To 2
+                OSDstr(devID, i) = osd(5 + i)
+            Next
             StreamParams(devID).CheckBoxStreamEnable.Checked = System.Boolean.Parse(separator(5))
             StreamParams(devID).ComboBoxStreamFormat.SelectedIndex = Integer.Parse(separator(6))
             StreamParams(devID).TextBoxStreamPath1.Text = separator(7)

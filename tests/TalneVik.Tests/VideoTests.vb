@@ -166,6 +166,11 @@ Public Class VideoTests
             Assert.Equal(2, Ctl(Of ComboBox)(stream, "ComboBoxStreamSize").SelectedIndex)
             Assert.Equal("rtmp://localhost/live/cam1", Ctl(Of TextBox)(stream, "TextBoxServer").Text)
             Assert.False(Module_Video.VO_AudioPreviewON(0))
+            Assert.Equal("Barge 7", Module_Video.OSDstr(0, 2))
+        End Using
+        Using video As New UC_VideoPage(0)
+            video.ApplyOSDSetting()
+            Assert.Equal(FlatStyle.Flat, Ctl(Of Button)(video, "ButtonOsdDate").FlatStyle)
         End Using
     End Sub
 
