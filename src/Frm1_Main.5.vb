@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class Frm1_Main
     Inherits System.Windows.Forms.Form
 
-    Private ReportsFolder As String
+    Private ReportsFolder As String = FrmStartingConfig.FolderAllProjects & PathBackslash & FrmStartingConfig.strProjectName & SubFolderPDF
     Private pageNbr As Integer
 
     Private ReportDepth As String
@@ -21,7 +21,6 @@ Partial Public Class Frm1_Main
     '*******************************************************************************************
     Public Sub GenericReport(ByVal divernbr As Byte, ByVal alldivers As Boolean)
         Dim MyReport As PdfWriter = New PdfWriter
-        ReportsFolder = FrmStartingConfig.FolderAllProjects & ajd.alo.kV() & FrmStartingConfig.strProjectName
         bsk = 1
 
         ' The upper bound is UC_Dive.Length, so there is one slot per diver plus one spare; a
@@ -86,9 +85,8 @@ Partial Public Class Frm1_Main
 
         With MyReport
             Try
-                ' pageNbr is a field that this method only adds to; its starting value is set
-                ' outside this method, and any page added by a loader must be counted before this
-                ' line.
+                ' pageNbr is the last graph page, set from bsk above; WritePDF still writes every
+                ' page drawn on, including the later table, comment and chart pages.
                 .PageCount = pageNbr
                 .WritePDF(ReportsFolder + ProgramData.cFilePathSeparator + fname)
                 ' The dive number only advances after WritePDF succeeds, and the report already

@@ -11,10 +11,9 @@ Partial Public Class Frm1_Main
         ' built once so that writing and opening use the same name.
         Dim ReportDate As String = FormatDate(Date.Now) & AppText.Str.DateTimeSeparator() & FormatTime(Date.Now, True) & AppText.Str.ReportFileExtension()
         Dim txtg As String
-        ' REP is passed to SaveVerticalProfilActigraphMermaid, which adds the profile before the
+        ' REP is passed to PrintDiveReport, which adds the profile before the
         ' footer is drawn.
         Dim REP As New PdfWriter
-        ReportsFolder = FrmStartingConfig.FolderAllProjects & ajd.alo.kV() & FrmStartingConfig.strProjectName
         With REP
             .CommentFile = True
             .pdfCreator = AppText.Str.PdfCreator()

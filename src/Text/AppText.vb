@@ -135,9 +135,9 @@ Public Class AppText
         Public Shared ReadOnly Property BannerKey As String = "Banner"
         Public Shared ReadOnly Property CheckBoxFile As String = "CheckBox.png"
         Public Shared ReadOnly Property CheckBoxKey As String = "CheckBox"
-        Public Shared ReadOnly Property ProfileImageFile1 As String = "Profile1.png"
-        Public Shared ReadOnly Property ProfileImageFile2 As String = "Profile2.png"
-        Public Shared ReadOnly Property ProfileImageFile3 As String = "Profile3.png"
+        Public Shared ReadOnly Property ProfileImageFile1 As String = AppText.ImgFileLeft
+        Public Shared ReadOnly Property ProfileImageFile2 As String = AppText.ImgFileTopRight
+        Public Shared ReadOnly Property ProfileImageFile3 As String = AppText.ImgFileBottomRight
 
         Public Shared ReadOnly Property BannerTitle As String = "PRE-DIVE REPORT"
         Public Shared ReadOnly Property HeaderLeft As String = "PROJECT"

@@ -223,4 +223,36 @@ Public Class ReportTests
         Directory.Delete(dir, True)
     End Sub
 
+    <Fact>
+    Public Sub ReportIsWrittenIntoTheProjectsPdfFolderAndItsChartImagesAreGone()
+        Dim root As String = Path.Combine(Path.GetTempPath(), "rpt" & Guid.NewGuid().ToString("N"))
+        Dim images As String = Path.Combine(root, "img") & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(images)
+        Using start As New Frm0_ProjectSelection With {.FolderSystemData = root & Path.DirectorySeparatorChar, .FolderAllProjects = root}
+            start.Show()
+            start.TextBoxProjectName.Text = "Harbour"
+            Click(start.ButtonCreateNewProject)                 ' makes the project's folders, then asks for the main window
+            ' As PrintDiveReport saves and places the chart images, and ReportSeascapeMermaidPart1
+            ' writes the PDF into ReportsFolder (built as Frm1_Main.5 builds it) and deletes them.
+            Dim w As New PdfWriter With {.PageCount = 1}
+            ReportGraphics.LeftPanel().Save(images & AppText.ImgFileLeft)
+            w.colImages.Add(AppText.ImgKeyLeft, images & AppText.ImgFileLeft)
+            ReportGraphics.TopRightPanel().Save(images & AppText.ImgFileTopRight)
+            w.colImages.Add(AppText.ImgKeyTopRight, images & AppText.ImgFileTopRight)
+            ReportGraphics.BottomRightPanel().Save(images & AppText.ImgFileBottomRight)
+            w.colImages.Add(AppText.ImgKeyBottomRight, images & AppText.ImgFileBottomRight)
+            w.DrawImg(1, AppText.ImgKeyLeft, 50, 100, 190, 205, False)
+            w.DrawImg(1, AppText.ImgKeyTopRight, 250, 255, 300, 50, False)
+            w.DrawImg(1, AppText.ImgKeyBottomRight, 250, 100, 300, 150, False)
+            Dim reportsFolder As String = start.FolderAllProjects & PathBackslash & start.strProjectName & SubFolderPDF
+            w.WritePDF(reportsFolder & ProgramData.cFilePathSeparator & AppText.Str.ReportFilePrefix & AppText.Str.ReportFileExtension)
+            For Each image In {AppText.Str.ProfileImageFile1, AppText.Str.ProfileImageFile2, AppText.Str.ProfileImageFile3}
+                FileIO.FileSystem.DeleteFile(images & image)      ' throws on a missing file, as the report's delete does
+            Next
+            Assert.Equal(1, Directory.GetFiles(reportsFolder, "*.pdf").Length)
+            Assert.Empty(Directory.GetFiles(images))
+        End Using
+        Directory.Delete(root, True)
+    End Sub
+
 End Class
