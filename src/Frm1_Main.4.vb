@@ -487,6 +487,7 @@ Partial Public Class Frm1_Main
         Dim headertxt As String = Nothing
         headertxt = ReportDateTile
         headertxt = headertxt & DataSeparater & ReportTimeTitle
+        headertxt = headertxt & ReportDiverNumber
         headertxt = headertxt & DataSeparater & ReportSiteValues
         headertxt = headertxt & DataSeparater & ReportVisibilityTitle
         headertxt = headertxt & DataSeparater & ReportCurrentTitle
@@ -508,12 +509,7 @@ Partial Public Class Frm1_Main
         headertxt = headertxt & DataSeparater & ReportClientCountryTitle
         headertxt = headertxt & DataSeparater & ReportClientZipTitle
         headertxt = headertxt & DataSeparater & ReportSuperVisorTitle
-        headertxt = headertxt & DataSeparater & ReportSuperVisorPhoneTitle
-        headertxt = headertxt & DataSeparater & ReportSuperVisorEmailTitle
         headertxt = headertxt & DataSeparater & ReportAssistantTitle
-        headertxt = headertxt & DataSeparater & ReportAssistantPhoneTitle
-        headertxt = headertxt & DataSeparater & ReportAssistantEmailTitle
-        headertxt = headertxt & ReportDiverNumber
         headertxt = headertxt & DataSeparater & ReportDiverFullname
         headertxt = headertxt & DataSeparater & ReportDiverGSM
         headertxt = headertxt & DataSeparater & ReportDiverEmail

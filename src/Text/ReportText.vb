@@ -2,8 +2,7 @@
 ''' Column titles of the dive report log (Frm1_Main.4: LogReportHeader, LogReport) and texts of the
 ''' dive table of the PDF report (Frm1_Main.6, .7). A log value holding the field separator
 ''' (DataSeparater) is put between two ReportTXTQuote. ReportDiverNumber stands without a separator
-''' after the time of a line, before the diver's number, and after the last title before the
-''' diver's columns.
+''' after the time: in a line before the diver's number, in the header after the time's title.
 ''' </summary>
 Public Module ReportText
     Public Const ReportTXTQuote As String = """"

@@ -255,4 +255,22 @@ Public Class ReportTests
         Directory.Delete(root, True)
     End Sub
 
+    ''' <summary>LogReport and LogReportHeader are Frm1_Main's, so this runs only where the main window loads.</summary>
+    <WindowsFact>
+    Public Sub ReportLogHeaderAndLineHaveTheSameColumns()
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "rpt" & Guid.NewGuid().ToString("N")) & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(dir)
+        FileManagement.ReadFiles()
+        MainForm.folderdata = dir
+        MainForm.UC_Report0 = New UC_ReportPage0()
+        MainForm.UC_Report0.CurrentTeam.Divers.Add(New UC_ReportPage0_Diver(0))
+        MainForm.UC_Report1 = New UC_ReportPage1()
+        MainForm.UC_Dive = {New UC_DivePage(0)}
+        MainForm.LogReport(0)                                   ' a new log: the header, then the line
+        Dim lines() As String = File.ReadAllLines(dir & AppText.ReportLogFile)
+        Assert.Equal(2, lines.Length)
+        Assert.Equal(Split(lines(0), DataSeparater).Length, Split(lines(1), DataSeparater).Length)
+        Directory.Delete(dir, True)
+    End Sub
+
 End Class
