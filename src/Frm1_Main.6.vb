@@ -110,7 +110,7 @@ Partial Public Class Frm1_Main
             ' the repetitive block.
             Dim str() As String = {LngMsg.Blank, LngMsg.Blank, LngMsg.Blank, LngMsg.Blank}
             .ShowingText(jul, 190, jy - 15, UC_Report0.CurrentTeam.Divers(ii).Lb_Diver.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
-            ' Every value in this table is positioned by Ts_AutoShiftString within the 180..240
+            ' Every value in this table is positioned by GetFontHCenter within the 180..240
             ' column. The header uses its own column bounds instead.
             Dim x As Integer = GetFontHCenter(UC_Dive(ii).Ts_StrDiveStarted, 190 - 10, 190 + 50, 7, False)
             .ShowingText(jul, x, jy - 30, UC_Dive(ii).Ts_StrDiveStarted, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft, 0)
@@ -191,18 +191,6 @@ Partial Public Class Frm1_Main
 
     ' strings
     Dim jul As Integer
-    Dim StrDiveInfo As String
-    Dim StrDiveStartTime As String
-    Dim StrArrivedBottom As String
-    Dim StrDiveDepth As String
-    Dim StrAscentStartTime As String
-    Dim StrArriveSurface As String
-    Dim StrDiveTime As String
-    Dim StrViolation As String
-    Dim StrResidualTime As String
-    Dim StrDecoTime As String
-    Dim StrOxygenTime As String
-    Dim StrDeepestDepth As String
     Dim StrSpace As String
 #End Region
 End Class

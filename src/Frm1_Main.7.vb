@@ -2,9 +2,6 @@ Partial Public Class Frm1_Main
     Inherits System.Windows.Forms.Form
 
     Private Zaselez As Integer
-    Private TheFirstStr0, StrTitle1 As String
-    Private LDS9, LDSA, LDSB, LDSC, LDSD, LDSE, LDSG As String
-    Private LDSF, LDS6, LDSI, LDSJ, LDS7, LDS8, LDSH As String
     Private ExtStr0 As String
 
     Private Sub BuildGraphAxis(ByVal p As PdfWriter, ByVal v As Integer)
@@ -63,8 +60,8 @@ Partial Public Class Frm1_Main
 
                 'Specific
                 p.ShowingText(Zaselez, AddLinesY, vBuf - 15, UC_Report0.CurrentTeam.Divers(i).Cb_Diver.Text, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
-                ' Each cell's x comes from ART0 within the column span AddLinesY - 10 to AddLinesY
-                ' + 50. Each field's y steps 15 lower, matching the label rows.
+                ' Each cell's x comes from GetFontHCenter within the column span AddLinesY - 10 to
+                ' AddLinesY + 50. Each field's y steps 15 lower, matching the label rows.
                 Art = GetFontHCenter(UC_Dive(i).Ts_StrDiveStarted, AddLinesY - 10, AddLinesY + 50, 7, False)
                 p.ShowingText(Zaselez, Art, vBuf - 30, UC_Dive(i).Ts_StrDiveStarted, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
 
@@ -165,7 +162,7 @@ Partial Public Class Frm1_Main
 
                 ' There are seventeen underlines, one per data row, each 3 points below its text,
                 ' from vBuf - 33 down to vBuf - 273. Each uses AddLinesY + 50 and width 60, the
-                ' same right edge and span given to ART0.
+                ' same right edge and span given to GetFontHCenter.
                 For AST = 0 To 16
                     p.LineHorizontal(Zaselez, AddLinesY + 50, vBuf - (33 + AST * 15), 60, Color.Black, 1)
                 Next
@@ -209,8 +206,8 @@ Partial Public Class Frm1_Main
                 ' Image keys are even numbers derived from v: v = 0 gives 2 and v = 1 gives 4.
                 ' Each call needs its own v, or the key repeats.
                 p.colImages.Add(LDSHc & (v * 2 + 2).ToString, ImageURI)
-                ' Zaselez is set by PDF_Main, so that must run first to choose the page. The image
-                ' starts at y 525 with height 200, and 525 + 200 = 725 is the y of the title.
+                ' The page is pageNbr, set by GenericReport before each call. The image starts at
+                ' y 525 with height 200, and 525 + 200 = 725 is the y of the title.
                 .DrawImg(pageNbr, LDSHc & (v * 2 + 2).ToString, 50, 525, 500, 200, False)
                 .ShowingText(pageNbr, 50, 725, StrTitle1, PdfWriter.pdfStandardFonts.Helvetica_Bold, 12, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
             End With

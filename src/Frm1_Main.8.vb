@@ -17,14 +17,9 @@ Partial Public Class Frm1_Main
 
     ''' <summary>
     ''' bsk is the current PDF page. Every routine draws onto page bsk and increments it for a new
-    ''' page. Pages count from 1, and DrawPageHeaders takes the final value as the total page count.
+    ''' page. Pages count from 1, and DrawFooters takes the final value as the total page count.
     ''' </summary>
     Private bsk As Integer
-    ''' <summary>
-    ''' bss is the title repeated in every header, bsv the heading above the dive table, and bsw the
-    ''' heading above the comments.
-    ''' </summary>
-    Private bss, bsv, bsw As String
 
   Private Sub LoadReportTable(ByVal writer As PdfWriter, ByVal nome As Byte)
 

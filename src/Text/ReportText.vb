@@ -72,6 +72,32 @@ Public Module ReportText
     Public Const LDS3 As String = "Repetitive dive"
     Public Const LDS4 As String = "Repetitive number"
     Public Const LDS5 As String = "Repetitive group"
+    ' Row titles of the one-diver table (Frm1_Main.6) and of the all-divers table (Frm1_Main.7,
+    ' whose second block of divers has LDSI and LDSJ in the rows of LDS6 and LDS7).
+    Public Const StrDiveInfo As String = "Dive information"
+    Public Const StrDiveStartTime As String = "Dive started"
+    Public Const StrArrivedBottom As String = "Arrived at bottom"
+    Public Const StrDiveDepth As String = "Dive depth"
+    Public Const StrAscentStartTime As String = "Ascent started"
+    Public Const StrArriveSurface As String = "Arrived at surface"
+    Public Const StrViolation As String = "Violation"
+    Public Const StrDiveTime As String = "Dive time"
+    Public Const StrResidualTime As String = "Residual time"
+    Public Const StrDecoTime As String = "Deco time"
+    Public Const StrOxygenTime As String = "Oxygen time"
+    Public Const StrDeepestDepth As String = "Deepest depth"
+    Public Const LDS9 As String = StrDiveInfo, LDSA As String = StrDiveStartTime, LDSB As String = StrArrivedBottom
+    Public Const LDSC As String = StrDiveDepth, LDSD As String = StrAscentStartTime, LDSE As String = StrArriveSurface
+    Public Const LDSF As String = StrViolation, LDSG As String = StrDiveTime, LDSH As String = StrDeepestDepth
+    Public Const LDS6 As String = StrResidualTime, LDS7 As String = StrDecoTime, LDS8 As String = StrOxygenTime
+    Public Const LDSI As String = StrResidualTime, LDSJ As String = StrDecoTime
+    ' Page title of every page, headings of the dive table, the comments and the dive chart, and
+    ' the title of the second signature line.
+    Public Const bss As String = "Dive report"
+    Public Const bsv As String = "Dive table"
+    Public Const bsw As String = "Comments"
+    Public Const StrTitle1 As String = "Dive profile"
+    Public Const TheFirstStr0 As String = "Client representative"
     ' Image key prefix of the dive-profile pictures.
     Public Const LDSHc As String = "DiveProfile"
 End Module
