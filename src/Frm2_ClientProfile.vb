@@ -340,7 +340,7 @@ Public Class Frm2_ClientProfile
                     Me.LabelProfilName.Text = LabelProfilName_Text_ENG
                     Me.ButtonNewProfile.Text = ButtonNewProfile_Text_ENG
                     Me.ButtonDeleteClientProfile.Text = ButtonDeleteClientProfile_Text_ENG
-                    Me.ButtonSaveProfile.Text = ButtonNewProfile_Text_ENG
+                    Me.ButtonSaveProfile.Text = ButtonSaveProfile_Text_ENG
                     Me.ButtonCancelProfile.Text = ButtonCancelProfile_Text_ENG
                     Me.ButtonSave.Text = ButtonSave_Text_ENG
                     Me.ButtonCancel.Text = ButtonCancelProfile_Text_ENG

@@ -20,6 +20,7 @@ Public Module ClientProfileText
     Public Const LabelProfilName_Text_ENG As String = "Profile name"
     Public Const ButtonNewProfile_Text_ENG As String = "New profile"
     Public Const ButtonDeleteClientProfile_Text_ENG As String = "Delete profile"
+    Public Const ButtonSaveProfile_Text_ENG As String = "Save profile"
     Public Const ButtonCancelProfile_Text_ENG As String = "Cancel"
     Public Const ButtonSave_Text_ENG As String = "Save"
     Public Const LabelCompany_Text_ENG As String = "Company"
