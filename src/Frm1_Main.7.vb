@@ -142,11 +142,11 @@ Partial Public Class Frm1_Main
                     p.ShowingText(Zaselez, 50, vBuf - 15, LDS9, PdfWriter.pdfStandardFonts.Helvetica_Bold, 12, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
                     p.ShowingText(Zaselez, 50, vBuf - 30, LDSA, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
                     p.ShowingText(Zaselez, 50, vBuf - 45, LDSB, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
-                    p.ShowingText(Zaselez, 50, vBuf - 60, LDSB, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
-                    p.ShowingText(Zaselez, 50, vBuf - 75, LDSC, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
-                    p.ShowingText(Zaselez, 50, vBuf - 90, LDSD, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
-                    p.ShowingText(Zaselez, 50, vBuf - 105, LDSG, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
-                    p.ShowingText(Zaselez, 50, vBuf - 120, LDSE, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                    p.ShowingText(Zaselez, 50, vBuf - 60, LDSC, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                    p.ShowingText(Zaselez, 50, vBuf - 75, LDSD, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                    p.ShowingText(Zaselez, 50, vBuf - 90, LDSE, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                    p.ShowingText(Zaselez, 50, vBuf - 105, LDSF, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                    p.ShowingText(Zaselez, 50, vBuf - 120, LDSG, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
                     p.ShowingText(Zaselez, 50, vBuf - 135, LDS0, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
                     p.ShowingText(Zaselez, 50, vBuf - 150, LDS1, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
                     p.ShowingText(Zaselez, 50, vBuf - 165, LDS2, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
@@ -155,8 +155,8 @@ Partial Public Class Frm1_Main
                     p.ShowingText(Zaselez, 50, vBuf - 210, LDS5, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
                     p.ShowingText(Zaselez, 50, vBuf - 225, LDSI, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
                     p.ShowingText(Zaselez, 50, vBuf - 240, LDSJ, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
-                    p.ShowingText(Zaselez, 50, vBuf - 255, LDS7, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
-                    p.ShowingText(Zaselez, 50, vBuf - 270, LDS8, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                    p.ShowingText(Zaselez, 50, vBuf - 255, LDS8, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                    p.ShowingText(Zaselez, 50, vBuf - 270, LDSH, PdfWriter.pdfStandardFonts.Times_Roman, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
                 End If
 
 
