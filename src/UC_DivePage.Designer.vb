@@ -2,7 +2,7 @@ Partial Class UC_DivePage
     Inherits System.Windows.Forms.UserControl
 
     'Required by the Windows Form Designer
-    'NOTE: written plain, with the controls the code of the page uses; the texts are set by the code.
+    'NOTE: written plain, with the controls the code of the page uses; the labels' texts are set by the code.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.SplitMain = New SplitContainer()
@@ -129,11 +129,13 @@ Partial Class UC_DivePage
         Me.TcDive.Name = "TcDive"
         Me.TabPageDive.Controls.Add(Me.TLP_DiveData)
         Me.TabPageDive.Name = "TabPageDive"
+        Me.TabPageDive.Text = "Dive"
         Me.TabPageDeco.Controls.Add(Me.DGV_Deco)
         Me.TabPageDeco.Controls.Add(Me.TableLayoutPanel4)
         Me.TabPageDeco.Controls.Add(Me.TLP_DecoCurrentStep)
         Me.TabPageDeco.Controls.Add(Me.Pl_DecoSettings)
         Me.TabPageDeco.Name = "TabPageDeco"
+        Me.TabPageDeco.Text = "Decompression"
         '
         'TLP_DiveData
         '
@@ -168,6 +170,12 @@ Partial Class UC_DivePage
         Me.TLP_DiveData.SetColumnSpan(Me.DivePlanning, 2)
         Me.TLP_DiveData.Controls.Add(Me.B_FinishPlanning)
         Me.TLP_DiveData.Name = "TLP_DiveData"
+        Me.B_Dive.Text = "Dive"
+        Me.B_FinishPlanning.Text = "Apply plan"
+        Me.Cb_BTwarning.AutoSize = True
+        Me.Cb_BTwarning.Text = "Max bottom time warning"
+        Me.Cb_NoDwarning.AutoSize = True
+        Me.Cb_NoDwarning.Text = "No-deco limit warning"
         Me.DivePlanning.AutoSize = True
         Me.DivePlanning.Name = "DivePlanning"
         '
@@ -189,6 +197,8 @@ Partial Class UC_DivePage
         Me.TableLayoutPanel4.Controls.Add(Me.B_ApplySelectedValues)
         Me.TableLayoutPanel4.Controls.Add(Me.B_ResetDeco)
         Me.TableLayoutPanel4.Name = "TableLayoutPanel4"
+        Me.B_ApplySelectedValues.Text = "Apply values"
+        Me.B_ResetDeco.Text = "Cancel ascent"
         '
         'TLP_CurrentDepth, TLP_CurrentTemperature, TLP_CurrentSpeed, TLP_DataMD: value and unit
         '
@@ -257,6 +267,7 @@ Partial Class UC_DivePage
         Me.TableLayoutPanel1.Controls.Add(Me.NUD_Bailout)
         Me.TableLayoutPanel1.Controls.Add(Me.Lb_InitialBailout)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
+        Me.Cb_Bailout.Text = "Bailout reminder"
         '
         'TLP_DecoCurrentStep
         '
@@ -294,6 +305,8 @@ Partial Class UC_DivePage
         Me.B_DecoMD_Custom.Dock = System.Windows.Forms.DockStyle.Left
         Me.NUD_DecoCustomMD.Dock = System.Windows.Forms.DockStyle.Left
         Me.Panel_DecoMDsetting.Name = "Panel_DecoMDsetting"
+        Me.B_DecoMD_Default.Text = "Default MD"
+        Me.B_DecoMD_Custom.Text = "Custom MD"
         '
         'Panel_DeboMEADsetting
         '
@@ -307,6 +320,8 @@ Partial Class UC_DivePage
         Me.B_DecoMEAD_Custom.Dock = System.Windows.Forms.DockStyle.Left
         Me.NUD_DecoCustomMEAD.Dock = System.Windows.Forms.DockStyle.Left
         Me.Panel_DeboMEADsetting.Name = "Panel_DeboMEADsetting"
+        Me.B_DecoMEAD_Default.Text = "Default MEAD"
+        Me.B_DecoMEAD_Custom.Text = "Custom MEAD"
         '
         'Panel_DeboBTsetting
         '
@@ -320,6 +335,8 @@ Partial Class UC_DivePage
         Me.B_DecoBT_Custom.Dock = System.Windows.Forms.DockStyle.Left
         Me.NUD_DecoCustomBT.Dock = System.Windows.Forms.DockStyle.Left
         Me.Panel_DeboBTsetting.Name = "Panel_DeboBTsetting"
+        Me.B_DecoBT_Default.Text = "Default BT"
+        Me.B_DecoBT_Custom.Text = "Custom BT"
         '
         'Panel_DeboEBTsetting
         '
@@ -333,6 +350,8 @@ Partial Class UC_DivePage
         Me.B_DecoEBT_Custom.Dock = System.Windows.Forms.DockStyle.Left
         Me.NUD_DecoCustomEBT.Dock = System.Windows.Forms.DockStyle.Left
         Me.Panel_DeboEBTsetting.Name = "Panel_DeboEBTsetting"
+        Me.B_DecoEBT_Default.Text = "Default EBT"
+        Me.B_DecoEBT_Custom.Text = "Custom EBT"
         '
         'TableLayoutPanel12
         '
@@ -347,6 +366,15 @@ Partial Class UC_DivePage
         Me.TableLayoutPanel12.Controls.Add(Me.Check_PlannedDiveSerie)
         Me.TableLayoutPanel12.Controls.Add(Me.Check_AnnotationSerie)
         Me.TableLayoutPanel12.Name = "TableLayoutPanel12"
+        Me.B_DiveAxis.Text = "Chart axes"
+        Me.B_SaveChart.Text = "Save chart"
+        Me.B_ZoomRealDive.AutoSize = True
+        Me.B_ZoomRealDive.Text = "Zoom real dive"
+        Me.Check_RealDiveSerie.Text = "Real dive"
+        Me.B_ZoomPlannedDive.AutoSize = True
+        Me.B_ZoomPlannedDive.Text = "Zoom planned dive"
+        Me.Check_PlannedDiveSerie.Text = "Planned dive"
+        Me.Check_AnnotationSerie.Text = "Time points"
         '
         'DGV_Deco
         '
