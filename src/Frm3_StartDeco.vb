@@ -92,9 +92,10 @@ Public Class Frm3_StartDeco
         End If
 
         ' These public values carry the theoretical schedule's table depth and bottom time back to
-        ' the caller.
+        ' the caller. A "No Deco" schedule is marked -1.0, as AssignBTControl marks CustomBT.
         CurrentTableDepth = ConvertTextToDouble(SchedDepth)
         CurrentTableBT = ConvertTextToDouble(SchedBT)
+        If SchedBT = "No Deco" Then CurrentTableBT = -1.0
 
         Lb_CS.Text = SchedDepth & " / " & SchedBT
 
@@ -105,6 +106,7 @@ Public Class Frm3_StartDeco
         Try
             ' The match is by exact text against entries taken from the Depth column.
             DepthIndex = DepthList.IndexOf(SchedDepth)
+            If DepthIndex < 0 Then DepthIndex = 0
         Catch ex As Exception
             DepthIndex = 0
         End Try

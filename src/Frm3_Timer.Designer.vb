@@ -88,6 +88,7 @@ Partial Class Frm3_Timer
         Me.TextBoxStopwatchTime00.Size = New System.Drawing.Size(169, 39)
         Me.TextBoxStopwatchTime00.TabIndex = 3
         Me.TextBoxStopwatchTime00.TabStop = False
+        Me.TextBoxStopwatchTime00.Text = "00:00:00.250"
         Me.TextBoxStopwatchTime00.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'ButtonStopwatchReset00
@@ -273,6 +274,7 @@ Partial Class Frm3_Timer
         Me.TextBoxStopwatchTime01.Size = New System.Drawing.Size(168, 39)
         Me.TextBoxStopwatchTime01.TabIndex = 7
         Me.TextBoxStopwatchTime01.TabStop = False
+        Me.TextBoxStopwatchTime01.Text = "00:00:00.250"
         Me.TextBoxStopwatchTime01.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'ButtonStopwatchReset01

@@ -952,18 +952,24 @@ Partial Public Class UC_DivePage
     End Function
 
     ''' <summary>
-    ''' Index 0 is the deepest table depth, index 1 the longest table bottom time. Without a table
-    ''' nothing is exceeded.
+    ''' Index 0 is the deepest table depth, index 1 the longest table bottom time at the table depth
+    ''' that the current schedule's depth rounds up to, as CurrentScheduleUpdate looks it up; a
+    ''' "No Deco" row there sets no time limit. Without a table nothing is exceeded.
     ''' </summary>
     Private Function DiveStr_MaxBotTime() As Double()
         Dim MaxBotT() As Double = {Double.MaxValue, Double.MaxValue}
         If TableSelected AndAlso Not DecoTableData Is Nothing AndAlso DecoTableData.Rows.Count > 0 Then
             MaxBotT(0) = 0
             MaxBotT(1) = 0
+            Dim TableDepth As String = DiveStr_RawData(CInt(Math.Ceiling(If(DiveWithNitrox, ScheduleEAD, ScheduleDepth))), 0, False)(0)
             For Each Row As DataRow In DecoTableData.Rows
                 MaxBotT(0) = Math.Max(MaxBotT(0), ConvertTextToDouble(CStr(Row(s_DRDepth))))
-                If Not CStr(Row(s_DRBT)) = s_NDL Then
-                    MaxBotT(1) = Math.Max(MaxBotT(1), ConvertTextToDouble(CStr(Row(s_DRBT))))
+                If CStr(Row(s_DRDepth)) = TableDepth Then
+                    If CStr(Row(s_DRBT)) = s_NDL Then
+                        MaxBotT(1) = Double.MaxValue
+                    Else
+                        MaxBotT(1) = Math.Max(MaxBotT(1), ConvertTextToDouble(CStr(Row(s_DRBT))))
+                    End If
                 End If
             Next
         End If

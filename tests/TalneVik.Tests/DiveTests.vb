@@ -207,7 +207,10 @@ Public Class DiveTests
         Assert.Equal(-1.0, CallPriv(page, "DiveStr_NoDeco", "9"))
         Dim beyond = CType(CallPriv(page, "DiveStr_RawData", 16, 10, False), String())
         Assert.Equal({s_NoEntry, s_NoEntry}, beyond)
-        Assert.Equal({15.0, 90.0}, CType(CallPriv(page, "DiveStr_MaxBotTime"), Double()))
+        SetPriv(page, "ScheduleDepth", 14.2)                      ' table limits at the current depth
+        Assert.Equal({15.0, 60.0}, CType(CallPriv(page, "DiveStr_MaxBotTime"), Double()))
+        SetPriv(page, "ScheduleDepth", 8.0)                       ' a no-deco row: no time limit
+        Assert.Equal({15.0, Double.MaxValue}, CType(CallPriv(page, "DiveStr_MaxBotTime"), Double()))
     End Sub
 
     <Fact>
@@ -242,6 +245,21 @@ Public Class DiveTests
             CallPriv(page, "DiveStr_CountDownDeco")
             Assert.Equal("00:01:05", CStr(page.DGV_Deco.Rows(row).Cells(3).Value))
             Assert.Equal("00:01:05", page.Lb_DecoElapsedTime.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DecoStart_BeyondTheTableOpensAtTheFirstDepth_UseOnNoDecoFillsTheNoDecoRow()
+        Dim page = PageWithTable(10, 35)
+        Using dlg As New Frm3_StartDeco(Nothing, CType(Priv(page, "DecoTableData"), DataTable), TalneVik.Language.Entry_LB_Unit_Air)
+            dlg.Show()
+            dlg.SetCurrentSchedule("15.0", "15.0", "61.0", "61.0", s_NoEntry, s_NoEntry, False, False)
+            Assert.Equal("9 / " & s_NDL, dlg.Lb_xSched.Text)
+            dlg.SetCurrentSchedule("8.0", "8.0", "40.0", "40.0", "9", s_NDL, False, False)
+            Dim recs = page.FillDecoGrid(dlg.CurrentTableDepth, dlg.CurrentTableBT, False)
+            Assert.Equal("9_-1", recs(1))
+            Assert.Equal(2, page.DGV_Deco.Rows.Count)                         ' the row and the grid's trailing row
+            Assert.Equal("0" & s_PhaseSep & s_RT, page.DGV_Deco.Rows(0).Cells(0).Value)
         End Using
     End Sub
 
@@ -284,7 +302,9 @@ Public Class DiveTests
     Public Sub Timer_StopwatchCountsWithoutThePauseAndCountdownStepsDown()
         Using t As New Frm3_Timer()
             t.Show()
-            t.ButtonStopwatchStart00.PerformClick()
+            t.ButtonStopwatchStart00.PerformClick()                             ' first start: a new run
+            CallPriv(t, "TimerSW_Tick", t.TimerSW, EventArgs.Empty)
+            Assert.Equal("00:00:00", t.TextBoxStopwatchTime00.Text)
             CType(Priv(t, "TimeButtonPrsd"), Date())(0) = Now.AddSeconds(-70)   ' started 70 s ago
             t.ButtonStopwatchStart00.PerformClick()                             ' stopped
             CType(Priv(t, "TimeButtonRelsd"), Date())(0) = Now.AddSeconds(-20)  ' 20 s ago
