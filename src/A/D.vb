@@ -113,15 +113,21 @@ Module D
         ' RefreshData from polling while ports are closed and reopened.
         If Detecting = False Then
             Detecting = True
-            Await CloseComports()
-            'Detector de presiones
-            DetectProgressBar = progress
-            If DetectProgressBar IsNot Nothing Then DetectProgressBar.Visible = True
-            UpdateProgressBar(5)
-            Await openComports()
-            Await SetZeroAnalyzers()
-            UpdateProgressBar(100)
-            Detecting = False
+            Try
+                Await CloseComports()
+                For Each meter As DepthMeter In DepthMeters
+                    meter.Port = Nothing
+                Next
+                'Detector de presiones
+                DetectProgressBar = progress
+                If DetectProgressBar IsNot Nothing Then DetectProgressBar.Visible = True
+                UpdateProgressBar(5)
+                Await openComports()
+                Await SetZeroAnalyzers()
+                UpdateProgressBar(100)
+            Finally
+                Detecting = False
+            End Try
         End If
     End Function
 
@@ -130,7 +136,10 @@ Module D
     ''' pace the speed formula assumes.
     ''' </summary>
     Public Async Sub AutomaticDiveModeEnable(ByVal progress As ProgressBar)
-        Await DetectDevices(progress)
+        Try
+            Await DetectDevices(progress)
+        Catch ex As Exception
+        End Try
         RemoveHandler B.b.C().TimerSecond.Tick, AddressOf RefreshTick
         AddHandler B.b.C().TimerSecond.Tick, AddressOf RefreshTick
     End Sub
@@ -396,7 +405,10 @@ Module D
             'Para cada dispositivo activo actualizo presión, temperatura y timeout.
             Await ReadDevices()
             'Detecto nuevos componentes
-            Await findDevices()
+            Try
+                Await findDevices()
+            Catch ex As Exception
+            End Try
         End If
     End Sub
 
