@@ -177,7 +177,7 @@ Public Class Frm0_ProjectSelection
 
 
     Private Sub ButtonCreateNewProject_Click(sender As Object, e As EventArgs) Handles ButtonCreateNewProject.Click
-        If TextBoxProjectName.Text <> txtKeyboardOn Then
+        If Trim(TextBoxProjectName.Text) <> "" And TextBoxProjectName.Text <> txtKeyboardOn Then
             frmLoading.Text = txtCreateProject
             frmLoading.Status.Text = txtloading
             frmLoading.ProgressBar1.Value = 10
@@ -386,7 +386,7 @@ Public Class Frm0_ProjectSelection
             End If
             ' Overwrites the whole settings file with six lines, one per setting. Failures are
             ' ignored.
-            System.IO.File.WriteAllText(FolderSystemData & PathBackslash & FileProjectsParm, ParmToFile)
+            System.IO.File.WriteAllText(FolderSystemData & PathBackslash & FileProjectsParm, ParmToFile, System.Text.Encoding.Default)
         Catch ex As Exception
 
         End Try
@@ -422,10 +422,6 @@ Public Class Frm0_ProjectSelection
     End Sub
 
     Private Sub TextBoxProjectName_TextChanged(sender As Object, e As EventArgs) Handles TextBoxProjectName.TextChanged
-        If TextBoxProjectName.Text = txtKeyboardOn Then
-            ButtonCreateNewProject.FlatStyle = Windows.Forms.FlatStyle.Flat
-            ButtonCreateNewProject.Enabled = False
-        End If
         ' Typing a name deselects the list, so Create is never enabled together with Load, Delete
         ' or Export.
         ListViewProjects.SelectedItems.Clear()
@@ -437,6 +433,10 @@ Public Class Frm0_ProjectSelection
         ButtonLoadProject.Enabled = False
         ButtonDeleteProject.Enabled = False
         ButtonExportProject.Enabled = False
+        If TextBoxProjectName.Text = txtKeyboardOn Then
+            ButtonCreateNewProject.FlatStyle = Windows.Forms.FlatStyle.Flat
+            ButtonCreateNewProject.Enabled = False
+        End If
     End Sub
 
 

@@ -66,11 +66,14 @@ Public Class ProjectSelectionTests
     End Sub
 
     <Fact>
-    Public Sub CreateMakesTheFoldersAndParmFile_RefusesAnEmptyOrExistingName()
+    Public Sub CreateMakesTheFoldersAndParmFile_RefusesAnEmptyBlankOrExistingName()
         Directory.CreateDirectory(Projects & "Pier")
         Dim w = Start()
         w.TextBoxProjectName.Text = "x"
         w.TextBoxProjectName.Text = ""
+        Click(w.ButtonCreateNewProject)
+        Assert.False(File.Exists(SystemData & Path.DirectorySeparatorChar & FileProjectParm))
+        w.TextBoxProjectName.Text = "  "
         Click(w.ButtonCreateNewProject)
         Assert.False(File.Exists(SystemData & Path.DirectorySeparatorChar & FileProjectParm))
 
