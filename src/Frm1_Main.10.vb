@@ -92,10 +92,10 @@ Partial Public Class Frm1_Main
                         TmpStrDv = TmpStrDv.Substring(6, 3)
                         If TmpStrDv <> AppText.SkipStopValue() Then
                             .ShowingText(1, 70, rowY, TmpStrDv + AppText.SepStopUnit() + DepthUnits.UnitText(), PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
-                            If UC_Dive(NumDv).dataholder.Rows.Item(i).Cells.Item(4).Value <> AppText.EmptyValue() Then
+                            If UC_Dive(NumDv).dataholder.Rows.Item(i).Cells.Item(3).Value <> AppText.EmptyValue() Then
                                 .ShowingText(1, 130, rowY, UC_Dive(NumDv).dataholder.Rows.Item(i).Cells.Item(3).Value.ToString, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
                             End If
-                            If UC_Dive(NumDv).dataholder.Rows.Item(i).Cells.Item(5).Value <> AppText.EmptyValue() Then
+                            If UC_Dive(NumDv).dataholder.Rows.Item(i).Cells.Item(4).Value <> AppText.EmptyValue() Then
                                 .ShowingText(1, 190, rowY, UC_Dive(NumDv).dataholder.Rows.Item(i).Cells.Item(4).Value.ToString, PdfWriter.pdfStandardFonts.Helvetica, 8, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
                             End If
                             ' The row moves down only when a stop is printed. Stops start at y
