@@ -139,8 +139,8 @@ Partial Public Class Frm1_Main
                 StartPreview()
                 CameraReconnecting(r) = False
                 CameraReconnectingDone(r) = False
-                LogStringComment(LogSourceVideo, Str_CameraReconnectComment & (r + 1).ToString & Str_CameraLostComment2)
-                DataLogger.AddLog(Str_CameraReconnectComment & (r + 1).ToString & Str_CameraLostComment2)
+                LogStringComment(LogSourceVideo, Str_CameraReconnectComment & (r + 1).ToString & Str_CameraReconnectComment2)
+                DataLogger.AddLog(Str_CameraReconnectComment & (r + 1).ToString & Str_CameraReconnectComment2)
                 If videodevice(r).WasRecording Then
                     If VO_AutoRecordRestart Then
                         StartRecord(r)
@@ -310,10 +310,12 @@ Partial Public Class Frm1_Main
 
     Protected Overrides Sub WndProc(ByRef m As Message)
         Dim usbcheckiscompatibilitymode As Boolean
+        Dim basehandled As Boolean
         Try
             ' The base handler runs first, so normal message processing happens whatever the
             ' device checks below do.
             MyBase.WndProc(m)
+            basehandled = True
             If m.Msg = &H219 Then 'WM_DEVICECHANGE
                 If Not videodevice(0).isHD Then
                     'Check if current model is HD, no need if camera is already connected
@@ -354,10 +356,12 @@ Partial Public Class Frm1_Main
                 Next r
             End If
         Catch
-            Try
-                MyBase.WndProc(m)
-            Catch
-            End Try
+            If Not basehandled Then
+                Try
+                    MyBase.WndProc(m)
+                Catch
+                End Try
+            End If
         End Try
     End Sub
 
@@ -577,6 +581,8 @@ Partial Public Class Frm1_Main
         End If
         ' The text is measured with this form's Graphics, so the width depends on its DPI.
         sizeTakenByText = graphicsObj.MeasureString(text, drawFont)
+        drawFont.Dispose()
+        graphicsObj.Dispose()
         Return CInt(((endpos - startpos) / 2) + startpos) - sizeTakenByText.Width / 2
     End Function
 End Class
