@@ -42,10 +42,10 @@ Partial Public Class Frm1_Main
           Catch ex As Exception
             txt = Stringhe(46)
           End Try
-          Dim g As System.Drawing.Graphics = Me.CreateGraphics()
-          Dim fnt As Font = New Font(Stringhe(190), 7, FontStyle.Regular)
-          Dim textSize As SizeF = g.MeasureString(txt, fnt)
-          If textSize.Width > colWidth Then colWidth = CInt(textSize.Width)
+          Using g As System.Drawing.Graphics = Me.CreateGraphics(), fnt As Font = New Font(Stringhe(190), 7, FontStyle.Regular)
+            Dim textSize As SizeF = g.MeasureString(txt, fnt)
+            If textSize.Width > colWidth Then colWidth = CInt(textSize.Width)
+          End Using
         Next
 
       Catch ex As Exception
@@ -230,6 +230,8 @@ Partial Public Class Frm1_Main
 
     End With
 
+    g.Dispose()
+
   End Sub
 
   Private Sub DrawBailouts(ByVal writer As PdfWriter, ByVal nome As Byte, ByVal j As Integer)
@@ -314,13 +316,16 @@ Partial Public Class Frm1_Main
                 Dim legendOffset As Integer = 0
                 For j = 0 To UC_Data.DataDevices.Count - 1
                   If UC_Data.DataDevices(j).ActiveOnPage(i) Then
-                    imagePath = System.IO.Path.Combine(Application.StartupPath, Stringhe(177))
-                    imagePath &= (UC_Data.DataDevices(j).DeviceColor.c.SelectedIndex + 1).ToString & Stringhe(0)
-                    .colImages.Add(i.ToString & j.ToString & Stringhe(187), imagePath)
-                    ' Legend entries stack 15 apart to the right of the chart. Each one is a 10x10
-                    ' colour swatch followed by the device type and name.
-                    .DrawImg(bsk, i.ToString & j.ToString & Stringhe(187), 440, 675 - chartOffset - legendOffset, 10, 10)
-                    .ShowingText(bsk, 465, 675 - chartOffset - legendOffset, UC_Data.DataDevices(j).Type & Stringhe(1) & UC_Data.DataDevices(j).UcDataDevice.c.Text, PdfWriter.pdfStandardFonts.Helvetica, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                    Try
+                      imagePath = System.IO.Path.Combine(Application.StartupPath, Stringhe(177))
+                      imagePath &= (UC_Data.DataDevices(j).DeviceColor.c.SelectedIndex + 1).ToString & Stringhe(0)
+                      .colImages.Add(i.ToString & j.ToString & Stringhe(187), imagePath)
+                      ' Legend entries stack 15 apart to the right of the chart. Each one is a 10x10
+                      ' colour swatch followed by the device type and name.
+                      .DrawImg(bsk, i.ToString & j.ToString & Stringhe(187), 440, 675 - chartOffset - legendOffset, 10, 10)
+                      .ShowingText(bsk, 465, 675 - chartOffset - legendOffset, UC_Data.DataDevices(j).Type & Stringhe(1) & UC_Data.DataDevices(j).UcDataDevice.c.Text, PdfWriter.pdfStandardFonts.Helvetica, 10, Color.Black, PdfWriter.pdfTextAlign.pdfAlignLeft)
+                    Catch ex As Exception
+                    End Try
                     legendOffset += 15
                   End If
                 Next
