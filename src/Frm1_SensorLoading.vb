@@ -412,6 +412,7 @@ Public Class Frm1_SensorLoading
     Private Sub HDcamScan_Completed(sender As Object, e As HDscanEventArgs)
 
         Try
+            RemoveHandler HDcamScanned, AddressOf HDcamScan_Completed
             ProgressBar2.Value = 100
 
             B_CameraConnect.Enabled = True
@@ -425,7 +426,7 @@ Public Class Frm1_SensorLoading
                 status = True
                 Lb_CamStatus.Text = HD_FoundAll
             Else
-                status = True
+                status = e.HDqty > 0
                 Dim FoundCams As String = HD_FoundSome & ajd.alo.bd
                 Dim NotFoundCams As String = HD_FoundSomeNotFound & ajd.alo.bd
                 For i As Integer = 0 To deviceqty - 1
