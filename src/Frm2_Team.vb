@@ -73,6 +73,7 @@ Public Class Frm2_Team
         AddHandler FrmTeamMember.FormClosing, AddressOf TeamMembersChanged
 
         FrmTeamMember.ShowDialog()
+        FrmTeamMember.Dispose()
 
     End Sub
 
