@@ -56,9 +56,11 @@ Public Class Frm3_PopupTab
 
     Private Sub Frm3_PopupTab_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
+        If e.CloseReason = System.Windows.Forms.CloseReason.ApplicationExitCall OrElse e.CloseReason = System.Windows.Forms.CloseReason.WindowsShutDown Then Return
+
         If VideoPopup = True Then
-            ' Closing is always cancelled, so this instance is never disposed by the user. The
-            ' video variant hands over to mDDM3.popupVideo instead.
+            ' Closing is cancelled except on application exit or shutdown, so this instance is
+            ' never disposed by the user. The video variant hands over to mDDM3.popupVideo instead.
             e.Cancel = True
             mDDM3.popupVideo()
         Else
