@@ -176,11 +176,12 @@ Public Class Frm3_StartDeco
             BottomList = FindTableBottomTimes(Lb_xDepth.Text)
             ' BTLimit.ToString must match the table text exactly. If it does not, the first bottom
             ' time longer than BTLimit is taken. For example, a limit of 45 with times "40", "50",
-            ' "60" selects "50". If no time is longer, BTIndex keeps its previous value.
+            ' "60" selects "50". If no time is longer, the last bottom time is taken.
             Dim B As String = BTLimit.ToString
             If BottomList.Contains(B) Then
                 BTIndex = BottomList.IndexOf(B)
             Else
+                BTIndex = BottomList.Count - 1
                 For i = 0 To BottomList.Count - 1
                     If ConvertTextToDouble(BottomList(i)) > BTLimit Then
                         BTIndex = i

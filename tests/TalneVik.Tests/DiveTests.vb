@@ -249,10 +249,13 @@ Public Class DiveTests
     End Sub
 
     <Fact>
-    Public Sub DecoStart_BeyondTheTableOpensAtTheFirstDepth_UseOnNoDecoFillsTheNoDecoRow()
+    Public Sub DecoStart_BeyondTheTableOrAtAShorterDepthOpensOnATableRow_UseOnNoDecoFillsTheNoDecoRow()
         Dim page = PageWithTable(10, 35)
         Using dlg As New Frm3_StartDeco(Nothing, CType(Priv(page, "DecoTableData"), DataTable), TalneVik.Language.Entry_LB_Unit_Air)
             dlg.Show()
+            dlg.SetCurrentSchedule("12.0", "12.0", "60.0", "60.0", "12", "60", False, False)
+            dlg.B_Depth_Minus.PerformClick()                                  ' 9 m has only its no-deco row
+            Assert.Equal("9 / " & s_NDL, dlg.Lb_xSched.Text)
             dlg.SetCurrentSchedule("15.0", "15.0", "61.0", "61.0", s_NoEntry, s_NoEntry, False, False)
             Assert.Equal("9 / " & s_NDL, dlg.Lb_xSched.Text)
             dlg.SetCurrentSchedule("8.0", "8.0", "40.0", "40.0", "9", s_NDL, False, False)
