@@ -273,7 +273,7 @@ Public Class Frm3_Timer
                 Else
                     ' Resume: the pause just ended is added to the total so the stopped interval
                     ' is not counted.
-                    TimeSpanPause(StpWtchInt) = TimeSpanPause(StpWtchInt) + TimeSpanPauseSaved(StpWtchInt) 'Door timespen lengte er aan toe te voegen, tijd verschil op gelijkblijvende tijd gelijktrekken
+                    TimeSpanPause(StpWtchInt) = TimeSpanPause(StpWtchInt) + Now().Subtract(TimeButtonRelsd(StpWtchInt)) 'Door timespen lengte er aan toe te voegen, tijd verschil op gelijkblijvende tijd gelijktrekken
                 End If
             Else 'Stop
                 sender.Text = "Start"
@@ -331,8 +331,8 @@ Public Class Frm3_Timer
                 ' can therefore never equal the "00:00:00.250" cleared marker.
                 TextBoxStopwatchTime00.Text = TimeString.Remove(TimeString.Length - 8)
             Else
-                ' While stopped, this keeps the length of the pause in progress up to date. It is
-                ' only as fresh as the last 250 ms tick, so a resume can be off by up to one tick.
+                ' While stopped, this keeps the length of the pause in progress up to date. A
+                ' resume measures the pause itself from TimeButtonRelsd.
                 TimeSpanPauseSaved(0) = Now().Subtract(TimeButtonRelsd(0))
             End If
         Catch
@@ -496,7 +496,7 @@ Public Class Frm3_Timer
         End Try
     End Sub
 
-    Private Sub TextBoxCountdownTime_DoubleClick(sender As Object, e As MouseEventArgs) Handles TextBoxCountdownTime0.DoubleClick, TextBoxCountdownTime1.DoubleClick, TextBoxCountdownTime2.DoubleClick
+    Private Sub TextBoxCountdownTime_DoubleClick(sender As Object, e As EventArgs) Handles TextBoxCountdownTime0.DoubleClick, TextBoxCountdownTime1.DoubleClick, TextBoxCountdownTime2.DoubleClick
         Try
             sender.SelectAll(0, 0)
         Catch

@@ -315,6 +315,10 @@ Public Class DiveTests
             t.ButtonStopwatchStart00.PerformClick()                             ' resumed
             CallPriv(t, "TimerSW_Tick", t.TimerSW, EventArgs.Empty)
             Assert.Equal("00:00:50", t.TextBoxStopwatchTime00.Text)
+            t.ButtonStopwatchStart00.PerformClick()                             ' stopped and resumed
+            t.ButtonStopwatchStart00.PerformClick()                             ' before the next tick
+            CallPriv(t, "TimerSW_Tick", t.TimerSW, EventArgs.Empty)
+            Assert.Equal("00:00:50", t.TextBoxStopwatchTime00.Text)
 
             t.TextBoxCountdownTime0.Text = "00"
             t.TextBoxCountdownTime1.Text = "01"
