@@ -185,7 +185,7 @@ Public Module Module_Video
     Public Sub RestartDevices()
         For c = 0 To deviceqty - 1
             ' Recording is stopped before each restart so open files are closed first.
-            videodevice(c).StopRecord(RecordUsingFFmpeg)
+            StopRecord(c)
             videodevice(c).RestartDevice()
         Next
 
@@ -425,6 +425,8 @@ Public Module Module_Video
                     DoubleCheckBackupAddress(i) = True
                 End If
             Catch ex As Net.NetworkInformation.PingException
+            Finally
+                thePing.Dispose()
             End Try
         Next
         'end scanning, now initiate logic
