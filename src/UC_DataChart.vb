@@ -395,10 +395,10 @@ Public Class UC_DataChart
                 End If
                 'check alarm L
                 If AlarmActive(2) Then
-                    ' AlarmValue(1) is compared here even when the high caution alarm is off. A
+                    ' AlarmValue(1) is compared here only when the high caution alarm is on. A
                     ' low caution value below low danger, or at or above AlarmValue(1), is
                     ' replaced by the low danger value.
-                    If AlarmValue(2) < AlarmValue(3) Or AlarmValue(2) >= AlarmValue(1) Then
+                    If AlarmValue(2) < AlarmValue(3) Or (AlarmActive(1) AndAlso AlarmValue(2) >= AlarmValue(1)) Then
                         AlarmValue(2) = AlarmValue(3)
                         Tb_Alarm_LY.Text = AlarmValue(2).ToString
                     End If
@@ -511,7 +511,7 @@ Public Class UC_DataChart
         If Chart.Titles(0).Text = ajd.alo.ap() Then
             imagename &= ajd.alo.dL() & PageIndex.ToString() & ajd.alo.nb() 'chart
         Else
-            imagename &= Chart.Titles(0).Text & ajd.alo.nb() 'chart
+            imagename &= String.Join(String.Empty, Chart.Titles(0).Text.Split(IO.Path.GetInvalidFileNameChars())) & ajd.alo.nb() 'chart
         End If
         ' The image folder is created if needed; an existing folder is left as it is.
         My.Computer.FileSystem.CreateDirectory(General.Options.folderimage)
