@@ -247,6 +247,7 @@ Public Class UC_DataPage
                         Next
                         If Not x Then 'Si no hubo una coincidencia prosigue a borrar la escala.
 
+                            DataChartUC.Chart_Main.Series.Remove(DataDevices.Item(16 + DataDevices.Count - 1 - j + y).DataSerie)
                             Pl_SDA.Controls.Remove(DataDevices.Item(16 + DataDevices.Count - 1 - j + y).UcDataDevice)
                             Pl_DisplayColor.Controls.Remove(DataDevices.Item(16 + DataDevices.Count - 1 - j + y).DeviceColor)
 
@@ -265,6 +266,7 @@ Public Class UC_DataPage
                         ' the last entry each time.
                         For i As Integer = 16 To DataDevices.Count - 1
 
+                            DataChartUC.Chart_Main.Series.Remove(DataDevices.Last.DataSerie)
                             Pl_SDA.Controls.Remove(DataDevices.Last.UcDataDevice)
                             Pl_DisplayColor.Controls.Remove(DataDevices.Last.DeviceColor)
                             DataDevices.Remove(DataDevices.Last)
@@ -742,6 +744,7 @@ Public Class UC_DataPage
                             NewSDADataAdd(j, 0.0, LANG.GetStrap, True)
                             afound = True
                         Else
+                            NewSDADataAdd(j, 0.0, LANG.GetStrap, True)
                             Exit For
                         End If
                     End If
@@ -755,7 +758,8 @@ Public Class UC_DataPage
 
     ''' <summary>
     ''' Records one reading and tracks the change between good and error. Good after error adds a
-    ''' red marker at the last level and then the new point. Error after good adds one red marker.
+    ''' red marker at the last level, if a point exists, and then the new point. Error after good
+    ''' adds one red marker when a point exists.
     ''' Error after error plots nothing. Every call still runs the point pruning and the alarm
     ''' check.
     ''' </summary>
@@ -765,13 +769,13 @@ Public Class UC_DataPage
         DataDevices.Item(j).Status = inerror
 
         If DataDevices.Item(j).Status = False Then
-            If DataDevices.Item(j).LastStatus Then
+            If DataDevices.Item(j).LastStatus AndAlso DataDevices.Item(j).DataSerie.Points.Count > 0 Then
                 ChartPointAdd(j, 0.0, LANG.GetStrEZ, False)
             End If
 
             ChartPointAdd(j, value, value.ToString(LANG.GetStrEz) & unit, True)
         Else
-            If DataDevices.Item(j).Status And Not DataDevices.Item(j).LastStatus Then
+            If DataDevices.Item(j).Status And Not DataDevices.Item(j).LastStatus AndAlso DataDevices.Item(j).DataSerie.Points.Count > 0 Then
                 ChartPointAdd(j, 0.0, LANG.GetStrEZ, False)
             End If
         End If
@@ -1043,6 +1047,10 @@ Public Class UC_DataPage
     ''' and then returns to the saved text. A new call stops the running timer first.
     ''' </summary>
     Private Sub StartBlinkTimer_ButtonText(ByVal Sender As Windows.Forms.Button)
+        If BlinkTimer IsNot Nothing AndAlso BlinkTimer.IsEnabled Then
+            BlinkTimer.Stop()
+            TempButton.Text = TempButtonText
+        End If
         TempButton = Sender
         TempButtonText = TempButton.Text
         If BlinkTimer IsNot Nothing Then
