@@ -126,11 +126,11 @@ Partial Public Class UC_DivePage
         sb.Append(Main.ChrSepar)
         sb.Append(BailoutPeriod.ToString)
         sb.Append(Main.ChrSepar)
-        sb.Append(EnableMaxBTWarning.ToString)
+        sb.Append(chk_U3_MandatoryDepth.Checked.ToString)
         sb.Append(Main.ChrSepar)
         sb.Append(MaxBTOffset.ToString)
         sb.Append(Main.ChrSepar)
-        sb.Append(EnableNoDecoWarning.ToString)
+        sb.Append(chk_U3_MaxBT.Checked.ToString)
         sb.Append(Main.ChrSepar)
         sb.Append(NoDecoOffset.ToString)
         sb.Append(Main.ChrSepar)
@@ -205,9 +205,9 @@ Partial Public Class UC_DivePage
                 Try
                     ' Minutes split into h:m:s, e.g. 75.5 min gives 1 h, 15 min, 30 s, shown as
                     ' 01:15:30.
-                    hours = CInt(Math.Floor(EndBottomTime / 60))
-                    mins = CInt(Math.Floor(EndBottomTime - (hours * 60)))
-                    secs = CInt(Math.Ceiling((EndBottomTime - mins - (hours * 60)) * 60))
+                    hours = CInt(Math.Ceiling(EndBottomTime * 60)) \ 3600
+                    mins = (CInt(Math.Ceiling(EndBottomTime * 60)) \ 60) Mod 60
+                    secs = CInt(Math.Ceiling(EndBottomTime * 60)) Mod 60
                 Catch ex As Exception
                     hours = 0
                     mins = 0
@@ -395,9 +395,9 @@ Partial Public Class UC_DivePage
                 ' Remaining time is measured against ScheduleEBT, e.g. limit 50 and EBT 42.25
                 ' leave 7.75 min, shown as 00:07:45.
                 Dim TimeToRead As Double = RealNoD - ScheduleEBT
-                Dim NoDHours As Integer = CInt(Math.Floor(TimeToRead / 60))
-                Dim NoDMinutes As Integer = CInt(Math.Floor(TimeToRead - (NoDHours * 60)))
-                Dim NoDSeconds As Integer = CInt(Math.Ceiling((TimeToRead - NoDMinutes - (NoDHours * 60)) * 60))
+                Dim NoDHours As Integer = CInt(Math.Ceiling(TimeToRead * 60)) \ 3600
+                Dim NoDMinutes As Integer = (CInt(Math.Ceiling(TimeToRead * 60)) \ 60) Mod 60
+                Dim NoDSeconds As Integer = CInt(Math.Ceiling(TimeToRead * 60)) Mod 60
                 strNoDeco = NoDHours.ToString(Config.C02) & HourMinSeparSTRING & NoDMinutes.ToString(Config.C02) & HourMinSeparSTRING & NoDSeconds.ToString(Config.C02)
             Else
                 strNoDeco = ""
@@ -461,6 +461,7 @@ Partial Public Class UC_DivePage
                 Dim form3_FourReponses As New Frm3_TextInput(str_InitName, ppoUnit, DiverName, Main)
                 AddHandler form3_FourReponses.FormClosing, AddressOf Form3_FourReponses_FormClosing
                 form3_FourReponses.ShowDialog()
+                form3_FourReponses.Dispose()
             End If
         End If
         ' One-shot warning when fewer than MaxBTOffset minutes remain before the planned bottom
@@ -778,6 +779,7 @@ Partial Public Class UC_DivePage
 
             AddHandler varSTR.FormClosing, AddressOf Form3_NoDecoTable_FormClosing
             varSTR.ShowDialog()
+            varSTR.Dispose()
         Else
             DiveStr_StartAsc_2()
         End If
