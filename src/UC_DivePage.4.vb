@@ -85,7 +85,8 @@ Partial Public Class UC_DivePage
     Private Sub NewPhase()
         If MessageBox.Show(str_newphase, str_errorId, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             ' Both times are cut to whole seconds, so the duration has no fractional part.
-            Dim DateSurf As DateTime = New DateTime(Now().Year, Now().Month, Now().Day, Now().Hour, Now().Minute, Now().Second)
+            Dim NowTime As DateTime = Now()
+            Dim DateSurf As DateTime = New DateTime(NowTime.Year, NowTime.Month, NowTime.Day, NowTime.Hour, NowTime.Minute, NowTime.Second)
             Dim DateDescent As DateTime = New DateTime(PhaseStart.Year, PhaseStart.Month, PhaseStart.Day, PhaseStart.Hour, PhaseStart.Minute, PhaseStart.Second)
             If AutoStart Then
                 If CurrentRow > -1 Then
@@ -578,9 +579,9 @@ Partial Public Class UC_DivePage
                     DiveBT = PageVW.PlannedBottomTime
                 End If
 
-                ' CInt rounds half to even before the round-up lookup, so 10.5 becomes 10 and 11.5
+                ' Values are rounded up before the round-up lookup, so 10.5 becomes 11 and 11.5
                 ' becomes 12.
-                ButtonAltFound = GetDPDTreeStatic(CInt(DiveDepth), CInt(DiveBT), True)
+                ButtonAltFound = GetDPDTreeStatic(CInt(Math.Ceiling(DiveDepth)), CInt(Math.Ceiling(DiveBT)), True)
 
                 ' GetDPDTreeStatic sets both entries to no entry together on any failure.
                 If ButtonAltFound(0) = s_NoEntry And ButtonAltFound(1) = s_NoEntry Then
@@ -593,7 +594,10 @@ Partial Public Class UC_DivePage
 
                     ' These entries are appended after the grid is built, so the grid rows still
                     ' map to the first Phases entries.
-                    Fill_PhaseList(PageVW.PlannedDepth, PageVW.PlannedBottomTime)
+                    Try
+                        Fill_PhaseList(PageVW.PlannedDepth, PageVW.PlannedBottomTime)
+                    Catch exPlanned As Exception
+                    End Try
                     Return True
 
                 End If
@@ -631,7 +635,10 @@ Partial Public Class UC_DivePage
 
         Catch ex As Exception
             Phases.Clear()
-            Fill_PhaseList(PageVW.PlannedDepth, PageVW.PlannedBottomTime)
+            Try
+                Fill_PhaseList(PageVW.PlannedDepth, PageVW.PlannedBottomTime)
+            Catch exPlanned As Exception
+            End Try
 
             recommendations(0) = s_NoEntry
             recommendations(1) = s_NoEntry
@@ -650,7 +657,10 @@ Partial Public Class UC_DivePage
         ' Shows the planned values as depth_bottomtime.
         TextNewBottomTime.Text = ButtonAltFound(0) + s_underscore + ButtonAltFound(1)
 
-        Fill_PhaseList(PageVW.PlannedDepth, PageVW.PlannedBottomTime)
+        Try
+            Fill_PhaseList(PageVW.PlannedDepth, PageVW.PlannedBottomTime)
+        Catch ex As Exception
+        End Try
 
     End Sub
 
