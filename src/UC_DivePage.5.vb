@@ -236,7 +236,7 @@ Partial Public Class UC_DivePage
         Me.Chart1.ChartAreas(0).AxisX.TitleForeColor = Color.Black
         Me.Chart1.ChartAreas(0).AxisY.TitleForeColor = Color.Black
         'Save file
-        Me.Chart1.SaveImage(mytPaths.folderimage & My.Resources.AppLanguage.strFILE & Name, Imaging.ImageFormat.Jpeg)
+        Me.Chart1.SaveImage(mytPaths.folderimage & My.Resources.AppLanguage.strFILE & Name, Imaging.ImageFormat.Png)
         'Reset colors
         Me.Chart1.BackColor = Color.DarkSlateGray
         Me.Chart1.ChartAreas(0).AxisX.LabelStyle.ForeColor = Color.White
