@@ -34,7 +34,7 @@ Partial Public Class UC_DivePage
             Style.IsMarkerOverlappingAllowed = True
             Style.IsOverlappedHidden = False
 
-            Dim MyGraphics As Drawing.Graphics = Me.CreateGraphics()
+            Using MyGraphics As Drawing.Graphics = Me.CreateGraphics()
 
             ' Depth is stored negated so deeper readings plot lower on the chart.
             ChartDives.Series(2).Points.AddXY(Now.ToOADate, -depth)
@@ -56,6 +56,7 @@ Partial Public Class UC_DivePage
             ChartDives.Annotations(myIndex).Y = dpr.YValues(0)
             ChartDives.Annotations(myIndex).Width = (MyGraphics.MeasureString(callout.Text, Font).Width)
             ChartDives.Annotations(myIndex).Alignment = Drawing.ContentAlignment.TopLeft
+            End Using
 
         Catch ex As Exception
 
