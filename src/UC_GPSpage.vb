@@ -269,6 +269,9 @@ Public Class UC_GPSpage
                     If DetectDataIsSuccessful = True Then
                         'Read Data Is Successful
 
+                        If GPS_ComPort IsNot Nothing AndAlso GPS_ComPort IsNot MyComport AndAlso GPS_ComPort.ComportOpen Then
+                            GPS_ComPort.closeComport()
+                        End If
                         GPS_ComPort = MyComport
                         ' The matching port stays open and becomes GPS_ComPort, and later ports
                         ' are not tried.
@@ -317,8 +320,8 @@ Public Class UC_GPSpage
             For i As Integer = 0 To SDA_Split.Length - 1
                 Try
 
-                    ' MyData(0) is the sentence header; fields 2 to 5 hold latitude, N/S,
-                    ' longitude and E/W.
+                    ' MyData(0) is the sentence header; field 2 is the status and fields 3 to 6
+                    ' hold latitude, N/S, longitude and E/W.
                     MyData = Split(SDA_Split(i), LS.opLS.GetLocalizeText(719))
 
                     '保證是從"GPRMC"開始
@@ -327,23 +330,23 @@ Public Class UC_GPSpage
                         Try
 
                             '1. 字串'xxyy.yyyy' xx: 緯度 (degree) (00 ~ 90) yy.yyyy: 緯度 (minutes) (00.0000 ~ 59.9999)
-                            Dim Latitude_Degree As Double = SharedSub.ConvertTextToDouble(MyData(2).Substring(0, 2))
+                            Dim Latitude_Degree As Double = SharedSub.ConvertTextToDouble(MyData(3).Substring(0, 2))
                             ' Minutes become decimal degrees, e.g. "2503.1234" gives 25 + 3.1234 /
                             ' 60 = 25.052057.
-                            Dim Latitude_Minutes As Double = SharedSub.ConvertTextToDouble(MyData(2).Substring(2)) / 60
+                            Dim Latitude_Minutes As Double = SharedSub.ConvertTextToDouble(MyData(3).Substring(2)) / 60
                             LatitudeConverted = (Latitude_Degree + Latitude_Minutes).ToString("0.000000")
 
                             '2. 字串'xxxyy.yyyy' xxx: 經度 (degree) (000 ~ 180) yy.yyyy: 經度 (minutes) (00.0000 ~ 59.9999)
-                            Dim Longitude_Degree As Double = SharedSub.ConvertTextToDouble(MyData(4).Substring(0, 3))
+                            Dim Longitude_Degree As Double = SharedSub.ConvertTextToDouble(MyData(5).Substring(0, 3))
                             ' Longitude has three degree digits, e.g. "12134.5678" gives 121 +
                             ' 34.5678 / 60 = 121.576130.
-                            Dim Longitude_Minutes As Double = SharedSub.ConvertTextToDouble(MyData(4).Substring(3)) / 60
+                            Dim Longitude_Minutes As Double = SharedSub.ConvertTextToDouble(MyData(5).Substring(3)) / 60
                             LongitudeConverted = (Longitude_Degree + Longitude_Minutes).ToString("0.000000")
 
 
-                            LatitudeDirection = MyData(3)
+                            LatitudeDirection = MyData(4)
 
-                            LongitudeDirection = MyData(5)
+                            LongitudeDirection = MyData(6)
 
                         Catch ex2 As Exception
 

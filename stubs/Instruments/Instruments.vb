@@ -14,8 +14,8 @@
 '       "#HEX,STATUS,VALUE UNIT,VALUE2 UNIT2" + CR LF (decimal serials).
 '       STATUS is EY unless given: the good status word as the gas page's string table gives it.
 '   mono Instruments.exe gps /tmp/ttyUSB9.dev 59.912345 10.754321
-'       NMEA-0183 receiver: every second one fix sentence with that position, in the fields of GGA (time,
-'       latitude ddmm.mmmm, N/S, longitude dddmm.mmmm, E/W, ...) and its *checksum, CR LF. The GPS page
+'       NMEA-0183 receiver: every second one fix sentence with that position, in the fields of RMC (time,
+'       status A/V, latitude ddmm.mmmm, N/S, longitude dddmm.mmmm, E/W, ...) and its *checksum, CR LF. The GPS page
 '       takes the sentence start, the sentence id and the field separator from its hidden table
 '       (texts 720, 721, 719): the stand-in writes them as that table gives them, "GetLocalizeText" & n.
 '
@@ -246,15 +246,16 @@ Module Program
 
     Private Sub GpsLoop()
         Do
-            Dim lat As String = "", ns As String = "", lon As String = "", ew As String = ""
+            Dim status As String = "V", lat As String = "", ns As String = "", lon As String = "", ew As String = ""
             If Not Broken Then
+                status = "A"
                 lat = NmeaAngle(Latitude, 2)
                 ns = If(Latitude < 0, "S", "N")
                 lon = NmeaAngle(Longitude, 3)
                 ew = If(Longitude < 0, "W", "E")
             End If
             Dim t As String = Date.UtcNow.ToString("HHmmss.00", Inv)
-            Send(Nmea(String.Join(Sep, {SentenceId, t, lat, ns, lon, ew, "1", "08", "0.9", "0.0", "M", "0.0", "M", "", ""})))
+            Send(Nmea(String.Join(Sep, {SentenceId, t, status, lat, ns, lon, ew, "0.0", "0.0", Date.UtcNow.ToString("ddMMyy", Inv), "", ""})))
             Thread.Sleep(1000)
         Loop
     End Sub
