@@ -179,6 +179,7 @@ Public Class UC_GasPage
             Ports = IO.Ports.SerialPort.GetPortNames
             For Each pname As String In Ports
                 Dim PortAlreadyCreated As Boolean = False
+                Dim port As SerialComPort = Nothing
                 'check if port is already assigned a sensor
                 Try
                     For c As Integer = 0 To AllSerialComPorts.Count - 1
@@ -191,7 +192,7 @@ Public Class UC_GasPage
                 End Try
                 Try
                     If Not PortAlreadyCreated Then
-                        Dim port As New SerialComPort(pname)
+                        port = New SerialComPort(pname)
                         port.openComport()
                         starttime = Now
                         portstartbusy_Timeout = Now.Subtract(Now) ' just for the sake of the nested loop to have a start value
@@ -253,13 +254,16 @@ Public Class UC_GasPage
                     val += tpc
                     SetProgress(val)
                 Catch ex As Exception
-
+                    Try
+                        If port IsNot Nothing AndAlso Not GasComports.Contains(port) Then port.closeComport()
+                    Catch ex2 As Exception
+                    End Try
                 End Try
             Next
 
             ' Sensors left without a port are shown and logged as lost, with zero values.
             For i = 0 To GasSensors.Count - 1
-                If GasSensors(i).COMPort Is Nothing Then
+                If GasSensors(i).COMPort Is Nothing OrElse Not GasSensors(i).COMPort.ComportOpen Then
                     Dim df As New NewSDADataEventArgs(GasSensors(i).GasDisplay.serialtext.Text, 0, 0, Nothing, Nothing, Nothing, Nothing, DeviceLostStr)
                     SDAAutoResolution(GasSensors(i), df)
                     RaiseEvent NewSDADataEvent(GasSensors(i), df)
@@ -604,7 +608,7 @@ Public Class UC_GasPage
             source1Unit = e.Unit1
             newComment.Append(source1Unit)
             newComment.Append(VBsplitkey)
-            If e.DataStr1.Contains(VBsplitkey) Then
+            If e.DataStr1 IsNot Nothing AndAlso e.DataStr1.Contains(VBsplitkey) Then
                 source1Measurement = e.DataStr1.Replace(VBsplitkey, Vs)
             Else
                 source1Measurement = e.DataStr1
