@@ -240,7 +240,7 @@ Public Class UC_OptionsDepthPage
                         AutomaticReportGeneration = False
                     End If
                 Catch Supp As Exception
-                    ButtonDesign(B_AutoGenReport, Color.White, Color.Maroon, FlatStyle.Flat)
+                    ButtonDesign(B_AutoGenReport, Color.Black, Color.Transparent, FlatStyle.Standard)
                     AutomaticReportGeneration = False
                 End Try
 
@@ -256,7 +256,7 @@ Public Class UC_OptionsDepthPage
     ''' KellerLogged becomes False.
     ''' </summary>
     Public Sub DefaultGlobalParams()
-        GlobalDepthUnit = DepthUnit.FSW
+        GlobalTemperatureUnit = TemperatureUnit.F
         ButtonDesign(Me.ButtonFarenheit, Color.White, Color.DarkOrange, FlatStyle.Flat)
         ButtonDesign(Me.ButtonCelsius, Color.Black, Color.Transparent, FlatStyle.Standard)
         For a As Integer = 0 To MainTab.UC_Dive.Length - 1
@@ -561,7 +561,8 @@ Public Class UC_OptionsDepthPage
             ' duplicate check runs. The first bad entry stops the handler with a message.
             For h = 0 To Devices.Length - 1
                 If MainTab.UC_OptionsDepth.Devices(h).TextBoxDeviceAddress.Text <> Global_Strings.Blank Then
-                    If Integer.Parse(MainTab.UC_OptionsDepth.Devices(h).TextBoxDeviceAddress.Text) < 1 Or Integer.Parse(MainTab.UC_OptionsDepth.Devices(h).TextBoxDeviceAddress.Text) > 99 Then
+                    Dim Addr As Integer
+                    If Not Integer.TryParse(MainTab.UC_OptionsDepth.Devices(h).TextBoxDeviceAddress.Text, Addr) OrElse Addr < 1 OrElse Addr > 99 Then
                         MessageBox.Show(Global_Strings.Error_WrongDeviceAddress)
                         Exit Sub
                     End If
