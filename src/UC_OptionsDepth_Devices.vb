@@ -107,9 +107,10 @@ Public Class UC_OptionsDepth_Devices
         Try
             ' The button's FlatStyle is its on/off state: Standard means inactive.
             If B_ActivateSensor.FlatStyle = FlatStyle.Standard Then
-                DeviceMANAGER_Master.gAllDevices(devicID).isActive = True
                 ' CInt throws on empty or non-numeric text; the Catch below swallows it.
-                DeviceMANAGER_Master.gAllDevices(devicID).DeviceAddress = CInt(TB_SensorAddress.Text)
+                Dim newAddress As Integer = CInt(TB_SensorAddress.Text)
+                DeviceMANAGER_Master.gAllDevices(devicID).isActive = True
+                DeviceMANAGER_Master.gAllDevices(devicID).DeviceAddress = newAddress
                 ButtonDesign(B_ActivateSensor, Color.White, Color.Maroon, FlatStyle.Flat)
                 TB_SensorAddress.Enabled = False
             Else
