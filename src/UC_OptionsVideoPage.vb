@@ -1099,7 +1099,7 @@ Public Class UC_OptionsVideoPage
             Lb_CamStatus.Text = ObjGralLng.aZ
 
         Else
-            scanDone = True
+            scanDone = e.HDqty > 0
             Dim Success1 As String = ObjGralLng.aag
             Dim Failure1 As String = ObjGralLng.aaH
 

@@ -189,6 +189,8 @@ Public Class VideoTests
             Dim lists = Split(Ctl(Of Label)(page, "Lb_CamStatus").Text, ObjGralLng.bd)
             Assert.True(lists(0).StartsWith(ObjGralLng.aag) AndAlso lists(0).Contains("20") AndAlso Not lists(0).Contains("21"), lists(0))
             Assert.True(lists(1).StartsWith(ObjGralLng.aaH) AndAlso lists(1).Contains("21"), lists(1))
+            Invoke(page, "FillHDparamaters", Nothing, New HDscanEventArgs(0, {False, False}, {"20", "21"}))
+            Assert.Equal(ObjGralLng.Ba, Ctl(Of Label)(page, "Lb_CamStatus").Text)     ' none found
         End Using
     End Sub
 
