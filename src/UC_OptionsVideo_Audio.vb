@@ -26,6 +26,10 @@ Public Class UC_OptionsVideo_Audio
                 videodevice(devID).StopAudioPreview()
             End If
         Catch ex As Exception
+            ButtonDesign(B_AudioPreview, Color.Black, Color.Transparent, FlatStyle.Standard)
+            B_AudioPreview.Text = My.Resources.Txt_Start
+            VO_AudioPreviewON(devID) = False
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

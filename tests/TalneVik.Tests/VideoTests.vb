@@ -195,14 +195,14 @@ Public Class VideoTests
     End Sub
 
     <Fact>
-    Public Sub AudioPreviewTurnedOnWithoutAudioSystem()
+    Public Sub AudioPreviewStaysOffWhenTheAudioSystemFails()
         OneCamera()
         Module_Video.VO_AudioPreviewON(0) = False
         Using audio As New UC_OptionsVideo_Audio()
             audio.devID = 0
-            Click(audio, "B_AudioPreview")
-            Assert.True(Module_Video.VO_AudioPreviewON(0))
-            Assert.Equal(FlatStyle.Flat, Ctl(Of Button)(audio, "B_AudioPreview").FlatStyle)
+            Assert.Equal(1, Click(audio, "B_AudioPreview"))       ' under Mono the audio system (winmm) throws: told
+            Assert.False(Module_Video.VO_AudioPreviewON(0))
+            Assert.Equal(FlatStyle.Standard, Ctl(Of Button)(audio, "B_AudioPreview").FlatStyle)
         End Using
     End Sub
 End Class
