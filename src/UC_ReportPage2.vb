@@ -28,6 +28,9 @@ Public Class UC_ReportPage2
 
         ' Both lists are cleared together so that BGenerate indices keep matching the panel order.
         FLP.Controls.Clear()
+        For Each oldPage As UC_Report2_Ctl In BGenerate
+            oldPage.Dispose()
+        Next
         BGenerate.Clear()
 
         Dim PageGen As UC_Report2_Ctl
