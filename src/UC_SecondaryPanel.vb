@@ -48,6 +48,7 @@ Public Class UC_SecondaryPanel
             ' The region is cut from the picture box size at creation time, so a later resize of
             ' Pb does not reshape the circle.
             cam(i320).Pb.Region = New Region(graphicspath)
+            graphicspath.Dispose()
 
             TLP1.ColumnCount += 1
             TLP1.ColumnStyles.Add(New ColumnStyle(SizeType.AutoSize))
@@ -166,7 +167,7 @@ Public Class UC_SecondaryPanel
                     data(0).Lb_PagesContentUnderWater2.Text = My.Resources.Txt_Pressure_English
                     data(0).Lb_PagesContent.Text = My.Resources.USD_English
                     data(0).Lb_PagesContentUnderWater.Text = My.Resources.m_English
-                    data(0).Lb_PagesContentSpeed.Text = My.Resources.Txt_PanelContentSpeed_French
+                    data(0).Lb_PagesContentSpeed.Text = My.Resources.Txt_PanelContentSpeed
                     data(0).Pb_Heart.Visible = False
                 Case Else
             End Select
