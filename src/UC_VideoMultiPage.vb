@@ -45,6 +45,7 @@ Public Class UC_VideoMultiPage
         Next
 
         FormSetMultiVideo.ShowDialog()
+        FormSetMultiVideo.Dispose()
     End Sub
 
     ''' <summary>
