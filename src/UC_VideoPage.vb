@@ -136,7 +136,7 @@ Public Class UC_VideoPage
                 Try
                     onscreendive = Form1.pagesnametcvideo(DIVER_INDEX)
                 Catch ex2 As Exception
-                    onscreendive = ajd.alo.Fe & DIVER_INDEX.ToString
+                    onscreendive = ajd.alo.Fe & (DIVER_INDEX + 1).ToString
                 End Try
             End Try
             Module_Video.OSDmsg(DIVER_INDEX, 2) = True
@@ -395,7 +395,7 @@ Public Class UC_VideoPage
                 Try
                     onscreendive = Form1.pagesnametcvideo(DIVER_INDEX)
                 Catch ex2 As Exception
-                    onscreendive = ajd.alo.Fe & DIVER_INDEX.ToString
+                    onscreendive = ajd.alo.Fe & (DIVER_INDEX + 1).ToString
                 End Try
             End Try
         Else
