@@ -368,14 +368,14 @@ Public Class V_yCamHD
             Catch ex As Exception
             End Try
             m_HttpWebRequest.Abort()
-            If _updatingCamera IsNot Nothing Then
+            If _updatingCamera Is Thread.CurrentThread Then
                 _updatingCamera.Abort()
             End If
             _updatingCamera = Nothing
 
         Catch ex As Exception
             Try
-                If _updatingCamera IsNot Nothing Then _updatingCamera.Abort()
+                If _updatingCamera Is Thread.CurrentThread Then _updatingCamera.Abort()
             Catch ex1 As Exception
             End Try
             _updatingCamera = Nothing
@@ -504,7 +504,7 @@ Public Class V_yCamHD
             mypath(0) = path
             _webbro.Document.InvokeScript(alo.aiz, mypath)
             Try
-                Image.FromFile(Module_Video.folderimage & alo.kV & SharedSub.FormatDate(DateTime.Now) & alo.kV & path & alo.nb)
+                Return Image.FromFile(Module_Video.folderimage & alo.kV & SharedSub.FormatDate(DateTime.Now) & alo.kV & path & alo.nb)
             Catch ex As Exception
             End Try
         End If
@@ -613,14 +613,14 @@ Public Class V_yCamHD
             Catch ex As Exception
             End Try
             m_HttpWebRequest.Abort()
-            If Thrd1 IsNot Nothing Then
+            If Thrd1 Is Thread.CurrentThread Then
                 Thrd1.Abort()
             End If
             Thrd1 = Nothing
 
         Catch ex As Exception
             Try
-                If Thrd1 IsNot Nothing Then
+                If Thrd1 Is Thread.CurrentThread Then
                     Thrd1.Abort()
                 End If
             Catch ex1 As Exception
@@ -954,8 +954,8 @@ Public Class V_yCamHD
 
     ''' <summary>
     ''' FFmpeg reads the camera's web stream and sends it to the online destination for this device
-    ''' at 25 fps. _isRecording is set even if FFmpeg failed to start, because Start_FFMPEG swallows
-    ''' its errors.
+    ''' at 25 fps. _isRecording is set only when FFmpeg started, because Start_FFMPEG passes its
+    ''' errors on.
     ''' </summary>
     Public Sub StartStream(path As String) Implements Interface_Camera.StartStream
         Try
@@ -1011,6 +1011,7 @@ Public Class V_yCamHD
             _FFMPEG.StartInfo.CreateNoWindow = True
             _FFMPEG.Start()
         Catch ex As Exception
+            Throw
         End Try
     End Sub
 
