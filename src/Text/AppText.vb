@@ -1,6 +1,6 @@
 ''' <summary>
-''' Texts, file names, separators and ffmpeg argument pieces of the video module
-''' (Module_Video, V_zFFMPEGserialiser) and of the PDF reports (Frm1_Main.9, Frm1_Main.10).
+''' Texts, file names, separators and ffmpeg argument pieces of the video module (Module_Video,
+''' V_zFFMPEGserialiser) and of the PDF reports (Frm1_Main.MermaidReport, Frm1_Main.DiveReport).
 ''' </summary>
 Public Class AppText
     Public Shared ReadOnly Property EmptyText As String = ""
@@ -74,7 +74,7 @@ Public Class AppText
     Public Shared ReadOnly Property FfmpegHDInputStart As String = "-y -i "
     Public Shared ReadOnly Property FfmpegHDOutputOptions As String = " -c copy "
 
-    ' Dive report page (Frm1_Main.10).
+    ' Dive report page (Frm1_Main.DiveReport).
     Public Shared ReadOnly Property CheckMark As String = "X"
     Public Shared ReadOnly Property GasMix1 As String = "Air"
     Public Shared ReadOnly Property GasMix2 As String = "Heliox"
@@ -115,7 +115,7 @@ Public Class AppText
 
     ''' <summary>
     ''' Texts, image files and keys of the one-page report of the custom pre-dive sheet
-    ''' (Frm1_Main.9). Image files are joined to the image folder path directly.
+    ''' (Frm1_Main.MermaidReport). Image files are joined to the image folder path directly.
     ''' </summary>
     Public Class Str
         Public Shared ReadOnly Property DateTimeSeparator As String = "_"

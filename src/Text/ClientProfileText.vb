@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Texts of the client-profile dialog (Frm2_ClientProfile). The language codes are compared with
 ''' the options page's language-box text: English is its item the first commit names so
-''' (Frm1_Main.11); Japanese and Russian are no items of it. A profile name equal to
+''' (Frm1_Main.Language); Japanese and Russian are no items of it. A profile name equal to
 ''' COMPARATOR_STRING counts as not entered.
 ''' </summary>
 Public Module ClientProfileText

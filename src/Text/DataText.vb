@@ -1,8 +1,8 @@
 ''' <summary>
-''' Separators and names of the logs and settings lines (Frm1_Main.4, UC_OptionsDepthPage). A log
-''' line is date, DataSeparater, time, LogTimeSeparator, then the text; a separator inside a
-''' comment is written as DataSeparaterReplace. The settings file lines are split on ajd.alo.Eu,
-''' the separator the depth options and data pages write them with.
+''' Separators and names of the logs and settings lines (Frm1_Main.DevicesAndLogs,
+''' UC_OptionsDepthPage). A log line is date, DataSeparater, time, LogTimeSeparator, then the text;
+''' a separator inside a comment is written as DataSeparaterReplace. The settings file lines are
+''' split on ajd.alo.Eu, the separator the depth options and data pages write them with.
 ''' </summary>
 Public Module DataText
     Public Const DataSeparater As String = ";"

@@ -1,10 +1,11 @@
 ''' <summary>
-''' Texts, formats and table lookups of the dive page (UC_DivePage.2, .3 and .4). The decompression
-''' tables are read from XML resources whose start table has the columns Depth, BottomTime, the
-''' recommendation and the total decompression time, then one column per phase; a lookup selects
-''' the row by depth and bottom time as texts. A bottom time with no decompression is s_NDL in the
-''' tables and s_NDLKey as chosen in Frm3_StartDeco. A field with no value shows the page's "not
-''' filled" text, the same one the bailout prompt returns when cancelled (Config.NotFilled).
+''' Texts, formats and table lookups of the dive page (UC_DivePage.Init, .Monitor and .Phases). The
+''' decompression tables are read from XML resources whose start table has the columns Depth,
+''' BottomTime, the recommendation and the total decompression time, then one column per phase; a
+''' lookup selects the row by depth and bottom time as texts. A bottom time with no decompression is
+''' s_NDL in the tables and s_NDLKey as chosen in Frm3_StartDeco. A field with no value shows the
+''' page's "not filled" text, the same one the bailout prompt returns when cancelled
+''' (Config.NotFilled).
 ''' </summary>
 Public Module DiveText
     ' Separators of the time and table texts.

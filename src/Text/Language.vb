@@ -6,7 +6,7 @@
 ''' live in the button texts Yes/None. The licence names are compared with the selected licence key
 ''' and hold a character no key can hold, so no entered key matches them. The language codes are
 ''' compared with the options page's language-box text: French is its item the first commit names so
-''' (Frm1_Main.11); Arabic and German are no items of it.
+''' (Frm1_Main.Language); Arabic and German are no items of it.
 ''' </summary>
 Public Class Language
     ' Decompression tables: mixed gases, nitrox, oxygen, air and circuit groups.

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Language codes of the depth options page (UC_OptionsDepthPage.Language), compared with the
-''' options page's language-box text (English is its item the first commit names so, Frm1_Main.11;
+''' options page's language-box text (English is its item the first commit names so, Frm1_Main.Language;
 ''' Russian and German are no items of it), and the name of the log its sensor messages go to.
 ''' </summary>
 Public Class Language_Dictionary

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Texts of the dive table in the PDF dive report (Frm1_Main.6).
+''' Texts of the dive table in the PDF dive report (Frm1_Main.ReportDiverTable).
 ''' </summary>
 Public Class LngMsg
     Public Shared ReadOnly Property Blank As String = ""

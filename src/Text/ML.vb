@@ -2,7 +2,7 @@
 ''' Texts of the team-member dialog (Frm2_TeamMember). Language1-3 are the language codes its
 ''' Language routine compares with the code every page receives (the text of the options page's
 ''' language box, UC_OptionsLicensePage.ComboBoxLanguage): its three coded items, in the order every
-''' other language switch lists them (French, English, Spanish, commented in Frm1_Main.11). The
+''' other language switch lists them (French, English, Spanish, commented in Frm1_Main.Language). The
 ''' texts without a number are the defaults the designer also sets.
 ''' </summary>
 Public Class ML

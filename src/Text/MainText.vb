@@ -1,6 +1,6 @@
 ''' <summary>
-''' Texts of the main window (Frm1_Main.4, .12). A camera serial row still showing its initial text
-''' (mn.mu.UU) has no serial.
+''' Texts of the main window (Frm1_Main.DevicesAndLogs, .Closing). A camera serial row still showing
+''' its initial text (mn.mu.UU) has no serial.
 ''' </summary>
 Public Module MainText
     ' Free space (GB) and recording hours left.

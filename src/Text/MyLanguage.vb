@@ -2,7 +2,7 @@ Namespace My
     ''' <summary>
     ''' Texts of the chart-scaling dialog (Frm4_ChartScaling). The language codes are compared
     ''' with the options page's language-box text: English is its item the first commit names so
-    ''' (Frm1_Main.11); Dutch and Swedish are no items of it. The "plus" buttons show Min and the
+    ''' (Frm1_Main.Language); Dutch and Swedish are no items of it. The "plus" buttons show Min and the
     ''' "minus" buttons Pls, so Min is the plus sign and Pls the minus sign.
     ''' </summary>
     Public Class MyLanguage

@@ -1,5 +1,5 @@
 ''' <summary>
-''' File names, PDF properties and messages of the generic PDF report (Frm1_Main.5).
+''' File names, PDF properties and messages of the generic PDF report (Frm1_Main.GenericReport).
 ''' </summary>
 Public Class ProgramData
     Public Shared ReadOnly Property cBlank As String = ""

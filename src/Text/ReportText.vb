@@ -1,8 +1,9 @@
 ''' <summary>
-''' Column titles of the dive report log (Frm1_Main.4: LogReportHeader, LogReport) and texts of the
-''' dive table of the PDF report (Frm1_Main.6, .7). A log value holding the field separator
-''' (DataSeparater) is put between two ReportTXTQuote. ReportDiverNumber stands without a separator
-''' after the time: in a line before the diver's number, in the header after the time's title.
+''' Column titles of the dive report log (Frm1_Main.DevicesAndLogs: LogReportHeader, LogReport) and
+''' texts of the dive table of the PDF report (Frm1_Main.ReportDiverTable, .ReportAllDivers). A log
+''' value holding the field separator (DataSeparater) is put between two ReportTXTQuote.
+''' ReportDiverNumber stands without a separator after the time: in a line before the diver's
+''' number, in the header after the time's title.
 ''' </summary>
 Public Module ReportText
     Public Const ReportTXTQuote As String = """"
@@ -72,8 +73,9 @@ Public Module ReportText
     Public Const LDS3 As String = "Repetitive dive"
     Public Const LDS4 As String = "Repetitive number"
     Public Const LDS5 As String = "Repetitive group"
-    ' Row titles of the one-diver table (Frm1_Main.6) and of the all-divers table (Frm1_Main.7,
-    ' whose second block of divers has LDSI and LDSJ in the rows of LDS6 and LDS7).
+    ' Row titles of the one-diver table (Frm1_Main.ReportDiverTable) and of the all-divers table
+    ' (Frm1_Main.ReportAllDivers, whose second block of divers has LDSI and LDSJ in the rows of LDS6
+    ' and LDS7).
     Public Const StrDiveInfo As String = "Dive information"
     Public Const StrDiveStartTime As String = "Dive started"
     Public Const StrArrivedBottom As String = "Arrived at bottom"

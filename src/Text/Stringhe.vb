@@ -1,6 +1,6 @@
 ''' <summary>
-''' The numbered texts of the PDF dive report (Frm1_Main.8), read as Stringhe(n). Only the numbers
-''' the report uses hold a text; any other number gives an empty text.
+''' The numbered texts of the PDF dive report (Frm1_Main.ReportTables), read as Stringhe(n). Only
+''' the numbers the report uses hold a text; any other number gives an empty text.
 ''' </summary>
 Public Module StringheTable
     Public ReadOnly Property Stringhe(ByVal index As Integer) As String

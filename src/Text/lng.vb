@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Texts of the diver rows of the report page (UC_ReportPage0_Diver). The language codes are
 ''' compared with the options page's language-box text: French and Spanish are its items the first
-''' commit names so (Frm1_Main.11); Dutch is no item of it. Any other code gets the English texts.
+''' commit names so (Frm1_Main.Language); Dutch is no item of it. Any other code gets the English texts.
 ''' </summary>
 Public Class lng
     Public Shared ReadOnly Property Lng_Dutch As String = "Dutch"

@@ -3,7 +3,8 @@
 ''' (UC_OptionsLicense_Serial). The names say nothing of their texts, so each returns its own name,
 ''' except UZ: the address and set-zero boxes start with it, and UC_OptionsDepth_Devices puts the
 ''' default zero into a set-zero box that still holds Loc.ALERTS_COMMON_HEADER, so UZ is that text.
-''' UU, the serial rows' initial serial text, is what Frm1_Main.4 reads as Str_DefaultSerial.
+''' UU, the serial rows' initial serial text, is what Frm1_Main.DevicesAndLogs reads as
+''' Str_DefaultSerial.
 ''' </summary>
 Public Class mn
     Public Class mu

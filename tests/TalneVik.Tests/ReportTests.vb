@@ -233,7 +233,8 @@ Public Class ReportTests
             start.TextBoxProjectName.Text = "Harbour"
             Click(start.ButtonCreateNewProject)                 ' makes the project's folders, then asks for the main window
             ' As PrintDiveReport saves and places the chart images, and ReportSeascapeMermaidPart1
-            ' writes the PDF into ReportsFolder (built as Frm1_Main.5 builds it) and deletes them.
+            ' writes the PDF into ReportsFolder (built as Frm1_Main.GenericReport builds it) and
+            ' deletes them.
             Dim w As New PdfWriter With {.PageCount = 1}
             ReportGraphics.LeftPanel().Save(images & AppText.ImgFileLeft)
             w.colImages.Add(AppText.ImgKeyLeft, images & AppText.ImgFileLeft)

@@ -11,7 +11,7 @@ Partial Public Class UC_ReportPage0
     Friend CB_CurrentLevel As New ComboBox
     Friend CB_VerticalVis As New ComboBox
 
-    ' The dive numbers as they were when editing began (UC_ReportPage0.4).
+    ' The dive numbers as they were when editing began (UC_ReportPage0.ProjectPage).
     Private txtd_DiveNbr As String
     Private txtd_ChangePreviousDive As String
 
