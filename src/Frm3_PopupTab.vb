@@ -56,7 +56,7 @@ Public Class Frm3_PopupTab
 
     Private Sub Frm3_PopupTab_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
-        If e.CloseReason = System.Windows.Forms.CloseReason.ApplicationExitCall OrElse e.CloseReason = System.Windows.Forms.CloseReason.WindowsShutDown Then Return
+        If e.CloseReason = CloseReason.ApplicationExitCall OrElse e.CloseReason = CloseReason.WindowsShutDown Then Return
 
         If VideoPopup = True Then
             ' Closing is cancelled except on application exit or shutdown, so this instance is
