@@ -594,10 +594,7 @@ Partial Public Class UC_DivePage
 
                     ' These entries are appended after the grid is built, so the grid rows still
                     ' map to the first Phases entries.
-                    Try
-                        Fill_PhaseList(PageVW.PlannedDepth, PageVW.PlannedBottomTime)
-                    Catch exPlanned As Exception
-                    End Try
+                    Fill_PlannedPhaseList()
                     Return True
 
                 End If
@@ -635,10 +632,7 @@ Partial Public Class UC_DivePage
 
         Catch ex As Exception
             Phases.Clear()
-            Try
-                Fill_PhaseList(PageVW.PlannedDepth, PageVW.PlannedBottomTime)
-            Catch exPlanned As Exception
-            End Try
+            Fill_PlannedPhaseList()
 
             recommendations(0) = s_NoEntry
             recommendations(1) = s_NoEntry
@@ -657,11 +651,18 @@ Partial Public Class UC_DivePage
         ' Shows the planned values as depth_bottomtime.
         TextNewBottomTime.Text = ButtonAltFound(0) + s_underscore + ButtonAltFound(1)
 
+        Fill_PlannedPhaseList()
+
+    End Sub
+
+    ''' <summary>
+    ''' Appends the planned schedule's phases. Planned values that are no exact table row add none.
+    ''' </summary>
+    Private Sub Fill_PlannedPhaseList()
         Try
             Fill_PhaseList(PageVW.PlannedDepth, PageVW.PlannedBottomTime)
         Catch ex As Exception
         End Try
-
     End Sub
 
     Private Sub Fill_PhaseList(ByVal TableDepth As String, ByVal TableBT As String)
