@@ -205,9 +205,10 @@ Partial Public Class UC_DivePage
                 Try
                     ' Minutes split into h:m:s, e.g. 75.5 min gives 1 h, 15 min, 30 s, shown as
                     ' 01:15:30.
-                    hours = CInt(Math.Ceiling(EndBottomTime * 60)) \ 3600
-                    mins = (CInt(Math.Ceiling(EndBottomTime * 60)) \ 60) Mod 60
-                    secs = CInt(Math.Ceiling(EndBottomTime * 60)) Mod 60
+                    Dim totalSecs As Integer = CInt(Math.Ceiling(EndBottomTime * 60))
+                    hours = totalSecs \ 3600
+                    mins = (totalSecs \ 60) Mod 60
+                    secs = totalSecs Mod 60
                 Catch ex As Exception
                     hours = 0
                     mins = 0
@@ -395,9 +396,10 @@ Partial Public Class UC_DivePage
                 ' Remaining time is measured against ScheduleEBT, e.g. limit 50 and EBT 42.25
                 ' leave 7.75 min, shown as 00:07:45.
                 Dim TimeToRead As Double = RealNoD - ScheduleEBT
-                Dim NoDHours As Integer = CInt(Math.Ceiling(TimeToRead * 60)) \ 3600
-                Dim NoDMinutes As Integer = (CInt(Math.Ceiling(TimeToRead * 60)) \ 60) Mod 60
-                Dim NoDSeconds As Integer = CInt(Math.Ceiling(TimeToRead * 60)) Mod 60
+                Dim NoDTotalSeconds As Integer = CInt(Math.Ceiling(TimeToRead * 60))
+                Dim NoDHours As Integer = NoDTotalSeconds \ 3600
+                Dim NoDMinutes As Integer = (NoDTotalSeconds \ 60) Mod 60
+                Dim NoDSeconds As Integer = NoDTotalSeconds Mod 60
                 strNoDeco = NoDHours.ToString(Config.C02) & HourMinSeparSTRING & NoDMinutes.ToString(Config.C02) & HourMinSeparSTRING & NoDSeconds.ToString(Config.C02)
             Else
                 strNoDeco = ""
