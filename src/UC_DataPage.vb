@@ -1053,9 +1053,6 @@ Public Class UC_DataPage
         End If
         TempButton = Sender
         TempButtonText = TempButton.Text
-        If BlinkTimer IsNot Nothing Then
-            BlinkTimer.Stop()
-        End If
 
         BlinkTime = Now
         ' A DispatcherTimer ticks on the thread that created it, here the UI thread, so the tick
