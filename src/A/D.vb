@@ -125,6 +125,8 @@ Module D
                 Await openComports()
                 Await SetZeroAnalyzers()
                 UpdateProgressBar(100)
+            Catch ex As Exception
+                ' A failed detection ends here, so the Async Sub callers get no unhandled exception.
             Finally
                 Detecting = False
             End Try
@@ -136,10 +138,7 @@ Module D
     ''' pace the speed formula assumes.
     ''' </summary>
     Public Async Sub AutomaticDiveModeEnable(ByVal progress As ProgressBar)
-        Try
-            Await DetectDevices(progress)
-        Catch ex As Exception
-        End Try
+        Await DetectDevices(progress)
         RemoveHandler B.b.C().TimerSecond.Tick, AddressOf RefreshTick
         AddHandler B.b.C().TimerSecond.Tick, AddressOf RefreshTick
     End Sub
