@@ -458,23 +458,23 @@ Public Class V_yCam2253
             ' bytes in and width*3 out. For a 320x240 preview that is 153,600 bytes in and 230,400
             ' out.
             For lCol As Integer = 0 To width * 2 - 1 Step 4
-                Cr = inBuf(InIndex)
+                Cb = inBuf(InIndex)
                 InIndex += 1
                 Y = inBuf(InIndex)
                 InIndex += 1
-                Cb = inBuf(InIndex)
+                Cr = inBuf(InIndex)
                 InIndex += 1
 
                 YUVtoRGPpixels(Y, Cr, Cb, R, G, B)
 
-                ' set RGB
-                outBuf(OutIndex) = R
+                ' set RGB, in the B, G, R order of a BMP pixel
+                outBuf(OutIndex) = B
                 OutIndex += 1
 
                 outBuf(OutIndex) = G
                 OutIndex += 1
 
-                outBuf(OutIndex) = B
+                outBuf(OutIndex) = R
                 OutIndex += 1
 
                 Y = inBuf(InIndex) ' get next Y in pair
@@ -482,14 +482,14 @@ Public Class V_yCam2253
 
                 YUVtoRGPpixels(Y, Cr, Cb, R, G, B) ' convert second point
 
-                ' set RGB
-                outBuf(OutIndex) = R
+                ' set RGB, in the B, G, R order of a BMP pixel
+                outBuf(OutIndex) = B
                 OutIndex += 1
 
                 outBuf(OutIndex) = G
                 OutIndex += 1
 
-                outBuf(OutIndex) = B
+                outBuf(OutIndex) = R
                 OutIndex += 1
 
             Next

@@ -53,6 +53,8 @@ Public Class VideoTests
         ' A grey preview frame (NTSC, two cameras or fewer: 640x480) as the card delivers it.
         Dim frame(640 * 480 * 2 - 1) As Byte
         For i = 0 To frame.Length - 1 : frame(i) = 128 : Next
+        ' The top-left pixel pair is red: U, Y, V, Y.
+        frame(0) = 90 : frame(1) = 81 : frame(2) = 240 : frame(3) = 81
         Dim rgb(640 * 480 * 3) As Byte
         cam.UYVYtoRGB(rgb, frame, 480, 640)
         Dim file As String = Path.Combine(Path.GetTempPath(), "talnevik_snapshot.bmp")
@@ -60,6 +62,7 @@ Public Class VideoTests
         Using img As New Bitmap(file), preview As New Frm3_SnapshotPreview("Snapshot", "closes in", 3, img)
             Assert.Equal(New Size(640, 480), Ctl(Of PictureBox)(preview, "PictureBox1").Image.Size)
             Assert.Equal(Color.FromArgb(130, 130, 130), img.GetPixel(10, 10))
+            Assert.Equal(Color.FromArgb(254, 0, 0), img.GetPixel(0, 0))
             Assert.Equal("3", Ctl(Of Label)(preview, "LabelSnapshotTime").Text)
         End Using
     End Sub
