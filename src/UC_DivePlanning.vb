@@ -845,9 +845,9 @@ Public Class UC_DivePlanning
         Try
             Me.Tb_TimePenality.Text = 0
             For u = 0 To 15
-                ' Takes the first row deeper than the planned depth. Column 0 holds depth, so the
-                ' group column is index + 1.
-                If RepetitiveTables.NorwegianRepetitiveB(u, 0) > Me.PlannedDepth Then
+                ' Takes the first row at or deeper than the planned depth. Column 0 holds depth, so
+                ' the group column is index + 1.
+                If RepetitiveTables.NorwegianRepetitiveB(u, 0) >= Me.PlannedDepth Then
                     Me.Tb_TimePenality.Text = RepetitiveTables.NorwegianRepetitiveB(u, index_Neasted_Tables + 1)
                     Exit For
                 End If

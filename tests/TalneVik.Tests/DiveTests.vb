@@ -299,6 +299,23 @@ Public Class DiveTests
                 Assert.Equal(30.0, p.CalcEBT(30))
             End Using
         Next
+        ' A planned depth stepped to a table row's depth (15, in steps of 3 or 5 by the unit) takes
+        ' that row's time penalty.
+        Using p As New UC_DivePlanning(), f = Host(p)
+            Try
+                RepetitiveTables.NorwegianRepetitiveB(4, 1) = 7
+                RepetitiveTables.NorwegianRepetitiveB(5, 1) = 11
+                p.LicenseOptions(True, "", True, True, True, True, True, False)
+                p.Cb_DecoTables.SelectedItem = TalneVik.Language.Entry_LB_Unit_NitroxTable
+                p.B_DecoRepetitive.PerformClick()
+                Do While p.PlannedDepth < 15 : p.B_PlannedDepthPlus.PerformClick() : Loop
+                Assert.Equal(15.0, p.PlannedDepth)
+                Assert.Equal("7", p.Tb_TimePenality.Text)
+            Finally
+                RepetitiveTables.NorwegianRepetitiveB(4, 1) = 0
+                RepetitiveTables.NorwegianRepetitiveB(5, 1) = 0
+            End Try
+        End Using
     End Sub
 
     <Fact>
