@@ -64,10 +64,12 @@ Public Class Frm2_ClientProfile
                 Catch ex As Exception
                 End Try
             End If
-            ' User settings are saved only if nothing above threw. The dialog closes in every
-            ' case.
+            ' User settings are saved only if nothing above threw. A failure is shown and the
+            ' dialog stays open.
             FrmMain.SaveUserInfo()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
         Me.Close()
     End Sub
@@ -109,6 +111,11 @@ Public Class Frm2_ClientProfile
                 ' _UpdateClientProfile is set by ButtonUpdateClient_Click and cleared by
                 ' ButtonNewProfile_Click.
                 If _UpdateClientProfile Then 'updating a client profile
+                    ' A new name that another client already has is refused, as for a new client.
+                    If TextBoxClientProfile.Text <> _ClientComparator AndAlso _ClientList.Exists(Function(c) c.clientprofile = TextBoxClientProfile.Text) Then
+                        MessageBox.Show(client_Profile + TextBoxClientProfile.Text + alreadyexisting)
+                        Exit Sub
+                    End If
                     ' The boxes are written into the selected client object itself, so _ClientList
                     ' sees the change without a re-add.
                     SetClientDatafromBoxes(_currentclient)

@@ -192,10 +192,11 @@ Public Class Frm2_Team
             FrmMain.SaveUserInfo()
 
         Catch ex As Exception
-
+            ' A failed save is shown and the dialog stays open.
+            MessageBox.Show(ex.Message)
+            Exit Sub
         End Try
 
-        ' The dialog closes even if saving failed, and any error is discarded.
         Me.Close()
 
     End Sub
